@@ -164,13 +164,13 @@ Partial Public Class Frm_roommove
     ''' Turning KeyPreview off while the grid has focus lets Enter and the arrow keys work inside
     ''' the grid instead of being turned into Tab by the form's KeyDown handler.
     ''' </summary>
-    Private Sub GridView_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GridView_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridView.GotFocus
         KeyPreview = False
     End Sub
     ''' <summary>
     ''' Restores form-level key handling once focus leaves the grid.
     ''' </summary>
-    Private Sub GridView_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GridView_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridView.LostFocus
         KeyPreview = True
     End Sub
     Private Function CheckDupRoom() As Boolean

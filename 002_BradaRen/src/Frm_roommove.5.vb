@@ -38,7 +38,7 @@ Partial Public Class Frm_roommove
         End With
         '------------------------------------------------------------------------------
     End Sub
-    Private Sub GridView_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub GridView_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridView.KeyDown
         If e.KeyCode = Keys.F2 Then
             AddData()
         End If

@@ -177,11 +177,11 @@ Partial Public Class Frm_roomtrans
     ''' KeyPreview is off while the grid has focus, so Enter, Up and Down act inside the grid
     ''' instead of being turned into Tab by the form's KeyDown handler.
     ''' </summary>
-    Private Sub GridView_GotFocus(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub GridView_GotFocus(ByVal sender As Object, ByVal e As EventArgs) Handles GridView.GotFocus
         Me.KeyPreview = False
     End Sub
 
-    Private Sub GridView_LostFocus(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub GridView_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles GridView.LostFocus
         Me.KeyPreview = True
     End Sub
 

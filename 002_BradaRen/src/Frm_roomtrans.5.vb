@@ -31,7 +31,7 @@ Partial Public Class Frm_roomtrans
         End With
     End Sub
 
-    Private Sub GridView_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub GridView_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridView.KeyDown
         If e.KeyCode = Keys.F2 Then Me.AddData()
         If e.KeyCode = Keys.F6 Then Me.ClearText()
         If e.KeyCode = Keys.F9 Then Me.Close()

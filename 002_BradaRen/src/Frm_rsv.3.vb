@@ -3,8 +3,6 @@ Imports System.Data.OleDb
 Partial Public Class Frm_rsv
     Inherits System.Windows.Forms.Form
 
-    Dim mCanadd As Boolean
-
 
     ''' <summary>
     ''' Saves a new booking from the form: header, room lines, payment lines and a log row. It shows

@@ -2,12 +2,6 @@ Imports DevExpress
 Partial Public Class Frm_rsv
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Guard flag: False while cells are being filled from code, so the grid handlers skip their
-    ''' work.
-    ''' </summary>
-    Private mChkLoop As Boolean
-
     Private Sub BtnSeekAr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSeekAr.Click
 
         Dim frmseekarcode As New Frm_seekarcode With {.Location = New Point(159, 101)}

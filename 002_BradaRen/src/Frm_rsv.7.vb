@@ -8,9 +8,6 @@ Imports Stimulsoft.Report
 Partial Public Class Frm_rsv
     Inherits System.Windows.Forms.Form
 
-    Private mCandesign As Boolean
-    Private mFormtext As String
-
     Private Sub ShowRSV(ByVal SeekCode As String)
         ' mChkLoop stays False while the fields are filled and is set back to True after the Try,
         ' even after an error.
