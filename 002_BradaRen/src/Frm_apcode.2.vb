@@ -692,7 +692,7 @@ Partial Public Class Frm_apcode
 
     End Sub
 
-    Private Sub ToolStripDel_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripDel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripDel.Click
         Call DeleteData()
     End Sub
 

@@ -240,6 +240,266 @@ Partial Public Class Frm_arcode
 
     End Sub
 
+    Private Sub ShowArcode(ByVal SeekCode As String)
+        Dim myCmd As New OleDbCommand
+        Dim myDa As OleDbDataAdapter
+        Dim myDs As DataSet
+        Dim mySql As String
+        Dim myDr As OleDbDataReader
+
+        ClearPicture()
+        Try
+            If SeekCode.Length = 0 Then Exit Sub
+            With myConn
+                If .State = ConnectionState.Open Then .Close() 'ถ้าเปิดอยู่ ให้ปิดก่อน
+                .ConnectionString = myStrConn
+                .Open()
+            End With
+            mySql = "Select * From Arcode Where Arcode=?"
+            With myCmd
+                .CommandType = CommandType.Text
+                .CommandText = mySql
+                .Connection = myConn
+                .Parameters.Clear()
+                .Parameters.AddWithValue("@Arcode", SeekCode)
+                myDr = .ExecuteReader()
+            End With
+            myDr.Read()
+            If myDr.HasRows Then
+                Me.Text = SetMode(mFormtext, "Edit")
+
+                TxtArcode.Text = myDr("Arcode")
+                TxtArtitle.Text = myDr("Artitle")
+                TxtArname.Text = myDr("Arname")
+                TxtArcallname.Text = myDr("Arcallname")
+                ComboArtype.SelectedIndex = CInt(myDr("Artype")) - 1
+                TxtArgroupcode.Text = myDr("Argroupcode")
+                TxtAraddr1.Text = myDr("Araddr1")
+                TxtAraddr2.Text = myDr("Araddr2")
+                TxtArdocaddr1.Text = myDr("Ardocaddr1")
+                TxtArdocaddr2.Text = myDr("Ardocaddr2")
+                TxtAremail.Text = myDr("Aremail")
+                TxtArwebsite.Text = myDr("Arwebsite")
+                TxtArbirthday.Text = myDr("Arbirthday")
+                ComboArsex.Text = myDr("Arsex")
+                ComboArlevel.Text = myDr("Arlevel")
+                ComboArpricetype.Text = myDr("Arpricetype")
+                TxtArcreditmoney.Value = myDr("Arcreditmoney")
+                TxtArcreditday.Value = myDr("Arcreditday")
+                TxtArcomments.Text = myDr("Arcomments")
+                TxtArpictpath.Text = myDr("Arpictpath")
+                TxtArmappath.Text = myDr("Armappath")
+                TxtNationcode.Text = myDr("Nationcode")
+                TxtOcccode.Text = myDr("Occcode")
+                TxtIDCard.Text = myDr("IDCard")
+                TxtPassportNo.Text = myDr("PassportNo")
+                TxtVisaNo.Text = myDr("VisaNo")
+
+                If File.Exists(TxtArpictpath.Text) Then Picture.Image = Image.FromFile(TxtArpictpath.Text)
+                If File.Exists(TxtArmappath.Text) Then Map.Image = Image.FromFile(TxtArmappath.Text)
+
+                myDr.Close()
+
+                mySql = "Select * From Arphone Where Arcode=?"
+                myDa = New OleDbDataAdapter(mySql, myConn)
+                myDa.SelectCommand.Parameters.AddWithValue("@Arcode", SeekCode)
+                myDs = New DataSet
+                myDa.Fill(myDs, "Arphone")
+                GridControl.DataSource = myDs.Tables("Arphone")
+
+                mySql = "Select * From Arcontact Where Arcode=?"
+                myDa = New OleDbDataAdapter(mySql, myConn)
+                myDa.SelectCommand.Parameters.AddWithValue("@Arcode", SeekCode)
+                myDs = New DataSet
+                myDa.Fill(myDs, "Arcontact")
+                GridControlContact.DataSource = myDs.Tables("Arcontact")
+            End If
+            myConn.Close()
+
+        Catch ex As Exception
+            MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            myConn.Close()
+        End Try
+    End Sub
+
+    Private Sub ClearPicture()
+        If Not Picture.Image Is Nothing Then
+            Picture.Image.Dispose()
+            Picture.Image = Nothing
+        End If
+        If Not Map.Image Is Nothing Then
+            Map.Image.Dispose()
+            Map.Image = Nothing
+        End If
+    End Sub
+
+    Private Sub ToolStripSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripSave.Click
+        SaveData()
+    End Sub
+
+    Private Sub SaveData()
+        If Not mCanadd And Not mCanedit Then Exit Sub
+        If ChkMode(Text) = "A" Then
+            AddData()
+        Else
+            EditData()
+        End If
+    End Sub
+
+    Private Sub AddData()  'INSERT DATA
+        Dim mySql As String
+        Dim myCmd As New OleDbCommand
+        Dim myTrans As OleDbTransaction
+        Dim myDr As OleDbDataReader
+        Dim I As Integer
+        If mCanadd = False Then Return ' ถ้าไม่มีสิทธิ  ให้หยุดคำสั่ง
+        If TxtArcode.Text.Length = 0 Then ' ถ้าไม่ป้อนรหัส ให้หยุดคำสั่ง
+            MessageBox.Show("ไม่มีการป้อนรหัสโปรดตรวจสอบ ! ", "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
+        If MessageBox.Show("ต้องการบันทึกข้อมูลนี้หรือไม่ ?", "Message", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then Return
+
+        Try
+            Cursor.Current = Cursors.WaitCursor
+            With myConn
+                If .State = ConnectionState.Open Then .Close() 'ถ้าเปิดอยู่ ให้ปิดก่อน
+                .ConnectionString = myStrConn
+                .Open()
+            End With
+            myTrans = myConn.BeginTransaction(IsolationLevel.ReadCommitted)
+            mySql = "Select * From Arcode Where Arcode=?"
+            With myCmd
+                .CommandType = CommandType.Text
+                .CommandText = mySql
+                .Connection = myConn
+                .Transaction = myTrans
+                .Parameters.Clear()
+                .Parameters.AddWithValue("@Arcode", TxtArcode.Text)
+                myDr = .ExecuteReader
+            End With
+            myDr.Read()
+            If myDr.HasRows Then  ' ถ้าพบรหัสนี้แล้ว  ให้หยุดคำสั่ง
+                MessageBox.Show("ข้อมูลซ้ำ โปรดตรวจสอบ ! ", "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
+            End If
+            myDr.Close()
+
+            ' Run Doc: the code is taken from Docno and the counter raised in this transaction.
+            If myRunDoc = "Y" And mChkrundoc = "Y" Then
+                With myCmd
+                    .CommandText = "Select * From Docno"
+                    .Parameters.Clear()
+                    myDr = .ExecuteReader
+                End With
+                myDr.Read()
+                If myDr.HasRows Then
+                    TxtArcode.Text = myDr("Ardocref") & RunDigit(myDr("Ardocrun") + 1)
+                    I = myDr("Ardocrun") + 1
+                    myDr.Close()
+                    With myCmd
+                        .CommandText = "Update Docno Set Ardocrun=?"
+                        .Parameters.Clear()
+                        .Parameters.AddWithValue("@Ardocrun", I)
+                        .ExecuteNonQuery()
+                    End With
+                End If
+                myDr.Close()
+            End If
+
+            mySql = "Insert Into Arcode(Arcode,Artitle,Arname,Arcallname,Artype,Argroupcode,Araddr1,Araddr2,Ardocaddr1,"
+            mySql = mySql & "Ardocaddr2,Aremail,Arwebsite,Arbirthday,Arsex,Arlevel,Arpricetype,Arcreditmoney,Arcreditday,"
+            mySql = mySql & "Arcomments,Arpictpath,Armappath,Nationcode,Occcode,IDCard,PassportNo,VisaNo)"
+            mySql = mySql & " Values (?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
+            With myCmd
+                .CommandType = CommandType.Text
+                .CommandText = mySql
+                .Connection = myConn
+                .Transaction = myTrans
+                .Parameters.Clear()
+                .Parameters.AddWithValue("@Arcode", TxtArcode.Text)
+                .Parameters.AddWithValue("@Artitle", TxtArtitle.Text)
+                .Parameters.AddWithValue("@Arname", TxtArname.Text)
+                .Parameters.AddWithValue("@Arcallname", TxtArcallname.Text)
+                .Parameters.AddWithValue("@Artype", Mid(ComboArtype.Text, 1, 1))
+                .Parameters.AddWithValue("@Argroupcode", TxtArgroupcode.Text)
+                .Parameters.AddWithValue("@Araddr1", TxtAraddr1.Text)
+                .Parameters.AddWithValue("@Araddr2", TxtAraddr2.Text)
+                .Parameters.AddWithValue("@Ardocaddr1", TxtArdocaddr1.Text)
+                .Parameters.AddWithValue("@Ardocaddr2", TxtArdocaddr2.Text)
+                .Parameters.AddWithValue("@Aremail", TxtAremail.Text)
+                .Parameters.AddWithValue("@Arwebsite", TxtArwebsite.Text)
+                .Parameters.AddWithValue("@Arbirthday", TxtArbirthday.Text)
+                .Parameters.AddWithValue("@Arsex", Mid(ComboArsex.Text, 1, 1))
+                .Parameters.AddWithValue("@Arlevel", Mid(ComboArlevel.Text, 1, 1))
+                .Parameters.AddWithValue("@Arpricetype", Mid(ComboArpricetype.Text, 1, 1))
+                .Parameters.AddWithValue("@Arcreditmoney", TxtArcreditmoney.Value)
+                .Parameters.AddWithValue("@Arcreditday", TxtArcreditday.Value)
+                .Parameters.AddWithValue("@Arcomments", TxtArcomments.Text)
+                .Parameters.AddWithValue("@Arpictpath", TxtArpictpath.Text)
+                .Parameters.AddWithValue("@Armappath", TxtArmappath.Text)
+                .Parameters.AddWithValue("@Nationcode", TxtNationcode.Text)
+                .Parameters.AddWithValue("@Occcode", TxtOcccode.Text)
+                .Parameters.AddWithValue("@IDCard", TxtIDCard.Text)
+                .Parameters.AddWithValue("@PassportNo", TxtPassportNo.Text)
+                .Parameters.AddWithValue("@VisaNo", TxtVisaNo.Text)
+                .ExecuteNonQuery()
+            End With
+
+            GridView.MoveFirst()  ' ย้าย Focus ไปแถวแรก
+            For I = 0 To GridView.RowCount - 1
+                If GridView.GetFocusedRowCellValue("Arphoneno").ToString.Length > 0 Then
+                    mySql = "Insert Into Arphone(Arcode,Arphonetype,Arphoneno,Arphoneext) Values (?,?,?,?)"
+                    With myCmd
+                        .CommandText = mySql
+                        .Parameters.Clear()
+                        .Parameters.AddWithValue("@Arcode", TxtArcode.Text)
+                        .Parameters.AddWithValue("@Arphonetype", Mid(GridView.GetFocusedRowCellValue("Arphonetype").ToString, 1, 1))
+                        .Parameters.AddWithValue("@Arphoneno", GridView.GetFocusedRowCellValue("Arphoneno").ToString)
+                        .Parameters.AddWithValue("@Arphoneext", GridView.GetFocusedRowCellValue("Arphoneext").ToString)
+                        .ExecuteNonQuery()
+                    End With
+                End If
+                GridView.MoveNext() ' เลื่อน focus ไปทีละแถว
+            Next
+
+            GridViewContact.MoveFirst()  ' ย้าย Focus ไปแถวแรก
+            For I = 0 To GridViewContact.RowCount - 1
+                If GridViewContact.GetFocusedRowCellValue("Arcontactname").ToString.Length > 0 Then
+                    mySql = "Insert Into Arcontact(Arcode,Arcontacttitle,Arcontactname,Arcontactposition,Arcontactbirthday,"
+                    mySql = mySql & "Arcontacttel,Arcontactemail) Values (?,?,?,?,?,?,?)"
+                    With myCmd
+                        .CommandText = mySql
+                        .Parameters.Clear()
+                        .Parameters.AddWithValue("@Arcode", TxtArcode.Text)
+                        .Parameters.AddWithValue("@Arcontacttitle", GridViewContact.GetFocusedRowCellValue("Arcontacttitle").ToString)
+                        .Parameters.AddWithValue("@Arcontactname", GridViewContact.GetFocusedRowCellValue("Arcontactname").ToString)
+                        .Parameters.AddWithValue("@Arcontactposition", GridViewContact.GetFocusedRowCellValue("Arcontactposition").ToString)
+                        .Parameters.AddWithValue("@Arcontactbirthday", GridViewContact.GetFocusedRowCellValue("Arcontactbirthday").ToString)
+                        .Parameters.AddWithValue("@Arcontacttel", GridViewContact.GetFocusedRowCellValue("Arcontacttel").ToString)
+                        .Parameters.AddWithValue("@Arcontactemail", GridViewContact.GetFocusedRowCellValue("Arcontactemail").ToString)
+                        .ExecuteNonQuery()
+                    End With
+                End If
+                GridViewContact.MoveNext() ' เลื่อน focus ไปทีละแถว
+            Next
+            myTrans.Commit()
+            GridView.MoveFirst()
+            GridViewContact.MoveFirst()
+
+            If myClearText = "Y" Then ClearText()
+
+        Catch ex As Exception
+            MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning) 'ถ้าบันทึกไม่ได้ ให้ยกเลิกชุดคำสั่ง
+            Try
+                myTrans.Rollback()
+            Catch ex2 As Exception
+            End Try
+        Finally
+            Cursor.Current = Cursors.Default
+            myConn.Close()
+        End Try
+    End Sub
+
     Private Sub ToolStripDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripDel.Click
         DeleteData()
     End Sub
