@@ -24,9 +24,6 @@ Namespace Stimulsoft.Report
 
     Public Enum StiReportUnitType
         Centimeters
-        HundredthsOfInch
-        Inches
-        Millimeters
     End Enum
 
     Public Class StiReport
