@@ -280,10 +280,10 @@ Partial Public Class Frm_main
                 End If
             Next
             If xI = 0 Then
-                myStrConn = "Data Source=" & myServer & ";Initial Catalog=" & myDatabase & ";"
+                myStrConn = "Provider=sqloledb;Data Source=" & myServer & ";Initial Catalog=" & myDatabase & ";"
                 myStrConn = myStrConn & "Persist Security Info=True;User ID=" & myUserName & ";Password=" & myPassword
             Else
-                myStrConn = "Data Source=" & myServer & ",1433;Network Library=DBMSSOCN;"
+                myStrConn = "Provider=sqloledb;Data Source=" & myServer & ",1433;Network Library=DBMSSOCN;"
                 myStrConn = myStrConn & "Initial Catalog=" & myDatabase & ";User ID=" & myUserName & ";Password=" & myPassword & ";"
             End If
         End If
