@@ -9,8 +9,11 @@ Namespace DevExpress.XtraGrid
     Friend Class GridDisplay
         Inherits DataGridView
         Private Const ButtonWidth As Integer = 18
+        Private Shared ReadOnly NoPicture As New Bitmap(1, 1)
         Private ReadOnly mOwner As GridControl
         Private mSyncing As Boolean
+        Private mCombo As ComboBox
+        Private mComboItem As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
 
         Public Sub New(ByVal owner As GridControl)
             mOwner = owner
@@ -77,17 +80,16 @@ Namespace DevExpress.XtraGrid
             If TypeOf item Is DevExpress.XtraEditors.Repository.RepositoryItemPictureEdit Then
                 Dim pictures As New DataGridViewImageColumn()
                 pictures.ImageLayout = DataGridViewImageCellLayout.Zoom
-                pictures.DefaultCellStyle.NullValue = Nothing
                 col = pictures
             ElseIf TypeOf item Is DevExpress.XtraEditors.Repository.RepositoryItemComboBox Then
-                col = New DataGridViewColumn(New ComboCell())
+                Dim combos As New DataGridViewComboBoxColumn()
+                combos.Items.AddRange(CType(item, DevExpress.XtraEditors.Repository.RepositoryItemComboBox).Items.ToArray())
+                col = combos
             Else
                 Dim texts As New DataGridViewTextBoxColumn()
                 If textItem IsNot Nothing AndAlso textItem.MaxLength > 0 Then texts.MaxInputLength = textItem.MaxLength
+                texts.ValueType = GetType(String)
                 col = texts
-                If table IsNot Nothing AndAlso c.UnboundType = DevExpress.Data.UnboundColumnType.Bound AndAlso table.Columns.Contains(c.FieldName) Then
-                    col.ValueType = table.Columns(c.FieldName).DataType
-                End If
             End If
             col.Tag = c
             col.Name = c.Name
@@ -143,6 +145,18 @@ Namespace DevExpress.XtraGrid
             End Try
         End Sub
 
+        ' Mono's DataGridView clears its rows when its BindingContext changes (it binds again), and the
+        ' form makes that context on first use, which may be in the middle of a cell edit: make it as
+        ' soon as the grid is on screen, and put the rows back each time.
+        Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            If BindingContext IsNot Nothing Then SyncRows(False)
+        End Sub
+        Protected Overrides Sub OnBindingContextChanged(ByVal e As EventArgs)
+            MyBase.OnBindingContextChanged(e)
+            SyncRows(False)
+        End Sub
+
         Protected Overrides Sub OnCurrentCellChanged(ByVal e As EventArgs)
             MyBase.OnCurrentCellChanged(e)
             If Not mSyncing AndAlso CurrentCell IsNot Nothing AndAlso View IsNot Nothing Then View.FocusFromDisplay(CurrentCell.RowIndex)
@@ -152,55 +166,74 @@ Namespace DevExpress.XtraGrid
             MyBase.OnCellValueNeeded(e)
             Dim c As DevExpress.XtraGrid.Columns.GridColumn = ColumnAt(e.ColumnIndex)
             If c Is Nothing OrElse View Is Nothing Then Return
+            Dim value As Object
             If c.UnboundType <> DevExpress.Data.UnboundColumnType.Bound Then
-                e.Value = View.GetUnboundValue(e.RowIndex, c)
+                value = View.GetUnboundValue(e.RowIndex, c)
             Else
-                e.Value = View.GetRowCellValue(e.RowIndex, c.FieldName)
+                value = View.GetRowCellValue(e.RowIndex, c.FieldName)
             End If
+            If TypeOf Columns(e.ColumnIndex) Is DataGridViewTextBoxColumn Then value = CellText(value, Columns(e.ColumnIndex).DefaultCellStyle.Format)
+            ' A picture cell without a picture stays empty (Mono would draw its error image).
+            If TypeOf Columns(e.ColumnIndex) Is DataGridViewImageColumn AndAlso Not TypeOf value Is Image Then value = NoPicture
+            e.Value = value
         End Sub
+
+        ' Text cells show (and edit) the value as text in the column's format; a date without one
+        ' as the short date. What is typed comes back as text to OnCellValuePushed.
+        Private Shared Function CellText(ByVal value As Object, ByVal format As String) As String
+            If value Is Nothing OrElse IsDBNull(value) Then Return ""
+            If TypeOf value Is Date AndAlso format = "" Then format = "d"
+            If format <> "" AndAlso TypeOf value Is IFormattable Then Return CType(value, IFormattable).ToString(format, Globalization.CultureInfo.CurrentCulture)
+            Return Convert.ToString(value)
+        End Function
 
         ' A user edit: written into the row and raised as the view's CellValueChanged.
         Protected Overrides Sub OnCellValuePushed(ByVal e As DataGridViewCellValueEventArgs)
             MyBase.OnCellValuePushed(e)
-            If View IsNot Nothing Then View.SetRowCellValue(e.RowIndex, ColumnAt(e.ColumnIndex), e.Value)
+            Dim c As DevExpress.XtraGrid.Columns.GridColumn = ColumnAt(e.ColumnIndex)
+            If View Is Nothing OrElse c Is Nothing Then Return
+            Dim value As Object = e.Value
+            If TypeOf value Is String AndAlso View.Rows IsNot Nothing AndAlso View.Rows.Table.Columns.Contains(c.FieldName) Then
+                value = ParseText(c, CStr(value).Trim(), View.Rows.Table.Columns(c.FieldName).DataType)
+            End If
+            View.SetRowCellValue(e.RowIndex, c, value)
         End Sub
+
+        ' Typed numbers may carry group separators ("1,234.50"); a cleared calc cell is 0. A masked
+        ' text is kept with the mask's literals ("0930" -> "09:30"). Text that doesn't convert stays
+        ' text, and the row then refuses it.
+        Private Shared Function ParseText(ByVal c As DevExpress.XtraGrid.Columns.GridColumn, ByVal s As String, ByVal type As Type) As Object
+            Dim code As TypeCode = Type.GetTypeCode(type)
+            If code >= TypeCode.SByte AndAlso code <= TypeCode.Decimal Then
+                Dim d As Decimal
+                If s = "" AndAlso TypeOf c.ColumnEdit Is DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit Then Return Convert.ChangeType(0, type)
+                If Decimal.TryParse(s, Globalization.NumberStyles.Any, Globalization.CultureInfo.CurrentCulture, d) Then Return Convert.ChangeType(d, type)
+            ElseIf code = TypeCode.DateTime Then
+                Dim t As Date
+                If Date.TryParse(s, Globalization.CultureInfo.CurrentCulture, Globalization.DateTimeStyles.None, t) Then Return t
+            ElseIf s <> "" AndAlso MaskOf(c) <> "" Then
+                Dim p As New System.ComponentModel.MaskedTextProvider(MaskOf(c))
+                If p.Set(s) Then Return p.ToString(False, True)
+            End If
+            Return s
+        End Function
 
         Protected Overrides Sub OnCellBeginEdit(ByVal e As DataGridViewCellCancelEventArgs)
             MyBase.OnCellBeginEdit(e)
             If Not CanEdit(ColumnAt(e.ColumnIndex)) Then e.Cancel = True
         End Sub
 
+        Private Sub ComboPicked(ByVal sender As Object, ByVal e As EventArgs)
+            If mComboItem IsNot Nothing Then mComboItem.RaiseSelectedIndexChanged(sender)
+        End Sub
+
         Protected Overrides Sub OnCellEndEdit(ByVal e As DataGridViewCellEventArgs)
+            If mCombo IsNot Nothing Then RemoveHandler mCombo.SelectedIndexChanged, AddressOf ComboPicked
+            mCombo = Nothing
             MyBase.OnCellEndEdit(e)
             Dim c As DevExpress.XtraGrid.Columns.GridColumn = ColumnAt(e.ColumnIndex)
             Dim calc As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit = If(c Is Nothing, Nothing, TryCast(c.ColumnEdit, DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit))
             If calc IsNot Nothing Then calc.RaiseLeave(Me)
-        End Sub
-
-        ' Typed numbers may carry group separators ("1,234.50"); a cleared calc cell is 0. A masked
-        ' text is kept with the mask's literals ("0930" → "09:30").
-        Protected Overrides Sub OnCellParsing(ByVal e As DataGridViewCellParsingEventArgs)
-            MyBase.OnCellParsing(e)
-            Dim c As DevExpress.XtraGrid.Columns.GridColumn = ColumnAt(e.ColumnIndex)
-            If c Is Nothing OrElse Not TypeOf e.Value Is String Then Return
-            Dim s As String = CStr(e.Value).Trim()
-            Dim code As TypeCode = Type.GetTypeCode(e.DesiredType)
-            If code >= TypeCode.SByte AndAlso code <= TypeCode.Decimal Then
-                Dim d As Decimal
-                If s = "" AndAlso TypeOf c.ColumnEdit Is DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit Then
-                    e.Value = Convert.ChangeType(0, e.DesiredType)
-                    e.ParsingApplied = True
-                ElseIf Decimal.TryParse(s, Globalization.NumberStyles.Any, Globalization.CultureInfo.CurrentCulture, d) Then
-                    e.Value = Convert.ChangeType(d, e.DesiredType)
-                    e.ParsingApplied = True
-                End If
-            ElseIf s <> "" AndAlso MaskOf(c) <> "" Then
-                Dim p As New System.ComponentModel.MaskedTextProvider(MaskOf(c))
-                If p.Set(s) Then
-                    e.Value = p.ToString(False, True)
-                    e.ParsingApplied = True
-                End If
-            End If
         End Sub
 
         ' A masked cell keeps the editor until its text fits the mask (or is empty).
@@ -221,10 +254,15 @@ Namespace DevExpress.XtraGrid
 
         Protected Overrides Sub OnEditingControlShowing(ByVal e As DataGridViewEditingControlShowingEventArgs)
             MyBase.OnEditingControlShowing(e)
+            If e.Control Is Nothing Then Return
             Dim c As DevExpress.XtraGrid.Columns.GridColumn = ColumnAt(CurrentCell.ColumnIndex)
             Dim box As TextBox = TryCast(e.Control, TextBox)
             Dim item As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit = If(c Is Nothing, Nothing, TryCast(c.ColumnEdit, DevExpress.XtraEditors.Repository.RepositoryItemTextEdit))
             If box IsNot Nothing Then box.CharacterCasing = If(item Is Nothing, CharacterCasing.Normal, item.CharacterCasing)
+            ' A pick in the combo box raises the item's SelectedIndexChanged (the forms post the value from it).
+            mComboItem = TryCast(item, DevExpress.XtraEditors.Repository.RepositoryItemComboBox)
+            mCombo = TryCast(e.Control, ComboBox)
+            If mCombo IsNot Nothing Then AddHandler mCombo.SelectedIndexChanged, AddressOf ComboPicked
             RemoveHandler e.Control.KeyDown, AddressOf EditorKeyDown
             AddHandler e.Control.KeyDown, AddressOf EditorKeyDown
         End Sub
@@ -285,105 +323,6 @@ Namespace DevExpress.XtraGrid
             ControlPaint.DrawButton(e.Graphics, r, ButtonState.Normal)
             TextRenderer.DrawText(e.Graphics, "...", Font, r, SystemColors.ControlText)
             e.Handled = True
-        End Sub
-    End Class
-
-    ''' <summary>A cell whose editor is a combo box with the RepositoryItemComboBox's Items.</summary>
-    Friend Class ComboCell
-        Inherits DataGridViewTextBoxCell
-
-        Public Overrides ReadOnly Property EditType As Type
-            Get
-                Return GetType(ComboEditor)
-            End Get
-        End Property
-
-        Public Overrides Sub InitializeEditingControl(ByVal rowIndex As Integer, ByVal initialFormattedValue As Object, ByVal dataGridViewCellStyle As DataGridViewCellStyle)
-            MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
-            Dim box As ComboEditor = TryCast(DataGridView.EditingControl, ComboEditor)
-            Dim c As DevExpress.XtraGrid.Columns.GridColumn = TryCast(OwningColumn.Tag, DevExpress.XtraGrid.Columns.GridColumn)
-            If box IsNot Nothing AndAlso c IsNot Nothing Then box.Start(TryCast(c.ColumnEdit, DevExpress.XtraEditors.Repository.RepositoryItemComboBox), Convert.ToString(initialFormattedValue))
-        End Sub
-    End Class
-
-    Friend Class ComboEditor
-        Inherits ComboBox
-        Implements IDataGridViewEditingControl
-        Private mItem As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
-        Private mStarting As Boolean
-
-        Friend Sub Start(ByVal item As DevExpress.XtraEditors.Repository.RepositoryItemComboBox, ByVal text As String)
-            mStarting = True
-            mItem = item
-            Items.Clear()
-            If item IsNot Nothing Then Items.AddRange(item.Items.ToArray())
-            Me.Text = text
-            mStarting = False
-        End Sub
-
-        ' Picking an item raises the item's SelectedIndexChanged (the forms post the value from it).
-        Protected Overrides Sub OnSelectedIndexChanged(ByVal e As EventArgs)
-            MyBase.OnSelectedIndexChanged(e)
-            If mStarting Then Return
-            Changed()
-            If mItem IsNot Nothing Then mItem.RaiseSelectedIndexChanged(Me)
-        End Sub
-
-        Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
-            MyBase.OnTextChanged(e)
-            If Not mStarting Then Changed()
-        End Sub
-
-        Private Sub Changed()
-            EditingControlValueChanged = True
-            If EditingControlDataGridView IsNot Nothing Then EditingControlDataGridView.NotifyCurrentCellDirty(True)
-        End Sub
-
-        Public Property EditingControlDataGridView As DataGridView Implements IDataGridViewEditingControl.EditingControlDataGridView
-        Public Property EditingControlRowIndex As Integer Implements IDataGridViewEditingControl.EditingControlRowIndex
-        Public Property EditingControlValueChanged As Boolean Implements IDataGridViewEditingControl.EditingControlValueChanged
-
-        Public Property EditingControlFormattedValue As Object Implements IDataGridViewEditingControl.EditingControlFormattedValue
-            Get
-                Return Text
-            End Get
-            Set(ByVal value As Object)
-                Text = Convert.ToString(value)
-            End Set
-        End Property
-
-        Public ReadOnly Property EditingPanelCursor As Cursor Implements IDataGridViewEditingControl.EditingPanelCursor
-            Get
-                Return Cursors.Default
-            End Get
-        End Property
-
-        Public ReadOnly Property RepositionEditingControlOnValueChange As Boolean Implements IDataGridViewEditingControl.RepositionEditingControlOnValueChange
-            Get
-                Return False
-            End Get
-        End Property
-
-        Public Sub ApplyCellStyleToEditingControl(ByVal dataGridViewCellStyle As DataGridViewCellStyle) Implements IDataGridViewEditingControl.ApplyCellStyleToEditingControl
-            Font = dataGridViewCellStyle.Font
-        End Sub
-
-        Public Function EditingControlWantsInputKey(ByVal keyData As Keys, ByVal dataGridViewWantsInputKey As Boolean) As Boolean Implements IDataGridViewEditingControl.EditingControlWantsInputKey
-            Select Case keyData And Keys.KeyCode
-                Case Keys.Left, Keys.Right, Keys.Home, Keys.End, Keys.F4
-                    Return True
-                Case Keys.Up, Keys.Down, Keys.PageUp, Keys.PageDown
-                    Return DroppedDown
-            End Select
-            Return Not dataGridViewWantsInputKey
-        End Function
-
-        Public Function GetEditingControlFormattedValue(ByVal context As DataGridViewDataErrorContexts) As Object Implements IDataGridViewEditingControl.GetEditingControlFormattedValue
-            Return Text
-        End Function
-
-        Public Sub PrepareEditingControlForEdit(ByVal selectAll As Boolean) Implements IDataGridViewEditingControl.PrepareEditingControlForEdit
-            If selectAll Then Me.SelectAll()
         End Sub
     End Class
 
