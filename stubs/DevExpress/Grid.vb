@@ -99,6 +99,11 @@ Namespace DevExpress.XtraGrid
         Friend Sub RaiseKeyDown(ByVal e As KeyEventArgs)
             OnKeyDown(e)
         End Sub
+
+        Protected Overrides Sub OnTabStopChanged(ByVal e As EventArgs)
+            MyBase.OnTabStopChanged(e)
+            mGrid.TabStop = TabStop
+        End Sub
     End Class
 
 End Namespace
