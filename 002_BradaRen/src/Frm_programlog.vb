@@ -94,11 +94,11 @@ Public Class Frm_programlog
             .Columns.Add("Systemdes", GetType(String))
             .Columns.Add("Eventdes", GetType(String))
             For Each mRow As DataRow In .Rows
-                Select Case mRow("Systemevent") & ""
+                Select Case mRow("Systemevent").ToString
                     Case "RE" : mRow("Systemdes") = "การจองห้องพัก"
                     Case "SA" : mRow("Systemdes") = "การเข้าพัก"
                 End Select
-                Select Case mRow("Eventdata") & ""
+                Select Case mRow("Eventdata").ToString
                     Case "A" : mRow("Eventdes") = "เพิ่มข้อมูล"
                     Case "E" : mRow("Eventdes") = "แก้ไขข้อมูล"
                     Case "D" : mRow("Eventdes") = "ลบข้อมูล"
