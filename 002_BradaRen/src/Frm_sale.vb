@@ -49,15 +49,15 @@ Partial Public Class Frm_sale
     Friend WithEvents BtnDesignGuestregis As System.Windows.Forms.Button
 
     ''' <summary>
-    ''' Boolean fields start as False, so until they are assigned, every one of these permissions
-    ''' counts as not granted.
+    ''' Every right is granted until CleckPermission reads the user's Permission row for this
+    ''' form, as in the other forms.
     ''' </summary>
-    Private mCanopen As Boolean
-    Private mCanadd As Boolean
-    Private mCanedit As Boolean
-    Private mCandelete As Boolean
-    Private mCanprint As Boolean
-    Private mCandesign As Boolean
+    Private mCanopen As Boolean = True
+    Private mCanadd As Boolean = True
+    Private mCanedit As Boolean = True
+    Private mCandelete As Boolean = True
+    Private mCanprint As Boolean = True
+    Private mCandesign As Boolean = True
 
     ''' <summary>
     ''' Dim at class level declares a Private field. Both connections are Nothing until assigned,
@@ -76,10 +76,10 @@ Partial Public Class Frm_sale
     Dim mChkLoop As Boolean
 
     ''' <summary>
-    ''' This is a String field. Like the other class-level Dim declarations, it is private to this
-    ''' form and starts as Nothing.
+    ''' The breakfast flag (ABF) a new or cleared room line starts with: "N", as in the other
+    ''' room forms.
     ''' </summary>
-    Dim mSetABF As String
+    Dim mSetABF As String = "N"
 
     ''' <summary>
     ''' These Double totals start at 0 and keep their values between calls. A total built by adding
