@@ -282,8 +282,9 @@ Public Class Frm_housekeeping
                 TxtPersontitle.Text = myDa!Persontitle
                 TxtPersonname.Text = myDa!Personname
                 TxtUsercode.Text = myDa!Usercode
-                ' ComboStatus is not set from the record. It keeps its current selection, and that
-                ' selection is what EditData saves.
+                ' The saved status (N or Y) selects the combo item that begins with it, which is
+                ' what EditData saves again.
+                ComboStatus.SelectedIndex = ComboStatus.FindString(myDa!Status)
                 TxtUsername.Text = myDa!Username
                 ' The reader is closed before the adapter fills, because the adapter uses the same
                 ' connection.

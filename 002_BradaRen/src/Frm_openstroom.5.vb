@@ -165,6 +165,7 @@ Partial Public Class Frm_openstroom
                         If dr2!Cuttype = "Y" Then
                             ststock = dr2!Stquan
                             stbal = ststock + stquan
+                            totalstbal = dr2!Totalstquan + stquan
                             dr2.Close()
 
                             '--------------ดึงสต๊อกของห้อง------------------------
@@ -193,6 +194,9 @@ Partial Public Class Frm_openstroom
 
                             '----------------------------อัพเดจสต๊อก-------------------
                             str = "Update Stcodehead Set Stquan=" & stbal & " Where Stcode=?"
+                            ' A complementary line also took its Cutquan out of Totalstquan, which gets
+                            ' it back, as in DeleteData.
+                            If Stcomplementary = "Y" Then str = "Update Stcodehead Set Stquan=" & stbal & ",Totalstquan=" & totalstbal & " Where Stcode=?"
                             SetQueryParameters(myCm2, Stcode)
                             With myCm2
                                 .CommandType = CommandType.Text

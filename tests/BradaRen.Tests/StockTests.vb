@@ -1,0 +1,363 @@
+Imports System.Reflection
+
+''' <summary>
+''' The housekeeping and stock jobs of the main window: the cleaning sheet setting the rooms'
+''' status, the repair sheet, goods received raising stock, stock issued lowering it at its cost,
+''' stock put into rooms; each saved with its running number, found through its seek dialog,
+''' edited, deleted, printed (F5) and its template designed (F6).
+''' </summary>
+Public Class StockTests
+
+    ''' <summary>
+    ''' Answers the windows a job opens: a message box is noted and answered Yes; any other window
+    ''' that shows (a seek dialog, a report window) is handed to answerWindow once.
+    ''' </summary>
+    Private Shared Function Answer(ByVal messages As List(Of String), Optional ByVal answerWindow As Action(Of Form) = Nothing) As Timer
+        Dim seen As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick,
+            Sub()
+                For Each window As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                    If Not window.Visible OrElse Not seen.Add(window) Then Continue For
+                    Dim field As FieldInfo = window.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                    If field IsNot Nothing Then
+                        messages.Add(CStr(field.GetValue(window)))
+                        window.DialogResult = DialogResult.Yes
+                    ElseIf answerWindow IsNot Nothing Then
+                        Dim shown As Form = window
+                        shown.BeginInvoke(Sub() answerWindow(shown))
+                    End If
+                Next
+            End Sub
+        timer.Start()
+        Return timer
+    End Function
+
+    ''' <summary>
+    ''' Opens a screen as the user does: the main window, shown without its Load (the trial counter)
+    ''' as TimerLogin_Tick leaves it connected, then a click on the ribbon tab and on the screen's button.
+    ''' </summary>
+    Private Shared Function OpenFromMain(Of T As Form)(ByVal main As Frm_main, ByVal tab As DevComponents.DotNetBar.RibbonTabItem, ByVal button As Button) As T
+        main.DataStatus.Text = "C-Database Status : Access Database [ " & DatabaseFile & " ]"
+        GetType(Form).GetEvent("Load").RemoveEventHandler(main, [Delegate].CreateDelegate(GetType(EventHandler), main, "Frm_main_Load"))
+        main.Show()
+        tab.PerformClick()
+        button.PerformClick()
+        Return main.MdiChildren.OfType(Of T)().Single()
+    End Function
+
+    ''' <summary>Leaves a box, as tabbing out of it does.</summary>
+    Private Shared Sub LeaveBox(ByVal box As Control)
+        GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Sub PressKey(ByVal form As Form, ByVal key As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {New KeyEventArgs(key)})
+    End Sub
+
+    Private Shared Sub SetCell(ByVal view As DevExpress.XtraGrid.Views.Grid.GridView, ByVal row As Integer, ByVal field As String, ByVal value As Object)
+        view.FocusedRowHandle = row
+        view.SetFocusedRowCellValue(view.Columns(field), value)
+    End Sub
+
+    ''' <summary>Searches in a seek dialog (its first search: today's documents, or every item) and
+    ''' double-clicks a row of what it found.</summary>
+    Private Shared Sub Pick(ByVal seek As Form, Optional ByVal row As Integer = 0)
+        Dim button As Control() = seek.Controls.Find("BtnSeek", True)
+        If button.Length > 0 Then CType(button(0), Button).PerformClick()
+        Dim cells As DataGridView = CType(seek.Controls.Find("GridControl", True)(0).Controls(0), DataGridView)
+        GetType(DataGridView).GetMethod("OnCellMouseDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(
+            cells, {New DataGridViewCellMouseEventArgs(0, row, 5, 5, New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))})
+    End Sub
+
+    ''' <summary>Clicks the button at the right of a grid cell (its lookup).</summary>
+    Private Shared Sub ClickCellButton(ByVal grid As DevExpress.XtraGrid.GridControl, ByVal row As Integer, ByVal field As String)
+        Dim cells As DataGridView = CType(grid.Controls(0), DataGridView)
+        Dim column As DataGridViewColumn = cells.Columns(field)
+        cells.CurrentCell = cells.Rows(row).Cells(column.Index)
+        GetType(DataGridView).GetMethod("OnCellMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(
+            cells, {New DataGridViewCellMouseEventArgs(column.Index, row, column.Width - 3, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))})
+    End Sub
+
+    ''' <summary>The rows of a report window's data band (a list named after the table), or -1 without one.</summary>
+    Private Shared Function ReportRows(ByVal window As Form, ByVal table As String) As Integer
+        Dim found As Control() = window.Controls.Find(table, True)
+        Return If(found.Length = 0, -1, CType(found(0), ListView).Items.Count)
+    End Function
+
+    ''' <summary>An item with two units (a bottle; a pack of 12), tracked in stock.</summary>
+    Private Shared Sub AddItem(ByVal stquan As Decimal)
+        Execute("Insert Into Stcodehead (Stcode, Stdes, Stname, Cuttype, Costtype, Stdcost, Stcount, Stquan, Totalstquan) " &
+                "Values ('W01', 'น้ำดื่ม', 'Water', 'Y', '2', 4, 'ขวด', ?, ?)", stquan, stquan)
+        Execute("Insert Into Stcodedetail (Stcode, Stitem, Usecount, Stcut, PriceA) Values ('W01', 1, 'ขวด', 1, 10), ('W01', 2, 'แพ็ค', 12, 100)")
+    End Sub
+
+    ''' <summary>Prints (F5) the document on the form: the rows of the table in the report window, which is then closed.</summary>
+    Private Shared Function Print(ByVal form As Form, ByVal table As String) As Integer
+        PressKey(form, Keys.F5)
+        Dim preview As Form = Application.OpenForms.OfType(Of Stimulsoft.Report.StiPreviewForm)().Single()
+        Print = ReportRows(preview, table)
+        preview.Close()
+    End Function
+
+    ''' <summary>Designs (F6) the form's report: the title of the template the designer opens, which is then closed.</summary>
+    Private Shared Function Design(ByVal form As Form) As String
+        Dim title As String = Nothing
+        Dim designing As Timer = Answer(New List(Of String),
+            Sub(w)
+                If TypeOf w Is Stimulsoft.Report.StiDesignerForm Then
+                    title = w.Controls.Find("Title", True)(0).Text
+                    w.Close()
+                End If
+            End Sub)
+        PressKey(form, Keys.F6)
+        designing.Dispose()
+        Return title
+    End Function
+
+    <Fact>
+    Public Sub HousekeepingSheetSetsRoomStatusAndIsFoundEditedAndDeleted()
+        NewDatabase()
+        Execute("Insert Into Roomcode (Roomcode, Roomtypecode, Roomtypedes, Roomstatus) Values ('101', 'STD', 'Standard', 'VAC')")
+        Dim messages As New List(Of String)
+        Dim answering As Timer = Answer(messages, Sub(w) If TypeOf w Is Frm_seekhousekeeping Then Pick(w))
+        Dim main As New Frm_main
+        Try
+            Dim sheet As Frm_housekeeping = OpenFromMain(Of Frm_housekeeping)(main, main.RibbonTabItem2, main.ToolsBtnHousekeeping)
+            sheet.BtnAutorun.PerformClick()
+            Assert.Equal("HK00001", sheet.TxtDocno.Text)
+            sheet.TxtPersoncode.Text = "001"
+            LeaveBox(sheet.TxtPersoncode)
+            Assert.Equal("Admin", sheet.TxtPersonname.Text)
+            SetCell(sheet.GridView, 0, "Roomcode", "101")
+            Assert.Equal("Standard", sheet.GridView.GetRowCellValue(0, "Roomtypedes"))
+            sheet.ComboStatus.SelectedIndex = 1                     ' Y = done
+            sheet.ToolStripSave.PerformClick()
+            Assert.Equal(1L, ReadValue("Select Housekeepingdocrun From Docno"))
+            Assert.Equal("Y|101", ReadValue("Select Status || '|' || Roomcode From View_housekeeping Where Docno='HK00001'"))
+            Assert.Equal("OCC", ReadValue("Select Roomstatus From Roomcode Where Roomcode='101'"))
+
+            sheet.BtnSeekcode.PerformClick()
+            Assert.Equal("E", ChkMode(sheet.Text))
+            Assert.Equal("HK00001", sheet.TxtDocno.Text)
+            Assert.Equal("101", sheet.GridView.GetRowCellValue(0, "Roomcode"))
+            Assert.Equal(1, sheet.ComboStatus.SelectedIndex)        ' the saved status
+            Assert.Equal(1, Print(sheet, "View_housekeeping"))
+            Assert.Equal("ใบสั่งทำความสะอาดห้องพัก", Design(sheet))
+            sheet.ComboStatus.SelectedIndex = 0                     ' N = not done
+            sheet.ToolStripSave.PerformClick()
+            Assert.Equal("VAC", ReadValue("Select Roomstatus From Roomcode Where Roomcode='101'"))
+
+            sheet.TxtDocno.Text = "HK00001"
+            LeaveBox(sheet.TxtDocno)
+            sheet.ToolStripDel.PerformClick()
+            Assert.Equal(0L, ReadValue("Select (Select Count(*) From Housekeepinghead) + (Select Count(*) From Housekeepingdetail)"))
+            Assert.All(messages, Sub(m) Assert.EndsWith("?", m))    ' questions only, no error
+        Finally
+            answering.Dispose()
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RepairSheetIsSavedFoundPrintedEditedAndDeleted()
+        NewDatabase()
+        Execute("Insert Into Roomcode (Roomcode, Roomtypecode, Roomtypedes) Values ('201', 'DLX', 'Deluxe')")
+        Dim messages As New List(Of String)
+        Dim answering As Timer = Answer(messages, Sub(w) If TypeOf w Is Frm_seekroomrepair Then Pick(w))
+        Dim main As New Frm_main
+        Try
+            Dim sheet As Frm_roomrepair = OpenFromMain(Of Frm_roomrepair)(main, main.RibbonTabItem2, main.ToolsBtnRoomrepair)
+            sheet.BtnAutorun.PerformClick()
+            Assert.Equal("RP00001", sheet.TxtDocno.Text)
+            sheet.TxtPersoncode.Text = "001"
+            LeaveBox(sheet.TxtPersoncode)
+            SetCell(sheet.GridView, 0, "Roomcode", "201")
+            Assert.Equal("Deluxe", sheet.GridView.GetRowCellValue(0, "Roomtypedes"))
+            SetCell(sheet.GridView, 0, "Repairpart", "แอร์")
+            sheet.ToolStripSave.PerformClick()
+            Assert.Equal("Admin|201|แอร์|N", ReadValue("Select Personname || '|' || Roomcode || '|' || Repairpart || '|' || Repairstatus From View_roomrepair Where Docno='RP00001'"))
+
+            sheet.BtnSeekcode.PerformClick()
+            Assert.Equal("E", ChkMode(sheet.Text))
+            Assert.Equal("แอร์", sheet.GridView.GetRowCellValue(0, "Repairpart"))
+            Assert.Equal(1, Print(sheet, "View_roomrepair"))
+            Assert.Equal("ใบแจ้งซ่อมบำรุงห้องพัก", Design(sheet))
+            SetCell(sheet.GridView, 0, "Repairstatus", "Y = ซ่อมแล้ว")
+            sheet.ToolStripSave.PerformClick()
+            Assert.Equal("Y", ReadValue("Select Repairstatus From Roomrepairdetail Where Docno='RP00001'"))
+
+            sheet.TxtDocno.Text = "RP00001"
+            LeaveBox(sheet.TxtDocno)
+            sheet.ToolStripDel.PerformClick()
+            Assert.Equal(0L, ReadValue("Select (Select Count(*) From Roomrepairhead) + (Select Count(*) From Roomrepairdetail)"))
+            Assert.All(messages, Sub(m) Assert.EndsWith("?", m))
+        Finally
+            answering.Dispose()
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub GoodsReceiptWithTaxAndDiscountRaisesStockAndIsFoundEditedAndDeleted()
+        NewDatabase()
+        AddItem(5D)
+        Execute("Insert Into Apcode (Apcode, Apname, Apaddr1, Apaddr2) Values ('S01', 'ร้านน้ำดี', 'ถนนหนึ่ง', 'เมือง')")
+        Dim messages As New List(Of String)
+        Dim answering As Timer = Answer(messages,
+            Sub(w)
+                If TypeOf w Is Frm_seekstcode OrElse TypeOf w Is Frm_seekrecvst Then Pick(w)
+                If TypeOf w Is Frm_seekstcount Then Pick(w, 1)         ' the pack of 12
+            End Sub)
+        Dim main As New Frm_main
+        Try
+            Dim receipt As Frm_recvst = OpenFromMain(Of Frm_recvst)(main, main.RibbonTabItem3, main.ToolsBtnRecvst)
+            receipt.BtnAutorun.PerformClick()
+            Assert.Equal("RC00001", receipt.TxtDocno.Text)
+            receipt.TxtApcode.Text = "S01"
+            LeaveBox(receipt.TxtApcode)
+            Assert.Equal("ร้านน้ำดี", receipt.TxtApname.Text)
+            receipt.ComboTaxtype.SelectedIndex = 1                  ' 2 = tax added on top
+            ClickCellButton(receipt.GridControl, 0, "Stcode")
+            Assert.Equal("W01", receipt.GridView.GetRowCellValue(0, "Stcode"))
+            ClickCellButton(receipt.GridControl, 0, "Stcount")
+            Assert.Equal("แพ็ค", receipt.GridView.GetRowCellValue(0, "Stcount"))
+            SetCell(receipt.GridView, 0, "Quan", 2D)
+            SetCell(receipt.GridView, 0, "Cost", 100D)
+            SetCell(receipt.GridView, 0, "Reduceitempercent", 10D)
+            Assert.Equal(24D, CDec(receipt.GridView.GetRowCellValue(0, "Addquan")))
+            Assert.Equal(180D, receipt.TxtTotalamount.Value)
+            Assert.Equal(12.6D, receipt.TxtTotaltax.Value)
+            Assert.Equal(192.6D, receipt.TxtTotalall.Value)
+            receipt.ToolStripSave.PerformClick()
+            Assert.Equal(29D, CDec(ReadValue("Select Stquan From Stcodehead Where Stcode='W01'")))
+            Assert.Equal(29D, CDec(ReadValue("Select Totalstquan From Stcodehead Where Stcode='W01'")))
+            Assert.Equal("S01|2|192.6", ReadValue("Select Apcode || '|' || Taxtype || '|' || Totalall From Recvsthead Where Docno='RC00001'"))
+
+            receipt.BtnSeekcode.PerformClick()
+            Assert.Equal("E", ChkMode(receipt.Text))
+            Assert.Equal(24D, CDec(receipt.GridView.GetRowCellValue(0, "Addquan")))
+            Assert.Equal(1, Print(receipt, "View_recvst"))
+            Assert.Equal("ใบรับสินค้า", Design(receipt))
+            SetCell(receipt.GridView, 0, "Quan", 1D)
+            receipt.ToolStripSave.PerformClick()
+            Assert.Equal(17D, CDec(ReadValue("Select Stquan From Stcodehead Where Stcode='W01'")))
+
+            receipt.TxtDocno.Text = "RC00001"
+            LeaveBox(receipt.TxtDocno)
+            receipt.ToolStripDel.PerformClick()
+            Assert.Equal(5D, CDec(ReadValue("Select Stquan From Stcodehead Where Stcode='W01'")))
+            Assert.Equal(0L, ReadValue("Select (Select Count(*) From Recvsthead) + (Select Count(*) From Recvstdetail)"))
+            Assert.All(messages, Sub(m) Assert.EndsWith("?", m))
+        Finally
+            answering.Dispose()
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub IssueAtAverageCostLowersStockAndIsFoundEditedAndDeleted()
+        NewDatabase()
+        AddItem(20D)
+        Execute("Insert Into Opencode (Opencode, Opendes) Values ('K', 'ครัว')")
+        ' An earlier receipt of a pack of 12 for 60: the average cost of a bottle is 5.
+        Execute("Insert Into Recvsthead (Docno, Days, Totalall) Values ('RC00009', ?, 60)", Now.Date.AddDays(-1))
+        Execute("Insert Into Recvstdetail (Docno, Stcode, Stitem, Stcut, Quan, Addquan, Cost, Amount) Values ('RC00009', 'W01', 2, 12, 1, 12, 60, 60)")
+        Dim messages As New List(Of String)
+        Dim answering As Timer = Answer(messages,
+            Sub(w)
+                If TypeOf w Is Frm_seekopen OrElse TypeOf w Is Frm_seekopencode Then Pick(w)
+            End Sub)
+        Dim main As New Frm_main
+        Try
+            Dim issue As Frm_open = OpenFromMain(Of Frm_open)(main, main.RibbonTabItem3, main.ToolsBtnOpen)
+            issue.BtnAutorun.PerformClick()
+            Assert.Equal("OP00001", issue.TxtDocno.Text)
+            issue.TxtPersoncode.Text = "001"
+            LeaveBox(issue.TxtPersoncode)
+            issue.Btnopen.PerformClick()
+            Assert.Equal("K", issue.TxtOpencode.Text)
+            issue.TxtJobno.Text = "J-7"
+            SetCell(issue.GridView, 0, "Stcode", "W01")
+            Assert.Equal(5D, CDec(issue.GridView.GetRowCellValue(0, "Cost")))
+            SetCell(issue.GridView, 0, "Quan", 3D)
+            Assert.Equal(15D, issue.TxtTotalall.Value)
+            issue.ToolStripSave.PerformClick()
+            Assert.Equal(17D, CDec(ReadValue("Select Stquan From Stcodehead Where Stcode='W01'")))
+            Assert.Equal(17D, CDec(ReadValue("Select Totalstquan From Stcodehead Where Stcode='W01'")))
+            Assert.Equal("K|J-7|3|15", ReadValue("Select Opencode || '|' || Jobno || '|' || Cutquan || '|' || Totalall From View_open Where Docno='OP00001'"))
+
+            issue.BtnSeekcode.PerformClick()
+            Assert.Equal("E", ChkMode(issue.Text))
+            Assert.Equal(1, Print(issue, "View_open"))
+            Assert.Equal("ใบเบิกสินค้า", Design(issue))
+            SetCell(issue.GridView, 0, "Quan", 4D)
+            issue.ToolStripSave.PerformClick()
+            Assert.Equal(16D, CDec(ReadValue("Select Stquan From Stcodehead Where Stcode='W01'")))
+            Assert.Equal(16D, CDec(ReadValue("Select Totalstquan From Stcodehead Where Stcode='W01'")))
+
+            issue.TxtDocno.Text = "OP00001"
+            LeaveBox(issue.TxtDocno)
+            issue.ToolStripDel.PerformClick()
+            Assert.Equal(20D, CDec(ReadValue("Select Stquan From Stcodehead Where Stcode='W01'")))
+            Assert.Equal(0L, ReadValue("Select (Select Count(*) From Openhead) + (Select Count(*) From Opendetail)"))
+            Assert.All(messages, Sub(m) Assert.EndsWith("?", m))
+        Finally
+            answering.Dispose()
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub StockToRoomRaisesTheRoomsStockAndIsFoundEditedAndDeleted()
+        NewDatabase()
+        AddItem(20D)
+        Execute("Insert Into Roomcode (Roomcode, Roomtypecode, Roomtypedes) Values ('101', 'STD', 'Standard')")
+        Dim messages As New List(Of String)
+        Dim answering As Timer = Answer(messages, Sub(w) If TypeOf w Is Frm_seekopenstroom Then Pick(w))
+        Dim main As New Frm_main
+        Try
+            Dim slip As Frm_openstroom = OpenFromMain(Of Frm_openstroom)(main, main.RibbonTabItem3, main.ToolsBtnOpenstroom)
+            slip.BtnAutorun.PerformClick()
+            Assert.Equal("OR00001", slip.TxtDocno.Text)
+            slip.TxtPersoncode.Text = "001"
+            LeaveBox(slip.TxtPersoncode)
+            SetCell(slip.GridView, 0, "Roomcode", "101")
+            Assert.Equal("Standard", slip.GridView.GetRowCellValue(0, "Roomtypedes"))
+            SetCell(slip.GridView, 0, "Stcode", "W01")
+            SetCell(slip.GridView, 0, "Quan", 2D)
+            SetCell(slip.GridView, 0, "Cost", 10D)
+            Assert.Equal(20D, slip.TxtTotalall.Value)
+            SetCell(slip.GridView, 1, "Roomcode", "101")                ' one bottle given free: out of stock, not into the room
+            SetCell(slip.GridView, 1, "Stcode", "W01")
+            SetCell(slip.GridView, 1, "Complementary", "Y")
+            slip.ToolStripSave.PerformClick()
+            Assert.Equal(17D, CDec(ReadValue("Select Stquan From Stcodehead Where Stcode='W01'")))
+            Assert.Equal(19D, CDec(ReadValue("Select Totalstquan From Stcodehead Where Stcode='W01'")))
+            Assert.Equal(2D, CDec(ReadValue("Select Roomstquan From Stcoderoom Where Stcode='W01' And Roomcode='101'")))
+
+            slip.BtnSeekcode.PerformClick()
+            Assert.Equal("E", ChkMode(slip.Text))
+            Assert.Equal(2, Print(slip, "View_openstroom"))
+            Assert.Equal("ใบเบิกสินค้าเข้าห้องพัก", Design(slip))
+            SetCell(slip.GridView, 0, "Quan", 3D)
+            slip.ToolStripSave.PerformClick()
+            Assert.Equal(16D, CDec(ReadValue("Select Stquan From Stcodehead Where Stcode='W01'")))
+            Assert.Equal(19D, CDec(ReadValue("Select Totalstquan From Stcodehead Where Stcode='W01'")))
+            Assert.Equal(3D, CDec(ReadValue("Select Roomstquan From Stcoderoom Where Stcode='W01' And Roomcode='101'")))
+
+            slip.TxtDocno.Text = "OR00001"
+            LeaveBox(slip.TxtDocno)
+            slip.ToolStripDel.PerformClick()
+            Assert.Equal(20D, CDec(ReadValue("Select Stquan From Stcodehead Where Stcode='W01'")))
+            Assert.Equal(20D, CDec(ReadValue("Select Totalstquan From Stcodehead Where Stcode='W01'")))
+            Assert.Equal(0D, CDec(ReadValue("Select Roomstquan From Stcoderoom Where Stcode='W01' And Roomcode='101'")))
+            Assert.Equal(0L, ReadValue("Select (Select Count(*) From Openstroomhead) + (Select Count(*) From Openstroomdetail)"))
+            Assert.All(messages, Sub(m) Assert.EndsWith("?", m))
+        Finally
+            answering.Dispose()
+            main.Dispose()
+        End Try
+    End Sub
+
+End Class
