@@ -693,11 +693,6 @@ Partial Public Class Frm_arcode
             myDa.SelectCommand.Parameters.AddWithValue("@Arcode", TxtArcode.Text)
             myDa.Fill(myDs, "Arcontact")
 
-            myDa = New OleDbDataAdapter(mySql, myConn)
-            myDa.SelectCommand.Parameters.AddWithValue("@Arcode", TxtArcode.Text)
-            myDs = New DataSet
-            myDa.Fill(myDs)
-
             myStimulsoftFile = myReportPath & "\Rep_arcode.mrt"
             myStimulsoftConn.ScriptLanguage = Stimulsoft.Report.StiReportLanguageType.VB
             myStimulsoftConn.Load(myStimulsoftFile)     'Load File รายงาน
