@@ -376,15 +376,15 @@ Partial Public Class Frm_roomtrans
                     tmpsql &= "Dep=?, "
                     tmpsql &= "Bytrans=?, "
                     tmpsql &= "Guestcomment=? "
-                    tmpsql &= "  Where Docno=? And Roomcode=? "
+                    tmpsql &= "  Where Docno=? And Roomcode=? And Item=? "
                     With OleDbC
                         .CommandType = CommandType.Text
                         .CommandText = tmpsql
                         .Connection = myConn
                         .Transaction = Mytransaction
                         .Parameters.Clear()
-                        ' Positional binding: the 21 SET values come first, then Docno and the
-                        ' source room, matching the order of the ? markers.
+                        ' Positional binding: the 21 SET values come first, then Docno, the
+                        ' source room and the guest's Item, matching the order of the ? markers.
                         .Parameters.AddWithValue("@Roomcode", TxtRoomAfter.Text)
                         .Parameters.AddWithValue("@Item", Item)
                         .Parameters.AddWithValue("@Guestcode", Guestcode)
@@ -408,6 +408,7 @@ Partial Public Class Frm_roomtrans
                         .Parameters.AddWithValue("@Guestcomment", Guestcomment)
                         .Parameters.AddWithValue("@Docno", TxtDocno.Text)
                         .Parameters.AddWithValue("@RoomBefore", RoomBefore)
+                        .Parameters.AddWithValue("@Item", Item)
                         .ExecuteNonQuery()
                     End With
                     GridView2.MoveNext()
@@ -461,7 +462,7 @@ Partial Public Class Frm_roomtrans
                     tmpsql &= "Sumstprice=?,"
                     tmpsql &= "Incomecode=?,"
                     tmpsql &= "Stusercode=? "
-                    tmpsql &= "  Where Docno=? And Roomcode=? "
+                    tmpsql &= "  Where Docno=? And Roomcode=? And Item=? "
                     With OleDbC
                         .CommandType = CommandType.Text
                         .CommandText = tmpsql
@@ -492,6 +493,7 @@ Partial Public Class Frm_roomtrans
                         .Parameters.AddWithValue("@Stusercode", Stusercode)
                         .Parameters.AddWithValue("@Docno", TxtDocno.Text)
                         .Parameters.AddWithValue("@RoomBefore", RoomBefore)
+                        .Parameters.AddWithValue("@Item", Item)
                         .ExecuteNonQuery()
                     End With
                     GridView3.MoveNext()
