@@ -544,8 +544,8 @@ Partial Public Class Frm_roommove
                 GridView2.MoveFirst()
             End If
 
-            ' An extra-charge row is matched by old folio, room and Stcode. The values travel
-            ' through the form-level m* fields.
+            ' An extra-charge row is matched by old folio, room, Stcode and Item. The values
+            ' travel through the form-level m* fields.
             GridView3.MoveFirst()
             If GridView3.RowCount <> 0 Then
                 For mCount = 0 To GridView3.RowCount - 1
@@ -593,7 +593,7 @@ Partial Public Class Frm_roommove
                     mSql = mSql & "Sumstprice=?,"
                     mSql = mSql & "Incomecode=?,"
                     mSql = mSql & "Stusercode=? "
-                    mSql = mSql & "  Where Docno=? And Roomcode=? And Stcode=? "
+                    mSql = mSql & "  Where Docno=? And Roomcode=? And Stcode=? And Item=? "
                     With myCmd
                         .CommandType = CommandType.Text
                         .CommandText = mSql
@@ -603,7 +603,7 @@ Partial Public Class Frm_roommove
                         SetCommandParameters(myCmd, TxtDocrun.Text, Roomcode, Item_GuestNameandProgram, mStcode, mStdes, _
                             mStitem, mStcount, mCutlocation, mStcut, mCuttype, mCosttype, mStquan, mCutquan, _
                             mStcost, mStpricetype, mStprice, mSumstcost, mSumstprice, mIncomecode, mStusercode, _
-                            TxtDocno.Text, Roomcode, mStcode)
+                            TxtDocno.Text, Roomcode, mStcode, Item_GuestNameandProgram)
                         .ExecuteNonQuery()
                     End With
                     GridView3.MoveNext()
