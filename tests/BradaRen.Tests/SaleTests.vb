@@ -1,0 +1,390 @@
+Imports System.Reflection
+
+''' <summary>
+''' The folio jobs of Frm_sale: check-in (mode I), check-out (O), adjust (A) and cancel (C), with
+''' rooms, guests, stock items, deposits and payments, and the prints it starts.
+''' </summary>
+Public Class SaleTests
+
+    ''' <summary>
+    ''' Answers the windows a job opens: a message box is noted and answered Yes (OK); any other
+    ''' window that shows (a seek dialog, a report window) is handed to answerWindow once.
+    ''' </summary>
+    Private Shared Function Answer(ByVal messages As List(Of String), Optional ByVal answerWindow As Action(Of Form) = Nothing) As Timer
+        Dim seen As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick,
+            Sub()
+                For Each window As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                    If Not window.Visible OrElse Not seen.Add(window) Then Continue For
+                    Dim field As FieldInfo = window.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                    If field IsNot Nothing Then
+                        messages.Add(CStr(field.GetValue(window)))
+                        window.DialogResult = DialogResult.Yes
+                    ElseIf answerWindow IsNot Nothing Then
+                        Dim shown As Form = window
+                        shown.BeginInvoke(Sub() answerWindow(shown))
+                    End If
+                Next
+            End Sub
+        timer.Start()
+        Return timer
+    End Function
+
+    Private Shared Sub SetCell(ByVal view As DevExpress.XtraGrid.Views.Grid.GridView, ByVal row As Integer, ByVal field As String, ByVal value As Object)
+        view.FocusedRowHandle = row
+        view.SetFocusedRowCellValue(view.Columns(field), value)
+    End Sub
+
+    ''' <summary>A room type with rate A (1000 room, 200 breakfast), room 101 in normal use, a shift.</summary>
+    Private Shared Sub Masters()
+        NewDatabase()
+        Execute("Insert Into Roomtypecode (Roomtypecode, Roomtypedes) Values ('STD', 'Standard')")
+        Execute("Insert Into Roomrate (Roomtypecode, Pricetype, Roomprice, Roombfprice, Roomcost, Bfcost) Values ('STD', 'A', 1000, 200, 300, 50)")
+        Execute("Insert Into Roomcode (Roomcode, Roomname, Roomtypecode, Roomtypedes, Roomstatus) Values ('101', 'Room 101', 'STD', 'Standard', 'OCC')")
+        Execute("Insert Into Roundcode (Roundcode, Roundbegin, Roundend, Roundchkend) Values ('R1', '00:00', '23:59', '24:00')")
+    End Sub
+
+    Private Shared Sub LeaveBox(ByVal box As Control)
+        GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Sub WaitFor(ByVal done As Func(Of Boolean))
+        Dim until As Date = Now.AddSeconds(20)
+        Do Until done() OrElse Now > until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+    End Sub
+
+    ''' <summary>The main window shown as login leaves it (its Load, the trial counter, left out).</summary>
+    Private Shared Function ShowMain() As Frm_main
+        Dim main As New Frm_main
+        main.DataStatus.Text = "C-Database Status : Access Database [ " & DatabaseFile & " ]"
+        GetType(Form).GetEvent("Load").RemoveEventHandler(main, [Delegate].CreateDelegate(GetType(EventHandler), main, "Frm_main_Load"))
+        main.Show()
+        Return main
+    End Function
+
+    Private Shared Function SaleOf(ByVal main As Frm_main) As Frm_sale
+        WaitFor(Function() main.MdiChildren.OfType(Of Frm_sale)().Any())
+        Return main.MdiChildren.OfType(Of Frm_sale)().Single()
+    End Function
+
+    Private Shared Function Preview() As Form
+        Return Application.OpenForms.Cast(Of Form)().SingleOrDefault(Function(f) f.GetType().Name = "StiPreviewForm")
+    End Function
+
+    Private Shared Function Cells(ByVal window As Form, ByVal list As String) As String()()
+        Return CType(window.Controls.Find(list, True).Single(), ListView).Items.Cast(Of ListViewItem)().Select(Function(item) item.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(c) c.Text).ToArray()).ToArray()
+    End Function
+
+    ''' <summary>
+    ''' Checks room 101 in on the sale form (mode I, the room handed over in StrC): running folio
+    ''' number, guest John Smith, a deposit of 500 and, when stquan is given, a line of stock item
+    ''' W01. The form then shows the folio in adjust mode, as AddData leaves it.
+    ''' </summary>
+    Private Shared Function CheckIn(ByVal sale As Frm_sale, Optional ByVal stquan As Decimal = 0) As Frm_sale
+        sale.Show()
+        sale.BtnAutorun.PerformClick()
+        sale.TabControl.SelectedTab = sale.TabPage3
+        sale.ComboRoomcodeGuest.SelectedIndex = 1
+        sale.TxtGuestname.Text = "John Smith"
+        sale.BtnAddGuestitem.PerformClick()
+        If stquan > 0 Then
+            sale.TabControl.SelectedTab = sale.TabPage4
+            sale.TxtStcode.Focus()                       ' clicking into the page lists its rooms
+            Application.DoEvents()
+            sale.ComboRoomcodest.SelectedIndex = 1
+            sale.TxtStcode.Text = "W01"
+            LeaveBox(sale.TxtStcode)
+            sale.TxtStquan.Value = stquan
+            LeaveBox(sale.TxtStquan)
+            sale.BtnAddSaleitem.PerformClick()
+        End If
+        sale.TabControl.SelectedTab = sale.TabPage2
+        SetCell(sale.GridViewRecvDiposit, 0, "Paymoney", 500D)
+        sale.ToolStripAdd.PerformClick()
+        Return sale
+    End Function
+
+    ''' <summary>Room 101 checked in on folio FO00001 through the form, which is then closed.</summary>
+    Private Shared Sub CheckedIn(ByVal messages As List(Of String))
+        mySaleMode = "I"
+        myFormParameterStrC = "101"
+        CheckIn(New Frm_sale).Dispose()
+        messages.Clear()
+    End Sub
+
+    <Fact>
+    Public Sub CheckInFromTheRoomStatusDashboardSavesTheFolio()
+        Masters()
+        Dim messages As New List(Of String)
+        Dim answering As Timer = Answer(messages)
+        Dim main As Frm_main = ShowMain()
+        Try
+            myFormParameterStrC = "101"          ' as Frm_roomstatus.ShowCheckIN hands the room over
+            mySaleMode = "I"
+            main.TimerSale.Interval = 10
+            main.TimerSale.Enabled = True
+            Dim sale As Frm_sale = SaleOf(main)
+            Assert.Equal("101", sale.GridViewRoom.GetFocusedRowCellValue("Roomcode"))
+            CheckIn(sale)
+
+            Assert.Equal({"ต้องการบันทึกข้อมูลนี้หรือไม่ ?"}, messages)
+            Assert.Equal(1L, ReadValue("Select Foliodocrun From Docno"))
+            Assert.Equal("101|STD|N|1|1000", ReadValue("Select Roomcode || '|' || Roomtypecode || '|' || ABF || '|' || Night || '|' || Roomamount From Saledetail Where Docno='FO00001'"))
+            Assert.Equal("101|1|John Smith", ReadValue("Select Roomcode || '|' || Item || '|' || Guestname From Saleguestname Where Docno='FO00001'"))
+            Assert.Equal("I|1000|500|500", ReadValue("Select Salestatus || '|' || Totalall || '|' || Totaldiposit || '|' || Totalremain From Salehead Where Docno='FO00001'"))
+            Assert.Equal("2|1|500|R1", ReadValue("Select Receivetype || '|' || Item || '|' || Paymoney || '|' || Roundcode From Receivemoney Where Docno='FO00001'"))
+            Assert.Equal("SA|A|001", ReadValue("Select Systemevent || '|' || Eventdata || '|' || Usercode From Programlog Where Refdoc='FO00001'"))
+            Assert.Equal("OCC", ReadValue("Select Roomstatus From Roomcode Where Roomcode='101'"))
+        Finally
+            answering.Dispose()
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CheckOutFindsTheFolioTakesThePaymentAndIssuesTheReceipt()
+        Masters()
+        Dim messages As New List(Of String)
+        Dim answering As Timer = Answer(messages,
+            Sub(window)
+                If window.Name <> "Frm_seeksale" Then Return
+                Dim seek As Frm_seeksale = CType(window, Frm_seeksale)
+                seek.BtnSeek.PerformClick()                      ' today's check-ins
+                seek.GridView.FocusedRowHandle = 0
+                GetType(Frm_seeksale).GetMethod("GridView_DoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(seek, {seek, EventArgs.Empty})
+            End Sub)
+        CheckedIn(messages)
+        Dim main As Frm_main = ShowMain()
+        Try
+            main.ToolsBtnCheckOUT.PerformClick()
+            Dim sale As Frm_sale = SaleOf(main)
+            sale.BtnSeekDoc.PerformClick()
+            Assert.Equal("FO00001", sale.TxtDocno.Text)
+            Assert.Equal("John Smith", sale.GridViewGuest.GetRowCellValue(0, "Guestname"))
+            sale.BtnRunBill.PerformClick()
+            sale.TabControl.SelectedTab = sale.TabPage2
+            sale.BtnAddItemremain.PerformClick()
+            SetCell(sale.GridViewRecvPay, sale.GridViewRecvPay.RowCount - 1, "Paymoney", 500D)
+            sale.ToolStripOUT.PerformClick()
+
+            Assert.Equal({"ต้องการบันทึกข้อมูลนี้หรือไม่ ?"}, messages)
+            Assert.Equal("O|TX00001|500|500|0", ReadValue("Select Salestatus || '|' || Taxdoc || '|' || Totaldiposit || '|' || Totalpay || '|' || Totalremain From Salehead Where Docno='FO00001'"))
+            Assert.Equal(1L, ReadValue("Select Taxdocrun From Docno"))
+            Assert.Equal("2:500,3:500", ReadValue("Select Group_Concat(Receivetype || ':' || Paymoney) From (Select * From Receivemoney Where Docno='FO00001' Order By Receivetype)"))
+            Assert.Equal(1L, ReadValue("Select Count(*) From Saleguestname Where Docno='FO00001'"))
+            Assert.Equal("E", ReadValue("Select Eventdata From Programlog Where Refdoc='FO00001' Order By rowid Desc"))
+        Finally
+            answering.Dispose()
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AdjustChangesTheNightsOfACheckedInFolio()
+        Masters()
+        Dim messages As New List(Of String)
+        Dim answering As Timer = Answer(messages)
+        CheckedIn(messages)
+        mySaleMode = "A"
+        myFormParameterStrC = "FO00001"          ' as Frm_roomstatus.ShowAdjustsale hands the folio over
+        Dim sale As New Frm_sale
+        Try
+            sale.Show()
+            Assert.Equal("FO00001", sale.TxtDocno.Text)
+            sale.TxtTotalnight.Value = 2
+            LeaveBox(sale.TxtTotalnight)
+            sale.ToolStripEdit.PerformClick()
+
+            Assert.Equal({"ต้องการปรับปรุงข้อมูลนี้หรือไม่ ?"}, messages)
+            Assert.Equal("I|2|2000|1500", ReadValue("Select Salestatus || '|' || Totalnight || '|' || Totalall || '|' || Totalremain From Salehead Where Docno='FO00001'"))
+            Assert.Equal("2|2000", ReadValue("Select Night || '|' || Roomamount From Saledetail Where Docno='FO00001'"))
+            Assert.Equal("E", ReadValue("Select Eventdata From Programlog Where Refdoc='FO00001' Order By rowid Desc"))
+        Finally
+            answering.Dispose()
+            sale.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CancelMarksTheFolioCancelled()
+        Masters()
+        Dim messages As New List(Of String)
+        Dim answering As Timer = Answer(messages)
+        CheckedIn(messages)
+        Dim main As Frm_main = ShowMain()
+        Try
+            main.ToolsBtnSalecancel.PerformClick()
+            Dim sale As Frm_sale = SaleOf(main)
+            sale.TxtDocno.Text = "FO00001"
+            LeaveBox(sale.TxtDocno)
+            Assert.Equal("101", sale.GridViewRoom.GetRowCellValue(0, "Roomcode"))
+            sale.ToolStripCancel.PerformClick()
+
+            Assert.Equal({"ต้องการยกเลิกข้อมูลนี้หรือไม่ ?"}, messages)
+            Assert.Equal("C", ReadValue("Select Salestatus From Salehead Where Docno='FO00001'"))
+            Assert.Equal("C", ReadValue("Select Eventdata From Programlog Where Refdoc='FO00001' Order By rowid Desc"))
+            Assert.Equal("", sale.TxtDocno.Text)
+        Finally
+            answering.Dispose()
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub StockLineOnTheFolioCutsTheMainStock()
+        Masters()
+        Execute("Insert Into Stcodehead (Stcode, Stdes, Cuttype, Costtype, Stdcost, Stcount, Incomecode, Stquan, Totalstquan) Values ('W01', 'Water', 'Y', '1', 5, 'Bottle', 'I1', 10, 10)")
+        Execute("Insert Into Stcodedetail (Stcode, Stitem, Usecount, Stcut, PriceA, PriceB, PriceC, PriceD, PriceE) Values ('W01', 1, 'Bottle', 1, 20, 20, 20, 20, 20)")
+        Dim messages As New List(Of String)
+        Dim answering As Timer = Answer(messages)
+        mySaleMode = "I"
+        myFormParameterStrC = "101"
+        Dim sale As Frm_sale = CheckIn(New Frm_sale, 3)
+        Try
+            Assert.Equal({"ต้องการบันทึกข้อมูลนี้หรือไม่ ?"}, messages)
+            Assert.Equal("W01|3|3|M|60|15", ReadValue("Select Stcode || '|' || Stquan || '|' || Cutquan || '|' || Cutlocation || '|' || Sumstprice || '|' || Sumstcost From Salestlink Where Docno='FO00001'"))
+            Assert.Equal("7|7", ReadValue("Select Stquan || '|' || Totalstquan From Stcodehead Where Stcode='W01'"))
+            Assert.Equal("60|1060", ReadValue("Select Totalstamount || '|' || Totalall From Salehead Where Docno='FO00001'"))
+
+            sale.ToolStripEdit.PerformClick()                   ' adjusting gives the stock back and cuts it again
+            Assert.Equal("7|1", ReadValue("Select Stquan || '|' || (Select Count(*) From Salestlink) From Stcodehead"))
+        Finally
+            answering.Dispose()
+            sale.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RegistrationCardShowsTheRoomsGuests()
+        Masters()
+        Dim messages As New List(Of String)
+        Dim answering As Timer = Answer(messages)
+        mySaleMode = "I"
+        myFormParameterStrC = "101"
+        Dim sale As Frm_sale = CheckIn(New Frm_sale)
+        Try
+            sale.TabControl.SelectedTab = sale.TabPage3
+            sale.ComboRoomcodeGuest.SelectedIndex = 1
+            sale.BtnPrintGuestregis.PerformClick()
+            Dim shown As Form = Preview()
+            Assert.NotNull(shown)
+            Try
+                Assert.Equal("บัตรลงทะเบียนผู้เข้าพัก", shown.Controls.Find("Title", True).Single().Text)
+                Assert.Equal("John Smith", Cells(shown, "View_saleguest").Single()(4))
+            Finally
+                shown.Close()
+            End Try
+        Finally
+            answering.Dispose()
+            sale.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Prints from the checked-in folio (F5 of Frm_sale): in Frm_printbill, choose picks the kind,
+    ''' then BtnPrint runs it (or BtnDesign, when designed is given: it gets the designer's title
+    ''' and the tables it offers) and the dialog is closed. Returns the preview window.
+    ''' </summary>
+    Private Shared Function PrintBill(ByVal stquan As Decimal, ByVal choose As Action(Of Frm_printbill), ByVal messages As List(Of String), Optional ByVal designed As List(Of String) = Nothing) As Form
+        Dim answering As Timer = Answer(messages,
+            Sub(window)
+                If window.GetType().Name = "StiDesignerForm" Then
+                    designed.Add(window.Controls.Find("Title", True).Single().Text)
+                    designed.AddRange(CType(window.Controls.Find("Data", True).Single(), TreeView).Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
+                    window.Close()
+                ElseIf TypeOf window Is Frm_printbill Then
+                    Dim bill As Frm_printbill = CType(window, Frm_printbill)
+                    choose(bill)
+                    If designed IsNot Nothing Then bill.BtnDesign.PerformClick() Else bill.BtnPrint.PerformClick()
+                    bill.BtnClose.PerformClick()
+                End If
+            End Sub)
+        mySaleMode = "I"
+        myFormParameterStrC = "101"
+        Dim sale As Frm_sale = CheckIn(New Frm_sale, stquan)
+        messages.Clear()
+        Try
+            sale.ToolStripPrint.PerformClick()
+            Assert.Equal("P", ReadValue("Select Eventdata From Programlog Where Refdoc='FO00001' Order By rowid Desc"))
+            Return Preview()
+        Finally
+            answering.Dispose()
+            sale.Dispose()
+        End Try
+    End Function
+
+    <Fact>
+    Public Sub FolioPrintShowsTheFolioRooms()
+        Masters()
+        Dim messages As New List(Of String)
+        Dim shown As Form = PrintBill(0, Sub(bill)
+                                             bill.RadioButton6.Checked = True
+                                             bill.ComboFOLIO.SelectedIndex = 0
+                                         End Sub, messages)
+        Assert.NotNull(shown)
+        Try
+            Assert.Equal("FOLIO", shown.Text)
+            Assert.Equal("FO00001", Cells(shown, "View_sale").Single()(0))
+            Assert.Contains({"Thaibaht", "หนึ่งพันบาทถ้วน"}, Cells(shown, "Variables"))
+        Finally
+            shown.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DepositReceiptOpensInTheDesigner()
+        Masters()
+        Dim messages As New List(Of String)
+        Dim designed As New List(Of String)
+        Assert.Null(PrintBill(0, Sub(bill) bill.RadioButton5.Checked = True, messages, designed))
+        Assert.Equal({"ใบเสร็จรับเงินค่าประกันห้องพัก", "View_sale", "Receivemoney"}, designed)
+    End Sub
+
+    <Fact>
+    Public Sub StockFolioListsTheStockLinesOfEachRoom()
+        Masters()
+        Execute("Insert Into Stcodehead (Stcode, Stdes, Cuttype, Costtype, Stdcost, Stcount, Incomecode, Stquan, Totalstquan) Values ('W01', 'Water', 'Y', '1', 5, 'Bottle', 'I1', 10, 10)")
+        Execute("Insert Into Stcodedetail (Stcode, Stitem, Usecount, Stcut, PriceA, PriceB, PriceC, PriceD, PriceE) Values ('W01', 1, 'Bottle', 1, 20, 20, 20, 20, 20)")
+        Dim messages As New List(Of String)
+        Dim shown As Form = PrintBill(3, Sub(bill)
+                                             bill.RadioButton6.Checked = True
+                                             bill.ComboFOLIO.SelectedIndex = 2
+                                         End Sub, messages)
+        Assert.NotNull(shown)
+        Try
+            Assert.Equal("FOLIO ค่าสินค้า", shown.Text)
+            Assert.Equal({"101", "W01", "Water", "3.00", "60.00"}, Cells(shown, "Salestlink").Single().Where(Function(c, i) i <> 1 AndAlso i <> 5 AndAlso i <> 6))
+        Finally
+            shown.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TaxInvoiceUsesTheCompanysOwnTemplateAndTheTemporaryReceiptIsRefusedForATaxedBill()
+        Masters()
+        Dim custom As String = IO.Path.Combine(IO.Path.GetDirectoryName(DatabaseFile), "MyBill.mrt")
+        IO.File.WriteAllText(custom, IO.File.ReadAllText(IO.Path.Combine(myReportPath, "Rep_billtax.mrt")).Replace("ใบเสร็จรับเงิน/ใบกำกับภาษี", "My own bill"))
+        myPrintbilltype = "0"                    ' Company: bills on custom templates
+        myBilltaxfile = custom
+        Dim messages As New List(Of String)
+        Dim shown As Form = PrintBill(0, Sub(bill)
+                                             Execute("Update Salehead Set Taxdoc='TX00009'")
+                                             bill.RadioButton1.Checked = True           ' tax type 1: prices with tax
+                                             bill.BtnPrint.PerformClick()
+                                             bill.RadioButton2.Checked = True
+                                         End Sub, messages)
+        Assert.NotNull(shown)
+        Try
+            Assert.Equal({"ไม่สามารถพิมพ์เอกสารได้โปรดตรวจสอบ ! "}, messages)
+            Assert.Equal("My own bill", shown.Text)
+            Assert.Equal("TX00009", Cells(shown, "View_sale").Single()(1))
+        Finally
+            shown.Close()
+        End Try
+    End Sub
+
+End Class
