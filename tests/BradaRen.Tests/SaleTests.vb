@@ -154,8 +154,8 @@ Public Class SaleTests
                 If window.Name <> "Frm_seeksale" Then Return
                 Dim seek As Frm_seeksale = CType(window, Frm_seeksale)
                 seek.BtnSeek.PerformClick()                      ' today's check-ins
-                seek.GridView.FocusedRowHandle = 0
-                GetType(Frm_seeksale).GetMethod("GridView_DoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(seek, {seek, EventArgs.Empty})
+                GetType(DataGridView).GetMethod("OnCellMouseDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(
+                    seek.GridControl.Controls(0), {New DataGridViewCellMouseEventArgs(0, 0, 5, 5, New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))})
             End Sub)
         CheckedIn(messages)
         Dim main As Frm_main = ShowMain()
