@@ -2,7 +2,8 @@
 ' rows in a DataGridView in virtual mode. Cells read and write through the view (ColumnView), so
 ' edits land in the bound table and raise the view's CellValueChanged. In-cell editors follow the
 ' column's ColumnEdit: combo box (its Items), calc ("n2"), date, button edit (a button at the right
-' of the cell raising ButtonClick), text with a mask or a maximum length, and picture.
+' of the cell raising ButtonClick), text with a mask or a maximum length, and picture; a Yes/No field
+' without an editor is a check box.
 
 Namespace DevExpress.XtraGrid
 
@@ -12,6 +13,7 @@ Namespace DevExpress.XtraGrid
         Private Shared ReadOnly NoPicture As New Bitmap(1, 1)
         Private ReadOnly mOwner As GridControl
         Private mSyncing As Boolean
+        Private mPushing As Boolean
         Private mCombo As ComboBox
         Private mComboItem As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
 
@@ -85,6 +87,9 @@ Namespace DevExpress.XtraGrid
                 Dim combos As New DataGridViewComboBoxColumn()
                 combos.Items.AddRange(CType(item, DevExpress.XtraEditors.Repository.RepositoryItemComboBox).Items.ToArray())
                 col = combos
+            ElseIf item Is Nothing AndAlso table IsNot Nothing AndAlso table.Columns.Contains(c.FieldName) AndAlso table.Columns(c.FieldName).DataType Is GetType(Boolean) Then
+                ' A Yes/No field without an editor of its own is a check box, as DevExpress draws it.
+                col = New DataGridViewCheckBoxColumn()
             Else
                 Dim texts As New DataGridViewTextBoxColumn()
                 If textItem IsNot Nothing AndAlso textItem.MaxLength > 0 Then texts.MaxInputLength = textItem.MaxLength
@@ -132,7 +137,8 @@ Namespace DevExpress.XtraGrid
         ''' <summary>Puts the current cell on the view's focused row.</summary>
         Friend Sub ShowFocused()
             Dim v As DevExpress.XtraGrid.Views.Base.ColumnView = View
-            If v Is Nothing OrElse Columns.Count = 0 Then Return
+            ' While an edit is being posted the grid is moving its current cell itself.
+            If v Is Nothing OrElse Columns.Count = 0 OrElse mPushing Then Return
             Dim i As Integer = v.FocusedRowHandle
             If i < 0 OrElse i >= RowCount Then Return
             If CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex = i Then Return
@@ -196,7 +202,12 @@ Namespace DevExpress.XtraGrid
             If TypeOf value Is String AndAlso View.Rows IsNot Nothing AndAlso View.Rows.Table.Columns.Contains(c.FieldName) Then
                 value = ParseText(c, CStr(value).Trim(), View.Rows.Table.Columns(c.FieldName).DataType)
             End If
-            View.SetRowCellValue(e.RowIndex, c, value)
+            mPushing = True
+            Try
+                View.SetRowCellValue(e.RowIndex, c, value)
+            Finally
+                mPushing = False
+            End Try
         End Sub
 
         ' Typed numbers may carry group separators ("1,234.50"); a cleared calc cell is 0. A masked
@@ -217,6 +228,12 @@ Namespace DevExpress.XtraGrid
             End If
             Return s
         End Function
+
+        ' A click in a check box is posted at once, as DevExpress's check editor posts it.
+        Protected Overrides Sub OnCellContentClick(ByVal e As DataGridViewCellEventArgs)
+            MyBase.OnCellContentClick(e)
+            If TypeOf CurrentCell Is DataGridViewCheckBoxCell AndAlso IsCurrentCellInEditMode Then EndEdit()
+        End Sub
 
         Protected Overrides Sub OnCellBeginEdit(ByVal e As DataGridViewCellCancelEventArgs)
             MyBase.OnCellBeginEdit(e)
