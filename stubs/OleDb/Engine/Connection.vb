@@ -186,13 +186,6 @@ Namespace OleDbEngine
             End Using
         End Function
 
-        Public Function ExecuteScalar(ByVal sql As String, ByVal values As IList(Of Object)) As Object
-            RequireOpen("ExecuteScalar")
-            Using command As SqliteCommand = Dialect.Prepare(Me, sql, values)
-                Return command.ExecuteScalar()
-            End Using
-        End Function
-
         ''' <summary>
         ''' Fills a table of the DataSet from a query, opening and closing the connection itself
         ''' when it is closed (OleDbDataAdapter.Fill). Columns are typed by the declared types, also
@@ -204,12 +197,47 @@ Namespace OleDbEngine
             Try
                 Using command As SqliteCommand = Dialect.Prepare(Me, sql, values)
                     Using adapter As New SqliteDataAdapter(command)
-                        Return adapter.Fill(data, tableName)
+                        Dim added As Boolean = Not data.Tables.Contains(tableName)
+                        Dim count As Integer = adapter.Fill(data, tableName)
+                        If added AndAlso HoldsFractions(command, data, tableName) Then count = adapter.Fill(data, tableName)
+                        Return count
                     End Using
                 End Using
             Finally
                 If opened Then Close()
             End Try
+        End Function
+
+        ''' <summary>
+        ''' A Sum or another expression has no declared type, so its column takes the type of the
+        ''' first row: a whole first value (800) makes it Int64 and rounds the fractions of the later
+        ''' rows, which Jet keeps. Such a column that holds a fraction is made Double in an empty copy
+        ''' of the table, to be filled again; True when that happened.
+        ''' </summary>
+        Private Shared Function HoldsFractions(ByVal command As SqliteCommand, ByVal data As DataSet, ByVal tableName As String) As Boolean
+            Dim table As DataTable = data.Tables(tableName)
+            Dim whole As Boolean = False
+            For Each column As DataColumn In table.Columns
+                whole = whole OrElse column.DataType Is GetType(Long)
+            Next
+            If Not whole Then Return False
+            Dim columns As New List(Of Integer)
+            Using reader As SqliteDataReader = command.ExecuteReader()
+                While reader.Read()
+                    For i As Integer = 0 To reader.FieldCount - 1
+                        If reader.GetDataTypeName(i).Length = 0 AndAlso TypeOf reader.GetValue(i) Is Double AndAlso
+                           table.Columns(i).DataType Is GetType(Long) AndAlso Not columns.Contains(i) Then columns.Add(i)
+                    Next
+                End While
+            End Using
+            If columns.Count = 0 Then Return False
+            Dim fresh As DataTable = table.Clone()
+            For Each i As Integer In columns
+                fresh.Columns(i).DataType = GetType(Double)
+            Next
+            data.Tables.Remove(table)
+            data.Tables.Add(fresh)
+            Return True
         End Function
 
         ''' <summary>
@@ -257,12 +285,15 @@ Namespace OleDbEngine
         Private ReadOnly mConnection As JetConnection
         Private ReadOnly mCommand As SqliteCommand
         Private ReadOnly mReader As SqliteDataReader
+        Private ReadOnly mHasRows As Boolean
+        Private mOnRow As Boolean
 
         Friend Sub New(ByVal connection As JetConnection, ByVal command As SqliteCommand)
             mConnection = connection
             mCommand = command
             Try
                 mReader = command.ExecuteReader()
+                mHasRows = mReader.HasRows
             Catch
                 command.Dispose()
                 Throw
@@ -270,28 +301,19 @@ Namespace OleDbEngine
         End Sub
 
         Public Function Read() As Boolean
-            Return mReader.Read()
+            mOnRow = mReader.Read()
+            Return mOnRow
         End Function
 
+        ''' <summary>Whether the query gave any row, also once they have all been read.</summary>
         Public ReadOnly Property HasRows() As Boolean
             Get
-                Return mReader.HasRows
-            End Get
-        End Property
-
-        Public ReadOnly Property IsClosed() As Boolean
-            Get
-                Return mReader.IsClosed
-            End Get
-        End Property
-
-        Public ReadOnly Property FieldCount() As Integer
-            Get
-                Return mReader.FieldCount
+                Return mHasRows
             End Get
         End Property
 
         Public Function GetValue(ByVal ordinal As Integer) As Object
+            If Not mOnRow Then Throw New InvalidOperationException("No data exists for the row/column.")
             Return mReader.GetValue(ordinal)
         End Function
 
