@@ -39,12 +39,8 @@ Namespace Global.System.Data.OleDb
             Engine.Close()
         End Sub
 
-        Public Function BeginTransaction() As OleDbTransaction
-            Return New OleDbTransaction(Engine.BeginTransaction())
-        End Function
-
         Public Function BeginTransaction(ByVal isolationLevel As IsolationLevel) As OleDbTransaction
-            Return BeginTransaction()
+            Return New OleDbTransaction(Engine.BeginTransaction())
         End Function
 
         Public Function GetOleDbSchemaTable(ByVal schema As Guid, ByVal restrictions As Object()) As DataTable
@@ -72,28 +68,17 @@ Namespace Global.System.Data.OleDb
         End Sub
     End Class
 
-    Public Class OleDbParameter
-        Public Property ParameterName() As String
-        Public Property Value() As Object
-    End Class
-
     ''' <summary>Parameters in the order of the ? marks; their names are not used.</summary>
     Public Class OleDbParameterCollection
-        Friend ReadOnly Items As New List(Of OleDbParameter)
+        Friend ReadOnly Values As New List(Of Object)
 
-        Public Function AddWithValue(ByVal parameterName As String, ByVal value As Object) As OleDbParameter
-            Dim parameter As New OleDbParameter With {.ParameterName = parameterName, .Value = value}
-            Items.Add(parameter)
-            Return parameter
-        End Function
-
-        Public Sub Clear()
-            Items.Clear()
+        Public Sub AddWithValue(ByVal parameterName As String, ByVal value As Object)
+            Values.Add(value)
         End Sub
 
-        Friend Function Values() As List(Of Object)
-            Return Items.ConvertAll(Function(p) p.Value)
-        End Function
+        Public Sub Clear()
+            Values.Clear()
+        End Sub
     End Class
 
     Public Class OleDbCommand
@@ -103,14 +88,6 @@ Namespace Global.System.Data.OleDb
         Public Property Transaction() As OleDbTransaction
         Public ReadOnly Property Parameters() As New OleDbParameterCollection
 
-        Public Sub New()
-        End Sub
-
-        Public Sub New(ByVal commandText As String, ByVal connection As OleDbConnection)
-            Me.CommandText = commandText
-            Me.Connection = connection
-        End Sub
-
         Private Function Engine(ByVal method As String) As JetConnection
             If Connection Is Nothing Then
                 Throw New InvalidOperationException(method & ": Connection property has not been initialized.")
@@ -119,15 +96,11 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Function ExecuteReader() As OleDbDataReader
-            Return New OleDbDataReader(Engine("ExecuteReader").ExecuteReader(CommandText, Parameters.Values()))
+            Return New OleDbDataReader(Engine("ExecuteReader").ExecuteReader(CommandText, Parameters.Values))
         End Function
 
         Public Function ExecuteNonQuery() As Integer
-            Return Engine("ExecuteNonQuery").ExecuteNonQuery(CommandText, Parameters.Values())
-        End Function
-
-        Public Function ExecuteScalar() As Object
-            Return Engine("ExecuteScalar").ExecuteScalar(CommandText, Parameters.Values())
+            Return Engine("ExecuteNonQuery").ExecuteNonQuery(CommandText, Parameters.Values)
         End Function
     End Class
 
@@ -145,18 +118,6 @@ Namespace Global.System.Data.OleDb
         Public ReadOnly Property HasRows() As Boolean
             Get
                 Return Engine.HasRows
-            End Get
-        End Property
-
-        Public ReadOnly Property IsClosed() As Boolean
-            Get
-                Return Engine.IsClosed
-            End Get
-        End Property
-
-        Public ReadOnly Property FieldCount() As Integer
-            Get
-                Return Engine.FieldCount
             End Get
         End Property
 
@@ -181,15 +142,12 @@ Namespace Global.System.Data.OleDb
     Public Class OleDbDataAdapter
         Public Property SelectCommand() As OleDbCommand
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(ByVal selectCommand As OleDbCommand)
             Me.SelectCommand = selectCommand
         End Sub
 
         Public Sub New(ByVal selectCommandText As String, ByVal selectConnection As OleDbConnection)
-            SelectCommand = New OleDbCommand(selectCommandText, selectConnection)
+            SelectCommand = New OleDbCommand With {.CommandText = selectCommandText, .Connection = selectConnection}
         End Sub
 
         Public Function Fill(ByVal dataSet As DataSet) As Integer
@@ -197,7 +155,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Function Fill(ByVal dataSet As DataSet, ByVal srcTable As String) As Integer
-            Return SelectCommand.Connection.Engine.Fill(SelectCommand.CommandText, SelectCommand.Parameters.Values(), dataSet, srcTable)
+            Return SelectCommand.Connection.Engine.Fill(SelectCommand.CommandText, SelectCommand.Parameters.Values, dataSet, srcTable)
         End Function
     End Class
 
