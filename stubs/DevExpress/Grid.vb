@@ -30,6 +30,7 @@ Namespace DevExpress.XtraGrid
         Private ReadOnly mGrid As GridDisplay
         Private mMainView As DevExpress.XtraGrid.Views.Base.BaseView
         Private mDataSource As Object
+        Private mFocused As Boolean
 
         Public ReadOnly Property EmbeddedNavigator As New DevExpress.XtraEditors.ControlNavigator
         Public ReadOnly Property LookAndFeel As New DevExpress.LookAndFeel.UserLookAndFeel
@@ -85,14 +86,17 @@ Namespace DevExpress.XtraGrid
             mGrid.RebuildColumns()
         End Sub
 
-        ' The view's GotFocus/LostFocus follow the keyboard focus entering and leaving the grid.
+        ' The view's GotFocus/LostFocus follow the keyboard focus entering and leaving the grid (its
+        ' cell editor included: Mono enters the grid again when the focus comes back from an editor).
         Protected Overrides Sub OnEnter(ByVal e As EventArgs)
             MyBase.OnEnter(e)
-            If mMainView IsNot Nothing Then mMainView.RaiseGotFocus()
+            If mMainView IsNot Nothing AndAlso Not mFocused Then mMainView.RaiseGotFocus()
+            mFocused = True
         End Sub
         Protected Overrides Sub OnLeave(ByVal e As EventArgs)
             mGrid.EndEdit()
             MyBase.OnLeave(e)
+            mFocused = False
             If mMainView IsNot Nothing Then mMainView.RaiseLostFocus()
         End Sub
 

@@ -284,6 +284,15 @@ Namespace DevExpress.XtraGrid
             AddHandler e.Control.KeyDown, AddressOf EditorKeyDown
         End Sub
 
+        ' Mono takes a cell editor away (Escape, Enter) without first giving the focus back to the grid,
+        ' so the form would pass it on to its next control and the grid's Leave (the view's LostFocus)
+        ' never come: while the editor is still the form's active control, the grid takes the focus.
+        Protected Overrides Sub OnControlRemoved(ByVal e As ControlEventArgs)
+            MyBase.OnControlRemoved(e)
+            Dim form As ContainerControl = TryCast(GetContainerControl(), ContainerControl)
+            If form IsNot Nothing AndAlso form.ActiveControl Is e.Control Then Focus()
+        End Sub
+
         ' Keys typed in a cell editor reach the view's KeyDown too; a function key (F2 save...)
         ' first posts what was typed.
         Private Sub EditorKeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)

@@ -2,8 +2,9 @@ Imports System.Reflection
 
 ''' <summary>
 ''' The grid jobs of the forms, on the DevExpress stand-in: a seek dialog handing back the row
-''' double-clicked, the goods-out slip's blank lines and its total from the typed quantities, and
-''' the room status screen's filter.
+''' double-clicked, the goods-out slip's blank lines and its total from the typed quantities, the
+''' form's keys coming back when the focus leaves the grid after a cancelled edit, and the room
+''' status screen's filter.
 ''' </summary>
 Public Class DevExpressTests
 
@@ -65,6 +66,38 @@ Public Class DevExpressTests
             Assert.Equal(70D, slip.TxtTotalall.Value)
         Finally
             slip.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FormKeysComeBackWhenTheFocusLeavesTheGridAfterACancelledEdit()
+        NewDatabase()
+        Dim receipt As New Frm_recvst
+        Try
+            receipt.Show()
+            Dim cells As DataGridView = Screen(receipt.GridControl)
+            cells.Focus()
+            Application.DoEvents()
+            Assert.False(receipt.KeyPreview)                     ' GridView_GotFocus
+
+            ' A description typed into a cell, then Escape: the cell editor goes, the grid keeps the focus.
+            cells.CurrentCell = cells.Rows(1).Cells("Stdes")
+            Assert.True(cells.BeginEdit(True))
+            cells.EditingControl.Focus()
+            cells.EditingControl.Text = "x"
+            Application.DoEvents()
+            Dim dialogKey As MethodInfo = GetType(DataGridView).GetMethod("ProcessDialogKey", BindingFlags.Instance Or BindingFlags.NonPublic)
+            Assert.True(CBool(dialogKey.Invoke(cells, {Keys.Escape})))
+            Application.DoEvents()
+            Assert.False(cells.IsCurrentCellInEditMode)
+            Assert.False(receipt.KeyPreview)
+
+            ' Into a text box: GridView_LostFocus gives the form its keys (F2 save, F4 clear...) back.
+            receipt.TxtComments.Focus()
+            Application.DoEvents()
+            Assert.True(receipt.KeyPreview)
+        Finally
+            receipt.Dispose()
         End Try
     End Sub
 
