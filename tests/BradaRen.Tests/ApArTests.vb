@@ -1,42 +1,9 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The supplier (Frm_apcode) and customer (Frm_arcode) screens: a record with a phone and a contact
 ''' row is added, found by its code, edited and deleted through the form, and the function keys
 ''' reach the form's handlers.
 ''' </summary>
 Public Class ApArTests
-
-    ''' <summary>Answers Yes to each message box that opens and keeps its text.</summary>
-    Private Shared Function AnswerYes(ByVal messages As List(Of String)) As Timer
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick,
-            Sub()
-                For Each window As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                    Dim field As FieldInfo = window.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-                    If field IsNot Nothing AndAlso window.Visible AndAlso window.DialogResult = DialogResult.None Then
-                        messages.Add(CStr(field.GetValue(window)))
-                        window.DialogResult = DialogResult.Yes
-                    End If
-                Next
-            End Sub
-        timer.Start()
-        Return timer
-    End Function
-
-    ''' <summary>Leaves the code box, as tabbing out of it does.</summary>
-    Private Shared Sub LeaveBox(ByVal box As TextBox)
-        GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, {EventArgs.Empty})
-    End Sub
-
-    Private Shared Sub PressKey(ByVal form As Form, ByVal key As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {New KeyEventArgs(key)})
-    End Sub
-
-    Private Shared Sub SetCell(ByVal view As DevExpress.XtraGrid.Views.Grid.GridView, ByVal row As Integer, ByVal field As String, ByVal value As Object)
-        view.FocusedRowHandle = row
-        view.SetFocusedRowCellValue(view.Columns(field), value)
-    End Sub
 
     <Fact>
     Public Sub SupplierIsAddedFoundEditedAndDeleted()

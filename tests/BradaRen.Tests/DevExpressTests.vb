@@ -32,9 +32,7 @@ Public Class DevExpressTests
             seek.BtnSeek.PerformClick()
             Assert.Equal(3, seek.GridView.RowCount)
 
-            Dim cells As DataGridView = Screen(seek.GridControl)
-            Dim doubleClick As MethodInfo = GetType(DataGridView).GetMethod("OnCellMouseDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic)
-            doubleClick.Invoke(cells, {New DataGridViewCellMouseEventArgs(0, 1, 5, 5, New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))})
+            ClickRow(seek.GridControl, 1, True)
 
             Assert.Equal("I02", myModule.myFormParameterStrA)
             Assert.False(seek.Visible)

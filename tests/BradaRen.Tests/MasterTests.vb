@@ -1,6 +1,4 @@
 Imports System.IO
-Imports System.Reflection
-Imports DevExpress.XtraGrid.Views.Grid
 
 ''' <summary>
 ''' The master-data screens opened from the main window's ribbon: a code table of the shared
@@ -23,42 +21,12 @@ Public Class MasterTests
                     messages.Add(text)
                     window.DialogResult = If(text.EndsWith("?"), DialogResult.Yes, DialogResult.OK)
                 ElseIf window.Name.StartsWith("Frm_seek") Then
-                    CType(window.Controls.Find("BtnSeek", True).Single(), Button).PerformClick()
-                    Dim cells As DataGridView = CType(window.Controls.Find("GridControl", True).Single().Controls(0), DataGridView)
-                    GetType(DataGridView).GetMethod("OnCellMouseDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(
-                        cells, {New DataGridViewCellMouseEventArgs(0, 0, 5, 5, New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))})
+                    Pick(window)
                 ElseIf window.GetType().Name.StartsWith("Sti") AndAlso onReport IsNot Nothing Then
                     onReport(window)
                 End If
             End Sub)
     End Function
-
-    ''' <summary>Clicks the screen's item on the main window's ribbon and returns the screen.</summary>
-    Private Shared Function Open(Of T As Form)(ByVal item As Func(Of Frm_main, DevComponents.DotNetBar.ButtonItem)) As T
-        Dim main As Frm_main = ShowMain()
-        item(main).PerformClick()
-        Return main.MdiChildren.OfType(Of T)().Single()
-    End Function
-
-    Private Shared Sub LeaveBox(ByVal box As Control)
-        GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, {EventArgs.Empty})
-    End Sub
-
-    Private Shared Sub PressKey(ByVal form As Form, ByVal key As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {New KeyEventArgs(key)})
-    End Sub
-
-    Private Shared Sub SetCell(ByVal view As GridView, ByVal row As Integer, ByVal field As String, ByVal value As Object)
-        view.FocusedRowHandle = row
-        view.SetFocusedRowCellValue(view.Columns(field), value)
-    End Sub
-
-    ''' <summary>Clicks the button drawn at the right of a grid cell (an in-cell lookup).</summary>
-    Private Shared Sub ClickCellButton(ByVal grid As DevExpress.XtraGrid.GridControl, ByVal row As Integer, ByVal column As Integer)
-        Dim cells As DataGridView = CType(grid.Controls(0), DataGridView)
-        GetType(DataGridView).GetMethod("OnCellMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(
-            cells, {New DataGridViewCellMouseEventArgs(column, row, cells.Columns(column).Width - 2, 5, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
-    End Sub
 
     ''' <summary>A small picture file beside the test database (a room map, an item picture).</summary>
     Private Shared Function PictureFile() As String
@@ -75,7 +43,7 @@ Public Class MasterTests
         Dim messages As New List(Of String)
         Dim answering As Timer = AnswerJob(messages)
         Try
-            Dim form As Frm_buildcode = Open(Of Frm_buildcode)(Function(main) main.mnuBuildcode)
+            Dim form As Frm_buildcode = OpenScreen(Of Frm_buildcode)(Function(main) main.mnuBuildcode)
             form.TxtBuilddes.Text = "อาคารหลัก"
             form.ToolStripSave.PerformClick()
             Assert.Equal(0L, ReadValue("Select Count(*) From Buildcode"))
@@ -114,7 +82,7 @@ Public Class MasterTests
         Dim preview As Form = Nothing
         Dim answering As Timer = AnswerJob(messages, Sub(window) preview = window)
         Try
-            Dim form As Frm_roomtypecode = Open(Of Frm_roomtypecode)(Function(main) main.mnuRoomtypecode)
+            Dim form As Frm_roomtypecode = OpenScreen(Of Frm_roomtypecode)(Function(main) main.mnuRoomtypecode)
             form.TxtRoomtypecode.Text = "STD"
             form.TxtRoomtypedes.Text = "Standard"
             SetCell(form.GridView, 0, "Roomprice", 1200D)
@@ -134,7 +102,7 @@ Public Class MasterTests
             LeaveBox(form.TxtRoomtypecode)
             PressKey(form, Keys.F5)
             WaitFor(Function() preview IsNot Nothing)
-            Dim rows As ListView = CType(preview.Controls.Find("View_roomtype", True).Single(), ListView)
+            Dim rows As ListView = Find(Of ListView)(preview, "View_roomtype")
             Assert.Equal({"STD", "Standard", "A", "1,500.00"}, rows.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Take(4).Select(Function(cell) cell.Text))
             Assert.Equal(5, rows.Items.Count)
             preview.Close()
@@ -157,7 +125,7 @@ Public Class MasterTests
         Dim messages As New List(Of String)
         Dim answering As Timer = AnswerJob(messages)
         Try
-            Dim form As Frm_roomcode = Open(Of Frm_roomcode)(Function(main) main.mnuRoomcode)
+            Dim form As Frm_roomcode = OpenScreen(Of Frm_roomcode)(Function(main) main.mnuRoomcode)
             form.TxtRoomcode.Text = "101"
             form.TxtRoomname.Text = "Garden 101"
             form.ToolStripSave.PerformClick()
@@ -203,7 +171,7 @@ Public Class MasterTests
         Dim messages As New List(Of String)
         Dim answering As Timer = AnswerJob(messages)
         Try
-            Dim form As Frm_roomcode = Open(Of Frm_roomcode)(Function(main) main.mnuRoomcode)
+            Dim form As Frm_roomcode = OpenScreen(Of Frm_roomcode)(Function(main) main.mnuRoomcode)
             For Each room As String In {"LAST", "OVER"}
                 form.TxtRoomcode.Text = room
                 form.TxtRoomtypecode.Text = "STD"
@@ -224,7 +192,7 @@ Public Class MasterTests
         Dim messages As New List(Of String)
         Dim answering As Timer = AnswerJob(messages)
         Try
-            Dim form As Frm_roundcode = Open(Of Frm_roundcode)(Function(main) main.mnuRoundcode)
+            Dim form As Frm_roundcode = OpenScreen(Of Frm_roundcode)(Function(main) main.mnuRoundcode)
             form.TxtRoundcode.Text = "N"
             form.TxtRoundbegin.Text = "22:00"
             form.TxtRoundend.Text = "06:00"
@@ -259,7 +227,7 @@ Public Class MasterTests
         Dim messages As New List(Of String)
         Dim answering As Timer = AnswerJob(messages)
         Try
-            Dim form As Frm_stcode = Open(Of Frm_stcode)(Function(main) main.mnuStcode)
+            Dim form As Frm_stcode = OpenScreen(Of Frm_stcode)(Function(main) main.mnuStcode)
             form.BtnAutorun.PerformClick()
             Dim code As String = form.TxtStcode.Text
             Assert.Equal(ReadValue("Select Stcoderef From Docno") & RunDigit(1), code)
@@ -275,7 +243,7 @@ Public Class MasterTests
             form.TxtStquan.Value = 10
             LeaveBox(form.TxtStquan)
             form.GridViewRoomstock.FocusedRowHandle = 0
-            ClickCellButton(form.GridControlRoomstock, 0, 0)
+            ClickCellButton(form.GridControlRoomstock, 0, "Roomcode")
             SetCell(form.GridViewRoomstock, 0, "Roomstquan", 2D)
             form.TxtStpictpath.Text = PictureFile()
             form.ToolStripSave.PerformClick()
@@ -312,11 +280,11 @@ Public Class MasterTests
         Dim tables As String() = Nothing
         Dim answering As Timer = AnswerJob(New List(Of String),
             Sub(designer)
-                tables = CType(designer.Controls.Find("Data", True).Single(), TreeView).Nodes.Cast(Of TreeNode)().Select(Function(node) node.Text).ToArray()
+                tables = DesignerTables(designer)
                 designer.Close()
             End Sub)
         Try
-            Dim form As Frm_arcode = Open(Of Frm_arcode)(Function(main) main.mnuArcode)
+            Dim form As Frm_arcode = OpenScreen(Of Frm_arcode)(Function(main) main.mnuArcode)
             form.TxtArcode.Text = "C1"
             PressKey(form, Keys.F6)
             Assert.Equal({"Arcode", "Arphone", "Arcontact"}, tables)

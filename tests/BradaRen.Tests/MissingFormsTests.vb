@@ -1,59 +1,9 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The forms added for issue 8: each seek dialog picked from its caller, the supplier group and
 ''' staff masters saving, finding, editing and deleting a row, and the rights form whose rows
 ''' the other forms' CleckPermission reads.
 ''' </summary>
 Public Class MissingFormsTests
-
-    ''' <summary>Hands each window that shows (a modal dialog or message box) to answerWindow once.</summary>
-    Private Shared Function Answer(ByVal answerWindow As Action(Of Form)) As Timer
-        Dim seen As New HashSet(Of Form)
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick,
-            Sub()
-                For Each window As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                    Dim shown As Form = window
-                    If shown.Visible AndAlso seen.Add(shown) Then shown.BeginInvoke(Sub() answerWindow(shown))
-                Next
-            End Sub
-        timer.Start()
-        Return timer
-    End Function
-
-    ''' <summary>The text of a message box (Mono keeps it in msgbox_text), or Nothing for another window.</summary>
-    Private Shared Function MessageText(ByVal window As Form) As String
-        Dim field As FieldInfo = window.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-        Return If(field Is Nothing, Nothing, CStr(field.GetValue(window)))
-    End Function
-
-    ''' <summary>Answers every question Yes and every other message OK, keeping their texts.</summary>
-    Private Shared Function AnswerYes(ByVal messages As List(Of String)) As Timer
-        Return Answer(
-            Sub(window)
-                If MessageText(window) IsNot Nothing Then
-                    messages.Add(MessageText(window))
-                    window.DialogResult = If(MessageText(window).EndsWith("?"), DialogResult.Yes, DialogResult.OK)
-                End If
-            End Sub)
-    End Function
-
-    Private Shared Function Find(Of T As Control)(ByVal form As Form, ByVal name As String) As T
-        Return CType(form.Controls.Find(name, True).Single(), T)
-    End Function
-
-    ''' <summary>Calls a handler of the form that the user would reach by leaving a box.</summary>
-    Private Shared Sub Leave(ByVal form As Form, ByVal handler As String)
-        form.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {form, EventArgs.Empty})
-    End Sub
-
-    ''' <summary>Double-clicks a row of a grid on screen.</summary>
-    Private Shared Sub DoubleClickRow(ByVal grid As DevExpress.XtraGrid.GridControl, ByVal row As Integer)
-        Dim cells As DataGridView = CType(grid.Controls(0), DataGridView)
-        GetType(DataGridView).GetMethod("OnCellMouseDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(
-            cells, {New DataGridViewCellMouseEventArgs(0, row, 5, 5, New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))})
-    End Sub
 
     <Theory>
     <InlineData("Frm_apgroupcode", "BtnSeek", "TxtApgroupdes", "Frm_seekapgroupcode", "Insert Into Apgroupcode (Apgroupcode, Apgroupdes) Values ('A1', 'first'), ('B2', 'second')", "second")>
@@ -77,8 +27,7 @@ Public Class MissingFormsTests
                 opened.Add(window.Name)
                 Find(Of RadioButton)(window, "RadioButton1").Checked = True        ' by description / name
                 Find(Of TextBox)(window, "TxtSeek").Text = "sec"
-                Find(Of Button)(window, "BtnSeek").PerformClick()
-                DoubleClickRow(Find(Of DevExpress.XtraGrid.GridControl)(window, "GridControl"), 0)
+                Pick(window)
             End Sub)
         Dim form As Form = CType(Activator.CreateInstance(GetType(Frm_main).Assembly.GetType("BradaRen." & caller)), Form)
         Try
@@ -116,7 +65,7 @@ Public Class MissingFormsTests
         NewDatabase()
         myModule.myClearText = "N"
         Dim messages As New List(Of String)
-        Dim answering As Timer = AnswerYes(messages)
+        Dim answering As Timer = AnswerMessages(messages)
         Dim form As New Frm_apgroupcode
         Try
             form.Show()
@@ -150,7 +99,7 @@ Public Class MissingFormsTests
         NewDatabase()
         myModule.myClearText = "N"
         Dim messages As New List(Of String)
-        Dim answering As Timer = AnswerYes(messages)
+        Dim answering As Timer = AnswerMessages(messages)
         Dim form As New Frm_personcode
         Try
             form.Show()
@@ -187,7 +136,7 @@ Public Class MissingFormsTests
         NewDatabase()
         myModule.myClearText = "N"
         Dim messages As New List(Of String)
-        Dim answering As Timer = AnswerYes(messages)
+        Dim answering As Timer = AnswerMessages(messages)
         Dim form As New Frm_premission
         Dim nation As Frm_nationcode = Nothing
         Try

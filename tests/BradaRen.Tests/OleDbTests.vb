@@ -5,31 +5,9 @@ Imports System.Reflection
 ''' <summary>
 ''' The database as the programs reach it through stubs/OleDb: opened as Frm_main opens it, and the
 ''' code's own statements in the Jet and SQL Server dialects. (The OleDb classes can't be named
-''' here, the framework declares them too: commands are made beside myModule.myConn's class.)
+''' here, the framework declares them too: TestSupport's Command, Query and Run make them.)
 ''' </summary>
 Public Class OleDbTests
-
-    Private Shared Function Command(ByVal sql As String, ByVal ParamArray values() As Object) As Object
-        Dim cmd As Object = Activator.CreateInstance(myModule.myConn.GetType().Assembly.GetType("System.Data.OleDb.OleDbCommand"))
-        cmd.CommandText = sql
-        cmd.Connection = myModule.myConn
-        For Each value As Object In values
-            cmd.Parameters.AddWithValue("?", value)
-        Next
-        Return cmd
-    End Function
-
-    Private Shared Function Query(ByVal sql As String, ByVal ParamArray values() As Object) As Object
-        Dim reader As Object = Command(sql, values).ExecuteReader()
-        reader.Read()
-        Dim value As Object = If(reader.HasRows, reader(0), Nothing)
-        reader.Close()
-        Return value
-    End Function
-
-    Private Shared Sub Run(ByVal sql As String, ByVal ParamArray values() As Object)
-        Command(sql, values).ExecuteNonQuery()
-    End Sub
 
     ''' <summary>A server given by its address (a digit first) is reached as TimerLogin_Tick builds
     ''' the string for it: port 1433 over TCP/IP. (An open login window stands for the login it shows.)</summary>

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The screens added for the log, the sales and room-status reports and the room plan, each as
 ''' Frm_main opens it (New, then Show runs its Load): a written log event listed, a report filled
@@ -7,36 +5,14 @@ Imports System.Reflection
 ''' </summary>
 Public Class ReportFormsTests
 
-    ''' <summary>Closes each message box that opens and keeps its text (Mono keeps it in msgbox_text).</summary>
-    Private Shared Function CloseMessages(ByVal messages As List(Of String)) As Timer
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick,
-            Sub()
-                For Each window As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                    Dim field As FieldInfo = window.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-                    If field IsNot Nothing AndAlso window.Visible AndAlso window.DialogResult = DialogResult.None Then
-                        messages.Add(CStr(field.GetValue(window)))
-                        window.DialogResult = DialogResult.OK
-                    End If
-                Next
-            End Sub
-        timer.Start()
-        Return timer
-    End Function
-
     ''' <summary>The rows of the open report preview's band over the table, one cell text per column; the preview is closed.</summary>
-    Private Shared Function PreviewRows(ByVal table As String) As List(Of String())
+    Private Shared Function PreviewRows(ByVal table As String) As String()()
         Dim preview As Form = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.GetType().Name = "StiPreviewForm")
         Try
-            Dim list As ListView = CType(preview.Controls.Find(table, True).Single(), ListView)
-            Return list.Items.Cast(Of ListViewItem)().Select(Function(item) item.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text).ToArray()).ToList()
+            Return Cells(preview, table)
         Finally
             preview.Close()
         End Try
-    End Function
-
-    Private Shared Function Day(ByVal offset As Integer) As String
-        Return Now.Date.AddDays(offset).ToString("yyyy-MM-dd HH:mm:ss")
     End Function
 
     <Fact>
@@ -44,17 +20,11 @@ Public Class ReportFormsTests
         NewDatabase()
         ' Written as Frm_roomtrans.5.vb SaveLog writes it: the day as CheckDate text, the time as Timenow.
         myConn.Open()
-        Dim insert As Object = Activator.CreateInstance(myConn.GetType().Assembly.GetType("System.Data.OleDb.OleDbCommand"))
-        insert.CommandText = "Insert Into Programlog(Systemevent,Refdoc,Days,Times,Eventdata,Usercode) Values (?,?,?,?,?,?)"
-        insert.Connection = myConn
-        For Each value As Object In New Object() {"SA", "S0001", CheckDate(Date.Now), Timenow(), "T", "001"}
-            insert.Parameters.AddWithValue("?", value)
-        Next
-        insert.ExecuteNonQuery()
+        Run("Insert Into Programlog(Systemevent,Refdoc,Days,Times,Eventdata,Usercode) Values (?,?,?,?,?,?)", "SA", "S0001", CheckDate(Date.Now), Timenow(), "T", "001")
         myConn.Close()
         Execute("Insert Into Programlog Values ('RE', 'R0001', ?, '09:00', 'A', '001')", Day(-3))
         Dim messages As New List(Of String)
-        Dim closing As Timer = CloseMessages(messages)
+        Dim closing As Timer = AnswerMessages(messages)
         Dim log As New Frm_programlog
         Try
             log.Show()
@@ -80,7 +50,7 @@ Public Class ReportFormsTests
                 "('S0001', ?, ?, 'John Smith', 'I', 1000), ('S0002', ?, ?, 'Jane Smith', 'O', 2000), ('S0003', ?, ?, 'Old Guest', 'O', 500)",
                 Day(0), Day(1), Day(0), Day(2), Day(-10), Day(-9))
         Dim messages As New List(Of String)
-        Dim closing As Timer = CloseMessages(messages)
+        Dim closing As Timer = AnswerMessages(messages)
         Dim report As New Frm_repsale
         Try
             report.Show()
@@ -106,7 +76,7 @@ Public Class ReportFormsTests
         Execute("Insert Into Saledetail (Docno, Roomcode, Roomtypecode, Totalpax) Values ('S0001', '101', 'STD', 2)")
         Execute("Insert Into Saleguestname (Docno, Roomcode, Item, Guestname) Values ('S0001', '101', 1, 'John Smith')")
         Dim messages As New List(Of String)
-        Dim closing As Timer = CloseMessages(messages)
+        Dim closing As Timer = AnswerMessages(messages)
         Dim report As New Frm_reproomstatus
         Try
             report.Show()
@@ -132,7 +102,7 @@ Public Class ReportFormsTests
         Execute("Insert Into Salehead (Docno, Beginday, Endday, Salestatus) Values ('S0001', ?, ?, 'I')", Day(0), Day(2))
         Execute("Insert Into Saledetail (Docno, Roomcode, Roomtypecode) Values ('S0001', '102', 'STD')")
         Dim messages As New List(Of String)
-        Dim closing As Timer = CloseMessages(messages)
+        Dim closing As Timer = AnswerMessages(messages)
         Dim plan As New Frm_simplan
         Try
             plan.Show()                                         ' today's plan

@@ -1,6 +1,5 @@
 Imports System.Globalization
 Imports System.IO
-Imports System.Reflection
 
 ''' <summary>
 ''' The report screens, each opened from its item in the main window's menu and run as a user runs
@@ -16,33 +15,26 @@ Public Class ReportJobsTests
     Private variables As Dictionary(Of String, String)
     Private designed As String
 
-    Private Shared Function D(ByVal offset As Integer) As String
-        Return Now.Date.AddDays(offset).ToString("yyyy-MM-dd HH:mm:ss")
-    End Function
-
     ''' <summary>
     ''' Opens the screen from its item in the main window's menu and runs the job on it, noting each
     ''' message box (answered OK) and each designer that opens (its template and the tables it was
     ''' given), which is then closed; any other window that opens goes to other.
     ''' </summary>
-    Private Sub Open(Of T As Form)(ByVal menu As Func(Of Frm_main, DevComponents.DotNetBar.ButtonItem), ByVal job As Action(Of T), Optional ByVal other As Action(Of Form) = Nothing)
+    Private Sub Open(Of T As Form)(ByVal menu As Func(Of Frm_main, Object), ByVal job As Action(Of T), Optional ByVal other As Action(Of Form) = Nothing)
         Dim watching As Timer = Answer(
             Sub(window)
                 If MessageText(window) IsNot Nothing Then
                     messages.Add(MessageText(window))
                     window.DialogResult = DialogResult.OK
                 ElseIf window.GetType().Name = "StiDesignerForm" Then
-                    Dim data As TreeView = CType(window.Controls.Find("Data", True).Single(), TreeView)
-                    designed = Path.GetFileName(window.Text.Replace("\", "/")) & " : " & String.Join(",", data.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
+                    designed = Path.GetFileName(window.Text.Replace("\", "/")) & " : " & String.Join(",", DesignerTables(window))
                     window.Close()
                 ElseIf other IsNot Nothing Then
                     other(window)
                 End If
             End Sub)
         Try
-            Dim main As Frm_main = ShowMain()
-            menu(main).PerformClick()
-            job(main.MdiChildren.OfType(Of T)().Single())
+            job(OpenScreen(Of T)(menu))
         Finally
             watching.Dispose()
             CloseMain()
@@ -50,12 +42,7 @@ Public Class ReportJobsTests
     End Sub
 
     Private Shared Function Tool(ByVal form As Form, ByVal name As String) As ToolStripItem
-        Return CType(form.Controls.Find("ToolStrip", True).Single(), ToolStrip).Items(name)
-    End Function
-
-    Private Shared Function Cells(ByVal window As Form, ByVal list As String) As String()()
-        Return CType(window.Controls.Find(list, True).Single(), ListView).Items.Cast(Of ListViewItem)().Select(
-            Function(item) item.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text).ToArray()).ToArray()
+        Return Find(Of ToolStrip)(form, "ToolStrip").Items(name)
     End Function
 
     ''' <summary>Clicks Print: the rows of the preview's band over the table (cell texts); its variables go to variables.</summary>
@@ -99,11 +86,8 @@ Public Class ReportJobsTests
                 Assert.Equal("Rep_stremainbygroup.mrt : Stcodehead", Design(form))
             End Sub,
             Sub(seek)
-                CType(seek.Controls.Find("TxtSeek", True).Single(), TextBox).Text = "Dri"
-                CType(seek.Controls.Find("BtnSeek", True).Single(), Button).PerformClick()
-                Dim cells As DataGridView = CType(seek.Controls.Find("GridControl", True).Single().Controls(0), DataGridView)
-                GetType(DataGridView).GetMethod("OnCellMouseDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(
-                    cells, {New DataGridViewCellMouseEventArgs(0, 0, 5, 5, New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))})
+                Find(Of TextBox)(seek, "TxtSeek").Text = "Dri"
+                Pick(seek)
             End Sub)
     End Sub
 
@@ -112,7 +96,7 @@ Public Class ReportJobsTests
         NewDatabase()
         Execute("Insert Into Apcode (Apcode, Apname) Values ('AP1', 'Fresh Foods'), ('AP2', 'Other')")
         Execute("Insert Into Recvsthead (Docno, Days, Apcode, Apname, Recvtype, Taxtype, Totalall, Usercode) Values " &
-                "('RC1', ?, 'AP1', 'Fresh Foods', '1', '1', 100, '001'), ('RC2', ?, 'AP2', 'Other', '1', '1', 50, '001'), ('RC3', ?, 'AP1', 'Fresh Foods', '1', '1', 70, '001')", D(0), D(0), D(-3))
+                "('RC1', ?, 'AP1', 'Fresh Foods', '1', '1', 100, '001'), ('RC2', ?, 'AP2', 'Other', '1', '1', 50, '001'), ('RC3', ?, 'AP1', 'Fresh Foods', '1', '1', 70, '001')", Day(0), Day(0), Day(-3))
         Open(Of Frm_reprecvst)(Function(main) main.mnuReprecv,
             Sub(form)
                 form.RadioButton6.PerformClick()
@@ -127,7 +111,7 @@ Public Class ReportJobsTests
     Public Sub IssuesReportPrintsTheLinesOfTheIssueType()
         NewDatabase()
         Execute("Insert Into Opencode Values ('O1', 'Kitchen'), ('O2', 'Bar')")
-        Execute("Insert Into Openhead (Docno, Days, Personcode, Personname, Opencode, Jobno, Usercode) Values ('OP1', ?, '001', 'Admin', 'O1', 'J1', '001'), ('OP2', ?, '001', 'Admin', 'O2', 'J1', '001')", D(0), D(0))
+        Execute("Insert Into Openhead (Docno, Days, Personcode, Personname, Opencode, Jobno, Usercode) Values ('OP1', ?, '001', 'Admin', 'O1', 'J1', '001'), ('OP2', ?, '001', 'Admin', 'O2', 'J1', '001')", Day(0), Day(0))
         Execute("Insert Into Opendetail (Docno, Stcode, Stdes, Quan, Cost, Amount) Values ('OP1', 'A001', 'Water', 2, 10, 20), ('OP1', 'A002', 'Chips', 1, 15, 15), ('OP2', 'A001', 'Water', 1, 10, 10)")
         Open(Of Frm_repopenst)(Function(main) main.mnuRepopen,
             Sub(form)
@@ -143,7 +127,7 @@ Public Class ReportJobsTests
     Public Sub ReservationReportPrintsTheStaysOfTheStatusBeginningOnTheDays()
         NewDatabase()
         Execute("Insert Into RSVhead (Docno, Days, Beginday, Endday, Rsvcode, Rsvname, Rsvstatus) Values " &
-                "('RS1', ?, ?, ?, 'C1', 'John', 'R'), ('RS2', ?, ?, ?, 'C1', 'John', 'C'), ('RS3', ?, ?, ?, 'C2', 'Jane', 'R')", D(0), D(0), D(2), D(0), D(0), D(1), D(0), D(5), D(6))
+                "('RS1', ?, ?, ?, 'C1', 'John', 'R'), ('RS2', ?, ?, ?, 'C1', 'John', 'C'), ('RS3', ?, ?, ?, 'C2', 'Jane', 'R')", Day(0), Day(0), Day(2), Day(0), Day(0), Day(1), Day(0), Day(5), Day(6))
         Open(Of Frm_reprsv)(Function(main) main.mnuReprsv,
             Sub(form)
                 form.RadioButton2.PerformClick()
@@ -156,7 +140,7 @@ Public Class ReportJobsTests
     ''' <summary>Rows as Frm_sale.5.vb AddData writes them: a folio, its room line and its money received.</summary>
     Private Shared Sub Folio(ByVal docno As String, ByVal status As String, ByVal begin As Integer, ByVal nights As Integer)
         Execute("Insert Into Salehead (Docno, Days, Beginday, Endday, Totalnight, Artitle, Arname, Salestatus) Values (?, ?, ?, ?, ?, 'Mr.', 'John', ?)",
-                docno, D(begin), D(begin), D(begin + nights), nights, status)
+                docno, Day(begin), Day(begin), Day(begin + nights), nights, status)
     End Sub
 
     <Fact>
@@ -166,7 +150,7 @@ Public Class ReportJobsTests
         Folio("S2", "C", 0, 1)                                              ' cancelled: left out
         Execute("Insert Into Receivemoney (Docno, Receivetype, Item, Daypay, Paytype, Paymoney, Userpay, Roundcode, Transdays) Values " &
                 "('S1', '2', 1, ?, '1', 500, '001', 'R1', ?), ('S1', '3', 1, ?, '3', 300, '001', 'R1', ?), ('S2', '3', 1, ?, '1', 999, '001', 'R1', ?), ('S1', '2', 2, ?, '1', 70, '001', 'R1', ?)",
-                D(0), D(0), D(0), D(0), D(0), D(0), D(-2), D(-2))
+                Day(0), Day(0), Day(0), Day(0), Day(0), Day(0), Day(-2), Day(-2))
         Open(Of Frm_repreceive)(Function(main) main.mnuRepreceive,
             Sub(form)
                 Assert.Equal({"500.00", "300.00"}, Print(form, "View_receivemoney").Select(Function(r) r(9)))
@@ -180,8 +164,8 @@ Public Class ReportJobsTests
         NewDatabase()
         Folio("S1", "I", -1, 3)
         Execute("Insert Into Saledetail (Docno, Roomcode, Roomtypecode, Roombfprice, Night, Roomamount, Saleamount, Totalpax) Values ('S1', '101', 'STD', 100, 3, 3500, 3550, 2)")
-        Execute("Insert Into Salestlink (Docno, Roomcode, Item, Stcode, Sumstprice, Saleday) Values ('S1', '101', 1, 'A001', 50, ?)", D(0))
-        Execute("Insert Into Receivemoney (Docno, Receivetype, Item, Paytype, Paymoney, Transdays) Values ('S1', '2', 1, '1', 1000, ?), ('S1', '3', 1, '1', 500, ?)", D(-1), D(0))
+        Execute("Insert Into Salestlink (Docno, Roomcode, Item, Stcode, Sumstprice, Saleday) Values ('S1', '101', 1, 'A001', 50, ?)", Day(0))
+        Execute("Insert Into Receivemoney (Docno, Receivetype, Item, Paytype, Paymoney, Transdays) Values ('S1', '2', 1, '1', 1000, ?), ('S1', '3', 1, '1', 500, ?)", Day(-1), Day(0))
         Open(Of Frm_repreceive)(Function(main) main.mnuRepreceive,
             Sub(form)
                 form.RadioButton8.PerformClick()
@@ -197,7 +181,7 @@ Public Class ReportJobsTests
         NewDatabase()
         Folio("S1", "I", 0, 1)
         Execute("Insert Into Receivemoney (Docno, Receivetype, Item, Paytype, Paymoney, Userpay, Roundcode, Transdays) Values " &
-                "('S1', '2', 1, '1', 1000, '001', 'A1', ?), ('S1', '3', 1, '1', 250.75, '001', 'B1', ?), ('S1', '3', 2, '2', 0.5, '001', 'B1', ?)", D(0), D(0), D(0))
+                "('S1', '2', 1, '1', 1000, '001', 'A1', ?), ('S1', '3', 1, '1', 250.75, '001', 'B1', ?), ('S1', '3', 2, '2', 0.5, '001', 'B1', ?)", Day(0), Day(0), Day(0))
         Open(Of Frm_repreceive)(Function(main) main.mnuRepreceive,
             Sub(form)
                 form.RadioButton7.PerformClick()
@@ -209,7 +193,7 @@ Public Class ReportJobsTests
     <Fact>
     Public Sub RepairReportPrintsTheRoomsGivenToThePerson()
         NewDatabase()
-        Execute("Insert Into Roomrepairhead (Docno, Days, Personcode, Personname, Usercode) Values ('RP1', ?, '002', 'Somchai', '001'), ('RP2', ?, '003', 'Somsri', '001')", D(0), D(0))
+        Execute("Insert Into Roomrepairhead (Docno, Days, Personcode, Personname, Usercode) Values ('RP1', ?, '002', 'Somchai', '001'), ('RP2', ?, '003', 'Somsri', '001')", Day(0), Day(0))
         Execute("Insert Into Roomrepairdetail (Docno, Roomcode, Roomtypecode, Repairpart, Repairstatus) Values ('RP1', '101', 'STD', 'Tap', 'N'), ('RP1', '102', 'STD', 'Lamp', 'Y'), ('RP2', '103', 'STD', 'Door', 'N')")
         Open(Of Frm_reprepairhouse)(Function(main) main.mnuRephouseroomrepair,
             Sub(form)
@@ -224,7 +208,7 @@ Public Class ReportJobsTests
     Public Sub RoomStockReportPrintsTheIssuesToTheRoomWithItsName()
         NewDatabase()
         Execute("Insert Into Roomcode (Roomcode, Roomname, Roomtypecode) Values ('101', 'Garden 101', 'STD'), ('102', 'Garden 102', 'STD')")
-        Execute("Insert Into Openstroomhead (Docno, Days, Personcode, Personname, Usercode) Values ('OR1', ?, '002', 'Somchai', '001'), ('OR2', ?, '002', 'Somchai', '001')", D(0), D(0))
+        Execute("Insert Into Openstroomhead (Docno, Days, Personcode, Personname, Usercode) Values ('OR1', ?, '002', 'Somchai', '001'), ('OR2', ?, '002', 'Somchai', '001')", Day(0), Day(0))
         Execute("Insert Into Openstroomdetail (Docno, Roomcode, Stcode, Stdes, Quan, Complementary) Values ('OR1', '101', 'A001', 'Water', 2, 'Y'), ('OR2', '102', 'A001', 'Water', 1, 'N')")
         Open(Of Frm_repopenstroom)(Function(main) main.mnuRepopenstroom,
             Sub(form)
@@ -241,7 +225,7 @@ Public Class ReportJobsTests
         NewDatabase()
         Execute("Insert Into Personcode (Personcode, Personname, Prguser) Values ('002', 'Somchai', 'N')")
         Execute("Insert Into Logbook (Logday, Logtime, Usercode, Personcode, Personname, Logmsg1, Logstatus) Values " &
-                "(?, '09:00', '001', '002', 'Somchai', 'Call the plumber', 'N'), (?, '10:00', '001', '001', 'Admin', 'Other', 'N'), (?, '11:00', '001', '002', 'Somchai', 'Old', 'Y')", D(0), D(0), D(-4))
+                "(?, '09:00', '001', '002', 'Somchai', 'Call the plumber', 'N'), (?, '10:00', '001', '001', 'Admin', 'Other', 'N'), (?, '11:00', '001', '002', 'Somchai', 'Old', 'Y')", Day(0), Day(0), Day(-4))
         Open(Of Frm_repmsg)(Function(main) main.mnuRepguestmsg,
             Sub(form)
                 form.RadioButton5.PerformClick()

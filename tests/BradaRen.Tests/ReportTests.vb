@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 
 ''' <summary>
 ''' The print (F5) and design (F6) jobs of a form through the report stand-in: the template the
@@ -22,14 +21,6 @@ Public Class ReportTests
         Return timer
     End Function
 
-    Private Shared Function Preview() As Form
-        Return Application.OpenForms.Cast(Of Form)().SingleOrDefault(Function(f) f.GetType().Name = "StiPreviewForm")
-    End Function
-
-    Private Shared Function Cells(ByVal list As Control) As String()()
-        Return CType(list, ListView).Items.Cast(Of ListViewItem)().Select(Function(item) item.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text).ToArray()).ToArray()
-    End Function
-
     <Fact>
     Public Sub PrintShowsTheTemplateWithTheFormsVariablesAndRows()
         NewDatabase()
@@ -42,10 +33,10 @@ Public Class ReportTests
             Dim shown As Form = Preview()
             Assert.NotNull(shown)
             Try
-                Assert.Equal("รายงานรหัสอาชีพ", shown.Controls.Find("Title", True).Single().Text)
+                Assert.Equal("รายงานรหัสอาชีพ", Find(Of Control)(shown, "Title").Text)
                 Assert.Equal({New String() {"Companyname", "Example Hospitality Systems Co."}, New String() {"Printname", "Admin"}},
-                             Cells(shown.Controls.Find("Variables", True).Single()))
-                Assert.Equal({New String() {"01", "แพทย์"}, New String() {"02", "ครู"}}, Cells(shown.Controls.Find("Occcode", True).Single()))
+                             Cells(shown, "Variables"))
+                Assert.Equal({New String() {"01", "แพทย์"}, New String() {"02", "ครู"}}, Cells(shown, "Occcode"))
             Finally
                 shown.Close()
             End Try
@@ -66,9 +57,9 @@ Public Class ReportTests
         Dim designing As Timer = OnDialog(
             Sub(window)
                 If window.GetType().Name <> "StiDesignerForm" Then Return
-                window.Controls.Find("Title", True).Single().Text = "Occupations"
-                CType(window.Controls.Find("Bands", True).Single(), DataGridView).Rows(0).Cells(1).Value = "Occdes"
-                CType(window.Controls.Find("Save", True).Single(), Button).PerformClick()
+                Find(Of Control)(window, "Title").Text = "Occupations"
+                Find(Of DataGridView)(window, "Bands").Rows(0).Cells(1).Value = "Occdes"
+                Find(Of Button)(window, "Save").PerformClick()
                 designed = True
                 window.Close()
             End Sub)
@@ -81,8 +72,8 @@ Public Class ReportTests
             Dim shown As Form = Preview()
             Assert.NotNull(shown)
             Try
-                Assert.Equal("Occupations", shown.Controls.Find("Title", True).Single().Text)
-                Assert.Equal({New String() {"แพทย์"}}, Cells(shown.Controls.Find("Occcode", True).Single()))
+                Assert.Equal("Occupations", Find(Of Control)(shown, "Title").Text)
+                Assert.Equal({New String() {"แพทย์"}}, Cells(shown, "Occcode"))
             Finally
                 shown.Close()
             End Try
@@ -100,9 +91,8 @@ Public Class ReportTests
         Dim messages As New List(Of String)
         Dim closing As Timer = OnDialog(
             Sub(window)
-                Dim field As FieldInfo = window.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-                If field Is Nothing OrElse window.DialogResult <> DialogResult.None Then Return
-                messages.Add(CStr(field.GetValue(window)))
+                If MessageText(window) Is Nothing OrElse window.DialogResult <> DialogResult.None Then Return
+                messages.Add(MessageText(window))
                 window.DialogResult = DialogResult.OK
             End Sub)
         Dim form As New Frm_occcode

@@ -1,40 +1,8 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The folio jobs of Frm_sale: check-in (mode I), check-out (O), adjust (A) and cancel (C), with
 ''' rooms, guests, stock items, deposits and payments, and the prints it starts.
 ''' </summary>
 Public Class SaleTests
-
-    ''' <summary>
-    ''' Answers the windows a job opens: a message box is noted and answered Yes (OK); any other
-    ''' window that shows (a seek dialog, a report window) is handed to answerWindow once.
-    ''' </summary>
-    Private Shared Function Answer(ByVal messages As List(Of String), Optional ByVal answerWindow As Action(Of Form) = Nothing) As Timer
-        Dim seen As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick,
-            Sub()
-                For Each window As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                    If Not window.Visible OrElse Not seen.Add(window) Then Continue For
-                    Dim field As FieldInfo = window.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-                    If field IsNot Nothing Then
-                        messages.Add(CStr(field.GetValue(window)))
-                        window.DialogResult = DialogResult.Yes
-                    ElseIf answerWindow IsNot Nothing Then
-                        Dim shown As Form = window
-                        shown.BeginInvoke(Sub() answerWindow(shown))
-                    End If
-                Next
-            End Sub
-        timer.Start()
-        Return timer
-    End Function
-
-    Private Shared Sub SetCell(ByVal view As DevExpress.XtraGrid.Views.Grid.GridView, ByVal row As Integer, ByVal field As String, ByVal value As Object)
-        view.FocusedRowHandle = row
-        view.SetFocusedRowCellValue(view.Columns(field), value)
-    End Sub
 
     ''' <summary>A room type with rate A (1000 room, 200 breakfast), room 101 in normal use, a shift.</summary>
     Private Shared Sub Masters()
@@ -44,40 +12,6 @@ Public Class SaleTests
         Execute("Insert Into Roomcode (Roomcode, Roomname, Roomtypecode, Roomtypedes, Roomstatus) Values ('101', 'Room 101', 'STD', 'Standard', 'OCC')")
         Execute("Insert Into Roundcode (Roundcode, Roundbegin, Roundend, Roundchkend) Values ('R1', '00:00', '23:59', '24:00')")
     End Sub
-
-    Private Shared Sub LeaveBox(ByVal box As Control)
-        GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, {EventArgs.Empty})
-    End Sub
-
-    Private Shared Sub WaitFor(ByVal done As Func(Of Boolean))
-        Dim until As Date = Now.AddSeconds(20)
-        Do Until done() OrElse Now > until
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
-    End Sub
-
-    ''' <summary>The main window shown as login leaves it (its Load, the trial counter, left out).</summary>
-    Private Shared Function ShowMain() As Frm_main
-        Dim main As New Frm_main
-        main.DataStatus.Text = "C-Database Status : Access Database [ " & DatabaseFile & " ]"
-        GetType(Form).GetEvent("Load").RemoveEventHandler(main, [Delegate].CreateDelegate(GetType(EventHandler), main, "Frm_main_Load"))
-        main.Show()
-        Return main
-    End Function
-
-    Private Shared Function SaleOf(ByVal main As Frm_main) As Frm_sale
-        WaitFor(Function() main.MdiChildren.OfType(Of Frm_sale)().Any())
-        Return main.MdiChildren.OfType(Of Frm_sale)().Single()
-    End Function
-
-    Private Shared Function Preview() As Form
-        Return Application.OpenForms.Cast(Of Form)().SingleOrDefault(Function(f) f.GetType().Name = "StiPreviewForm")
-    End Function
-
-    Private Shared Function Cells(ByVal window As Form, ByVal list As String) As String()()
-        Return CType(window.Controls.Find(list, True).Single(), ListView).Items.Cast(Of ListViewItem)().Select(Function(item) item.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(c) c.Text).ToArray()).ToArray()
-    End Function
 
     ''' <summary>
     ''' Checks room 101 in on the sale form (mode I, the room handed over in StrC): running folio
@@ -120,14 +54,14 @@ Public Class SaleTests
     Public Sub CheckInFromTheRoomStatusDashboardSavesTheFolio()
         Masters()
         Dim messages As New List(Of String)
-        Dim answering As Timer = Answer(messages)
+        Dim answering As Timer = AnswerYes(messages)
         Dim main As Frm_main = ShowMain()
         Try
             myFormParameterStrC = "101"          ' as Frm_roomstatus.ShowCheckIN hands the room over
             mySaleMode = "I"
             main.TimerSale.Interval = 10
             main.TimerSale.Enabled = True
-            Dim sale As Frm_sale = SaleOf(main)
+            Dim sale As Frm_sale = Opened(Of Frm_sale)(main, 20)
             Assert.Equal("101", sale.GridViewRoom.GetFocusedRowCellValue("Roomcode"))
             CheckIn(sale)
 
@@ -141,7 +75,7 @@ Public Class SaleTests
             Assert.Equal("OCC", ReadValue("Select Roomstatus From Roomcode Where Roomcode='101'"))
         Finally
             answering.Dispose()
-            main.Dispose()
+            CloseMain()
         End Try
     End Sub
 
@@ -149,19 +83,13 @@ Public Class SaleTests
     Public Sub CheckOutFindsTheFolioTakesThePaymentAndIssuesTheReceipt()
         Masters()
         Dim messages As New List(Of String)
-        Dim answering As Timer = Answer(messages,
-            Sub(window)
-                If window.Name <> "Frm_seeksale" Then Return
-                Dim seek As Frm_seeksale = CType(window, Frm_seeksale)
-                seek.BtnSeek.PerformClick()                      ' today's check-ins
-                GetType(DataGridView).GetMethod("OnCellMouseDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(
-                    seek.GridControl.Controls(0), {New DataGridViewCellMouseEventArgs(0, 0, 5, 5, New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))})
-            End Sub)
+        Dim answering As Timer = AnswerYes(messages,
+            Sub(window) If window.Name = "Frm_seeksale" Then Pick(window))     ' today's check-ins
         CheckedIn(messages)
         Dim main As Frm_main = ShowMain()
         Try
             main.ToolsBtnCheckOUT.PerformClick()
-            Dim sale As Frm_sale = SaleOf(main)
+            Dim sale As Frm_sale = Opened(Of Frm_sale)(main, 20)
             sale.BtnSeekDoc.PerformClick()
             Assert.Equal("FO00001", sale.TxtDocno.Text)
             Assert.Equal("John Smith", sale.GridViewGuest.GetRowCellValue(0, "Guestname"))
@@ -179,7 +107,7 @@ Public Class SaleTests
             Assert.Equal("E", ReadValue("Select Eventdata From Programlog Where Refdoc='FO00001' Order By rowid Desc"))
         Finally
             answering.Dispose()
-            main.Dispose()
+            CloseMain()
         End Try
     End Sub
 
@@ -187,7 +115,7 @@ Public Class SaleTests
     Public Sub AdjustChangesTheNightsOfACheckedInFolio()
         Masters()
         Dim messages As New List(Of String)
-        Dim answering As Timer = Answer(messages)
+        Dim answering As Timer = AnswerYes(messages)
         CheckedIn(messages)
         mySaleMode = "A"
         myFormParameterStrC = "FO00001"          ' as Frm_roomstatus.ShowAdjustsale hands the folio over
@@ -213,12 +141,12 @@ Public Class SaleTests
     Public Sub CancelMarksTheFolioCancelled()
         Masters()
         Dim messages As New List(Of String)
-        Dim answering As Timer = Answer(messages)
+        Dim answering As Timer = AnswerYes(messages)
         CheckedIn(messages)
         Dim main As Frm_main = ShowMain()
         Try
             main.ToolsBtnSalecancel.PerformClick()
-            Dim sale As Frm_sale = SaleOf(main)
+            Dim sale As Frm_sale = Opened(Of Frm_sale)(main, 20)
             sale.TxtDocno.Text = "FO00001"
             LeaveBox(sale.TxtDocno)
             Assert.Equal("101", sale.GridViewRoom.GetRowCellValue(0, "Roomcode"))
@@ -230,7 +158,7 @@ Public Class SaleTests
             Assert.Equal("", sale.TxtDocno.Text)
         Finally
             answering.Dispose()
-            main.Dispose()
+            CloseMain()
         End Try
     End Sub
 
@@ -240,7 +168,7 @@ Public Class SaleTests
         Execute("Insert Into Stcodehead (Stcode, Stdes, Cuttype, Costtype, Stdcost, Stcount, Incomecode, Stquan, Totalstquan) Values ('W01', 'Water', 'Y', '1', 5, 'Bottle', 'I1', 10, 10)")
         Execute("Insert Into Stcodedetail (Stcode, Stitem, Usecount, Stcut, PriceA, PriceB, PriceC, PriceD, PriceE) Values ('W01', 1, 'Bottle', 1, 20, 20, 20, 20, 20)")
         Dim messages As New List(Of String)
-        Dim answering As Timer = Answer(messages)
+        Dim answering As Timer = AnswerYes(messages)
         mySaleMode = "I"
         myFormParameterStrC = "101"
         Dim sale As Frm_sale = CheckIn(New Frm_sale, 3)
@@ -262,7 +190,7 @@ Public Class SaleTests
     Public Sub RegistrationCardShowsTheRoomsGuests()
         Masters()
         Dim messages As New List(Of String)
-        Dim answering As Timer = Answer(messages)
+        Dim answering As Timer = AnswerYes(messages)
         mySaleMode = "I"
         myFormParameterStrC = "101"
         Dim sale As Frm_sale = CheckIn(New Frm_sale)
@@ -273,7 +201,7 @@ Public Class SaleTests
             Dim shown As Form = Preview()
             Assert.NotNull(shown)
             Try
-                Assert.Equal("บัตรลงทะเบียนผู้เข้าพัก", shown.Controls.Find("Title", True).Single().Text)
+                Assert.Equal("บัตรลงทะเบียนผู้เข้าพัก", Find(Of Control)(shown, "Title").Text)
                 Assert.Equal("John Smith", Cells(shown, "View_saleguest").Single()(4))
             Finally
                 shown.Close()
@@ -290,11 +218,11 @@ Public Class SaleTests
     ''' and the tables it offers) and the dialog is closed. Returns the preview window.
     ''' </summary>
     Private Shared Function PrintBill(ByVal stquan As Decimal, ByVal choose As Action(Of Frm_printbill), ByVal messages As List(Of String), Optional ByVal designed As List(Of String) = Nothing) As Form
-        Dim answering As Timer = Answer(messages,
+        Dim answering As Timer = AnswerYes(messages,
             Sub(window)
                 If window.GetType().Name = "StiDesignerForm" Then
-                    designed.Add(window.Controls.Find("Title", True).Single().Text)
-                    designed.AddRange(CType(window.Controls.Find("Data", True).Single(), TreeView).Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
+                    designed.Add(Find(Of Control)(window, "Title").Text)
+                    designed.AddRange(DesignerTables(window))
                     window.Close()
                 ElseIf TypeOf window Is Frm_printbill Then
                     Dim bill As Frm_printbill = CType(window, Frm_printbill)

@@ -1,41 +1,11 @@
 Imports System.IO
-Imports System.Reflection
 
 ''' <summary>
 ''' The start of BradaRen and its main window: TimerLogin_Tick connecting with DatabaseOption.txt
 ''' and showing the login, the login's password check, and a ribbon item opening its screen under
-''' CheckForm and OpenPermission. Frm_main is never shown: its Load would spend a start of the trial.
+''' CheckForm and OpenPermission. Frm_main's Load is never run: it would spend a start of the trial.
 ''' </summary>
 Public Class StartTests
-
-    ''' <summary>Hands each window that opens (a modal login or message box) to answerWindow once, after it shows.</summary>
-    Private Shared Function Answer(ByVal answerWindow As Action(Of Form)) As Timer
-        Dim seen As New HashSet(Of Form)
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick,
-            Sub()
-                For Each window As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                    Dim shown As Form = window
-                    If shown.Visible AndAlso seen.Add(shown) Then shown.BeginInvoke(Sub() answerWindow(shown))
-                Next
-            End Sub
-        timer.Start()
-        Return timer
-    End Function
-
-    ''' <summary>The text of a message box (Mono keeps it in msgbox_text), or Nothing for another window.</summary>
-    Private Shared Function MessageText(ByVal window As Form) As String
-        Dim field As FieldInfo = window.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-        Return If(field Is Nothing, Nothing, CStr(field.GetValue(window)))
-    End Function
-
-    Private Shared Sub WaitFor(ByVal done As Func(Of Boolean))
-        Dim until As Date = Now.AddSeconds(30)
-        Do Until done() OrElse Now > until
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
-    End Sub
 
     Private Shared Function OpenCount(ByVal name As String) As Integer
         Return Application.OpenForms.Cast(Of Form)().Count(Function(f) f.Name = name)
@@ -112,25 +82,18 @@ Public Class StartTests
     <InlineData(True, 1)>
     <InlineData(False, 0)>
     Public Sub RibbonItemOpensItsScreenOnceWhenPermitted(ByVal canopen As Boolean, ByVal opened As Integer)
-        Dim file As String = NewDatabase()
+        NewDatabase()
         Execute("Insert Into Permission (Personcode, Formname, Canopen, Canadd, Canedit, Candelete, Canprint, Candesign) Values (?, ?, ?, 1, 1, 1, 1, 1)",
                 "001", "Frm_nationcode", canopen)
-        Dim main As New Frm_main
+        Dim main As Frm_main = ShowMain()       ' the screens open inside it
         Try
-            main.DataStatus.Text = "C-Database Status : Access Database [ " & file & " ]"   ' as TimerLogin_Tick leaves it
-            ' The screens open inside the shown main window; its Load (the trial counter) is left out.
-            GetType(Form).GetEvent("Load").RemoveEventHandler(main, [Delegate].CreateDelegate(GetType(EventHandler), main, "Frm_main_Load"))
-            main.Show()
             main.mnuNationcode.PerformClick()
             main.mnuNationcode.PerformClick()
             Application.DoEvents()
 
             Assert.Equal(opened, OpenCount("Frm_nationcode"))
         Finally
-            For Each child As Form In main.MdiChildren
-                child.Close()
-            Next
-            main.Dispose()
+            CloseMain(screensFirst:=True)
         End Try
     End Sub
 

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The housekeeping and stock jobs of the main window: the cleaning sheet setting the rooms'
 ''' status, the repair sheet, goods received raising stock, stock issued lowering it at its cost,
@@ -8,83 +6,6 @@ Imports System.Reflection
 ''' </summary>
 Public Class StockTests
 
-    ''' <summary>
-    ''' Answers the windows a job opens: a message box is noted and answered Yes; any other window
-    ''' that shows (a seek dialog, a report window) is handed to answerWindow once.
-    ''' </summary>
-    Private Shared Function Answer(ByVal messages As List(Of String), Optional ByVal answerWindow As Action(Of Form) = Nothing) As Timer
-        Dim seen As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick,
-            Sub()
-                For Each window As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                    If Not window.Visible OrElse Not seen.Add(window) Then Continue For
-                    Dim field As FieldInfo = window.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-                    If field IsNot Nothing Then
-                        messages.Add(CStr(field.GetValue(window)))
-                        window.DialogResult = DialogResult.Yes
-                    ElseIf answerWindow IsNot Nothing Then
-                        Dim shown As Form = window
-                        shown.BeginInvoke(Sub() answerWindow(shown))
-                    End If
-                Next
-            End Sub
-        timer.Start()
-        Return timer
-    End Function
-
-    ''' <summary>
-    ''' Opens a screen as the user does: the main window, shown without its Load (the trial counter)
-    ''' as TimerLogin_Tick leaves it connected, then a click on the ribbon tab and on the screen's button.
-    ''' </summary>
-    Private Shared Function OpenFromMain(Of T As Form)(ByVal main As Frm_main, ByVal tab As DevComponents.DotNetBar.RibbonTabItem, ByVal button As Button) As T
-        main.DataStatus.Text = "C-Database Status : Access Database [ " & DatabaseFile & " ]"
-        GetType(Form).GetEvent("Load").RemoveEventHandler(main, [Delegate].CreateDelegate(GetType(EventHandler), main, "Frm_main_Load"))
-        main.Show()
-        tab.PerformClick()
-        button.PerformClick()
-        Return main.MdiChildren.OfType(Of T)().Single()
-    End Function
-
-    ''' <summary>Leaves a box, as tabbing out of it does.</summary>
-    Private Shared Sub LeaveBox(ByVal box As Control)
-        GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, {EventArgs.Empty})
-    End Sub
-
-    Private Shared Sub PressKey(ByVal form As Form, ByVal key As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {New KeyEventArgs(key)})
-    End Sub
-
-    Private Shared Sub SetCell(ByVal view As DevExpress.XtraGrid.Views.Grid.GridView, ByVal row As Integer, ByVal field As String, ByVal value As Object)
-        view.FocusedRowHandle = row
-        view.SetFocusedRowCellValue(view.Columns(field), value)
-    End Sub
-
-    ''' <summary>Searches in a seek dialog (its first search: today's documents, or every item) and
-    ''' double-clicks a row of what it found.</summary>
-    Private Shared Sub Pick(ByVal seek As Form, Optional ByVal row As Integer = 0)
-        Dim button As Control() = seek.Controls.Find("BtnSeek", True)
-        If button.Length > 0 Then CType(button(0), Button).PerformClick()
-        Dim cells As DataGridView = CType(seek.Controls.Find("GridControl", True)(0).Controls(0), DataGridView)
-        GetType(DataGridView).GetMethod("OnCellMouseDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(
-            cells, {New DataGridViewCellMouseEventArgs(0, row, 5, 5, New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))})
-    End Sub
-
-    ''' <summary>Clicks the button at the right of a grid cell (its lookup).</summary>
-    Private Shared Sub ClickCellButton(ByVal grid As DevExpress.XtraGrid.GridControl, ByVal row As Integer, ByVal field As String)
-        Dim cells As DataGridView = CType(grid.Controls(0), DataGridView)
-        Dim column As DataGridViewColumn = cells.Columns(field)
-        cells.CurrentCell = cells.Rows(row).Cells(column.Index)
-        GetType(DataGridView).GetMethod("OnCellMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(
-            cells, {New DataGridViewCellMouseEventArgs(column.Index, row, column.Width - 3, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))})
-    End Sub
-
-    ''' <summary>The rows of a report window's data band (a list named after the table), or -1 without one.</summary>
-    Private Shared Function ReportRows(ByVal window As Form, ByVal table As String) As Integer
-        Dim found As Control() = window.Controls.Find(table, True)
-        Return If(found.Length = 0, -1, CType(found(0), ListView).Items.Count)
-    End Function
-
     ''' <summary>An item with two units (a bottle; a pack of 12), tracked in stock.</summary>
     Private Shared Sub AddItem(ByVal stquan As Decimal)
         Execute("Insert Into Stcodehead (Stcode, Stdes, Stname, Cuttype, Costtype, Stdcost, Stcount, Stquan, Totalstquan) " &
@@ -92,38 +13,14 @@ Public Class StockTests
         Execute("Insert Into Stcodedetail (Stcode, Stitem, Usecount, Stcut, PriceA) Values ('W01', 1, 'ขวด', 1, 10), ('W01', 2, 'แพ็ค', 12, 100)")
     End Sub
 
-    ''' <summary>Prints (F5) the document on the form: the rows of the table in the report window, which is then closed.</summary>
-    Private Shared Function Print(ByVal form As Form, ByVal table As String) As Integer
-        PressKey(form, Keys.F5)
-        Dim preview As Form = Application.OpenForms.OfType(Of Stimulsoft.Report.StiPreviewForm)().Single()
-        Print = ReportRows(preview, table)
-        preview.Close()
-    End Function
-
-    ''' <summary>Designs (F6) the form's report: the title of the template the designer opens, which is then closed.</summary>
-    Private Shared Function Design(ByVal form As Form) As String
-        Dim title As String = Nothing
-        Dim designing As Timer = Answer(New List(Of String),
-            Sub(w)
-                If TypeOf w Is Stimulsoft.Report.StiDesignerForm Then
-                    title = w.Controls.Find("Title", True)(0).Text
-                    w.Close()
-                End If
-            End Sub)
-        PressKey(form, Keys.F6)
-        designing.Dispose()
-        Return title
-    End Function
-
     <Fact>
     Public Sub HousekeepingSheetSetsRoomStatusAndIsFoundEditedAndDeleted()
         NewDatabase()
         Execute("Insert Into Roomcode (Roomcode, Roomtypecode, Roomtypedes, Roomstatus) Values ('101', 'STD', 'Standard', 'VAC')")
         Dim messages As New List(Of String)
-        Dim answering As Timer = Answer(messages, Sub(w) If TypeOf w Is Frm_seekhousekeeping Then Pick(w))
-        Dim main As New Frm_main
+        Dim answering As Timer = AnswerYes(messages, Sub(w) If TypeOf w Is Frm_seekhousekeeping Then Pick(w))
         Try
-            Dim sheet As Frm_housekeeping = OpenFromMain(Of Frm_housekeeping)(main, main.RibbonTabItem2, main.ToolsBtnHousekeeping)
+            Dim sheet As Frm_housekeeping = OpenScreen(Of Frm_housekeeping)(Function(main) main.RibbonTabItem2, Function(main) main.ToolsBtnHousekeeping)
             sheet.BtnAutorun.PerformClick()
             Assert.Equal("HK00001", sheet.TxtDocno.Text)
             sheet.TxtPersoncode.Text = "001"
@@ -155,7 +52,7 @@ Public Class StockTests
             Assert.All(messages, Sub(m) Assert.EndsWith("?", m))    ' questions only, no error
         Finally
             answering.Dispose()
-            main.Dispose()
+            CloseMain()
         End Try
     End Sub
 
@@ -164,10 +61,9 @@ Public Class StockTests
         NewDatabase()
         Execute("Insert Into Roomcode (Roomcode, Roomtypecode, Roomtypedes) Values ('201', 'DLX', 'Deluxe')")
         Dim messages As New List(Of String)
-        Dim answering As Timer = Answer(messages, Sub(w) If TypeOf w Is Frm_seekroomrepair Then Pick(w))
-        Dim main As New Frm_main
+        Dim answering As Timer = AnswerYes(messages, Sub(w) If TypeOf w Is Frm_seekroomrepair Then Pick(w))
         Try
-            Dim sheet As Frm_roomrepair = OpenFromMain(Of Frm_roomrepair)(main, main.RibbonTabItem2, main.ToolsBtnRoomrepair)
+            Dim sheet As Frm_roomrepair = OpenScreen(Of Frm_roomrepair)(Function(main) main.RibbonTabItem2, Function(main) main.ToolsBtnRoomrepair)
             sheet.BtnAutorun.PerformClick()
             Assert.Equal("RP00001", sheet.TxtDocno.Text)
             sheet.TxtPersoncode.Text = "001"
@@ -194,7 +90,7 @@ Public Class StockTests
             Assert.All(messages, Sub(m) Assert.EndsWith("?", m))
         Finally
             answering.Dispose()
-            main.Dispose()
+            CloseMain()
         End Try
     End Sub
 
@@ -204,14 +100,13 @@ Public Class StockTests
         AddItem(5D)
         Execute("Insert Into Apcode (Apcode, Apname, Apaddr1, Apaddr2) Values ('S01', 'ร้านน้ำดี', 'ถนนหนึ่ง', 'เมือง')")
         Dim messages As New List(Of String)
-        Dim answering As Timer = Answer(messages,
+        Dim answering As Timer = AnswerYes(messages,
             Sub(w)
                 If TypeOf w Is Frm_seekstcode OrElse TypeOf w Is Frm_seekrecvst Then Pick(w)
-                If TypeOf w Is Frm_seekstcount Then Pick(w, 1)         ' the pack of 12
+                If TypeOf w Is Frm_seekstcount Then ClickRow(CType(w, Frm_seekstcount).GridControl, 1, True)   ' the pack of 12 (a list without a search)
             End Sub)
-        Dim main As New Frm_main
         Try
-            Dim receipt As Frm_recvst = OpenFromMain(Of Frm_recvst)(main, main.RibbonTabItem3, main.ToolsBtnRecvst)
+            Dim receipt As Frm_recvst = OpenScreen(Of Frm_recvst)(Function(main) main.RibbonTabItem3, Function(main) main.ToolsBtnRecvst)
             receipt.BtnAutorun.PerformClick()
             Assert.Equal("RC00001", receipt.TxtDocno.Text)
             receipt.TxtApcode.Text = "S01"
@@ -251,7 +146,7 @@ Public Class StockTests
             Assert.All(messages, Sub(m) Assert.EndsWith("?", m))
         Finally
             answering.Dispose()
-            main.Dispose()
+            CloseMain()
         End Try
     End Sub
 
@@ -264,13 +159,12 @@ Public Class StockTests
         Execute("Insert Into Recvsthead (Docno, Days, Totalall) Values ('RC00009', ?, 60)", Now.Date.AddDays(-1))
         Execute("Insert Into Recvstdetail (Docno, Stcode, Stitem, Stcut, Quan, Addquan, Cost, Amount) Values ('RC00009', 'W01', 2, 12, 1, 12, 60, 60)")
         Dim messages As New List(Of String)
-        Dim answering As Timer = Answer(messages,
+        Dim answering As Timer = AnswerYes(messages,
             Sub(w)
                 If TypeOf w Is Frm_seekopen OrElse TypeOf w Is Frm_seekopencode Then Pick(w)
             End Sub)
-        Dim main As New Frm_main
         Try
-            Dim issue As Frm_open = OpenFromMain(Of Frm_open)(main, main.RibbonTabItem3, main.ToolsBtnOpen)
+            Dim issue As Frm_open = OpenScreen(Of Frm_open)(Function(main) main.RibbonTabItem3, Function(main) main.ToolsBtnOpen)
             issue.BtnAutorun.PerformClick()
             Assert.Equal("OP00001", issue.TxtDocno.Text)
             issue.TxtPersoncode.Text = "001"
@@ -304,7 +198,7 @@ Public Class StockTests
             Assert.All(messages, Sub(m) Assert.EndsWith("?", m))
         Finally
             answering.Dispose()
-            main.Dispose()
+            CloseMain()
         End Try
     End Sub
 
@@ -314,10 +208,9 @@ Public Class StockTests
         AddItem(20D)
         Execute("Insert Into Roomcode (Roomcode, Roomtypecode, Roomtypedes) Values ('101', 'STD', 'Standard')")
         Dim messages As New List(Of String)
-        Dim answering As Timer = Answer(messages, Sub(w) If TypeOf w Is Frm_seekopenstroom Then Pick(w))
-        Dim main As New Frm_main
+        Dim answering As Timer = AnswerYes(messages, Sub(w) If TypeOf w Is Frm_seekopenstroom Then Pick(w))
         Try
-            Dim slip As Frm_openstroom = OpenFromMain(Of Frm_openstroom)(main, main.RibbonTabItem3, main.ToolsBtnOpenstroom)
+            Dim slip As Frm_openstroom = OpenScreen(Of Frm_openstroom)(Function(main) main.RibbonTabItem3, Function(main) main.ToolsBtnOpenstroom)
             slip.BtnAutorun.PerformClick()
             Assert.Equal("OR00001", slip.TxtDocno.Text)
             slip.TxtPersoncode.Text = "001"
@@ -356,7 +249,7 @@ Public Class StockTests
             Assert.All(messages, Sub(m) Assert.EndsWith("?", m))
         Finally
             answering.Dispose()
-            main.Dispose()
+            CloseMain()
         End Try
     End Sub
 

@@ -113,7 +113,7 @@ Public Class SystemTests
         Execute("Update Company Set Logclear=7")
         For Each offset As Integer In {-30, -6, -5, 0}
             Execute("Insert Into Programlog (Systemevent, Refdoc, Days, Times, Eventdata, Usercode) Values ('RE', ?, ?, '09:00', 'A', '001')",
-                    "R" & offset, Now.Date.AddDays(offset).ToString("yyyy-MM-dd HH:mm:ss"))
+                    "R" & offset, Day(offset))
         Next
         mySN = "120-240-130-407"
         Dim login As New Frm_login
@@ -260,7 +260,7 @@ Public Class SystemTests
             Item(main, "ToolsBtnPremit").PerformClick()
             Dim rights As Frm_premission = main.MdiChildren.OfType(Of Frm_premission)().Single()
             rights.TxtPersoncode.Text = "001"
-            GetType(Frm_premission).GetMethod("TxtPersoncode_Leave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rights, {rights, EventArgs.Empty})
+            Leave(rights, "TxtPersoncode_Leave")
             ' A click in the first row's "add" box (the mouse puts the focus in the grid first).
             Dim cells As DataGridView = CType(rights.GridControl.Controls(0), DataGridView)
             Dim box As Rectangle = cells.GetCellDisplayRectangle(cells.Columns("Canadd").Index, 0, False)

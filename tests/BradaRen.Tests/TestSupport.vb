@@ -81,6 +81,11 @@ Public Module TestSupport
         Return DatabaseFile
     End Function
 
+    ''' <summary>A day from today as the database keeps it (yyyy-MM-dd 00:00:00).</summary>
+    Public Function Day(ByVal offset As Integer) As String
+        Return Now.Date.AddDays(offset).ToString("yyyy-MM-dd HH:mm:ss")
+    End Function
+
     ''' <summary>Runs a statement on the test database directly (to arrange rows); ? takes the values.</summary>
     Public Sub Execute(ByVal sql As String, ByVal ParamArray values() As Object)
         ReadValue(sql, values)
@@ -100,5 +105,31 @@ Public Module TestSupport
             End Using
         End Using
     End Function
+
+    ' Statements through the program's own connection (myModule.myConn, opened by the caller). The
+    ' OleDb classes can't be named here, the framework declares them too: commands are made beside
+    ' myConn's class.
+
+    Public Function Command(ByVal sql As String, ByVal ParamArray values() As Object) As Object
+        Dim cmd As Object = Activator.CreateInstance(myModule.myConn.GetType().Assembly.GetType("System.Data.OleDb.OleDbCommand"))
+        cmd.CommandText = sql
+        cmd.Connection = myModule.myConn
+        For Each value As Object In values
+            cmd.Parameters.AddWithValue("?", value)
+        Next
+        Return cmd
+    End Function
+
+    Public Function Query(ByVal sql As String, ByVal ParamArray values() As Object) As Object
+        Dim reader As Object = Command(sql, values).ExecuteReader()
+        reader.Read()
+        Dim value As Object = If(reader.HasRows, reader(0), Nothing)
+        reader.Close()
+        Return value
+    End Function
+
+    Public Sub Run(ByVal sql As String, ByVal ParamArray values() As Object)
+        Command(sql, values).ExecuteNonQuery()
+    End Sub
 
 End Module
