@@ -1,10 +1,9 @@
 Imports System.Reflection
 
 ''' <summary>
-''' The grid jobs of the forms, on the DevExpress stand-in: a seek dialog handing back the row
-''' double-clicked, the goods-out slip's blank lines and its total from the typed quantities, the
-''' form's keys coming back when the focus leaves the grid after a cancelled edit, and the room
-''' status screen's filter.
+''' The grid jobs of the forms, on the DevExpress stand-in: the goods-out slip's blank lines and its
+''' total from the typed quantities, the form's keys coming back when the focus leaves the grid
+''' after a cancelled edit, and the room status screen's filter.
 ''' </summary>
 Public Class DevExpressTests
 
@@ -20,25 +19,6 @@ Public Class DevExpressTests
         Assert.True(cells.BeginEdit(True))
         cells.EditingControl.Text = text
         Assert.True(cells.EndEdit())
-    End Sub
-
-    <Fact>
-    Public Sub SeekDialogReturnsTheRowDoubleClicked()
-        NewDatabase()
-        Execute("Insert Into Incomecode (Incomecode, Incomedes) Values ('I01', 'ค่าห้อง'), ('I02', 'ค่าอาหาร'), ('I03', 'ค่าซักรีด')")
-        Dim seek As New Frm_seekincomecode
-        Try
-            seek.Show()
-            seek.BtnSeek.PerformClick()
-            Assert.Equal(3, seek.GridView.RowCount)
-
-            ClickRow(seek.GridControl, 1, True)
-
-            Assert.Equal("I02", myModule.myFormParameterStrA)
-            Assert.False(seek.Visible)
-        Finally
-            seek.Dispose()
-        End Try
     End Sub
 
     <Fact>

@@ -57,10 +57,12 @@ Public Class SaleTests
         Dim answering As Timer = AnswerYes(messages)
         Dim main As Frm_main = ShowMain()
         Try
-            myFormParameterStrC = "101"          ' as Frm_roomstatus.ShowCheckIN hands the room over
-            mySaleMode = "I"
-            main.TimerSale.Interval = 10
-            main.TimerSale.Enabled = True
+            main.BtnQ2.PerformClick()
+            Dim board As Frm_roomstatus = main.MdiChildren.OfType(Of Frm_roomstatus)().Single()
+            ClickRow(board.GridControl, 0)
+            board.ToolStripIN.PerformClick()
+            Assert.Equal("101|I", myFormParameterStrC & "|" & mySaleMode)
+            Assert.True(main.TimerSale.Enabled)
             Dim sale As Frm_sale = Opened(Of Frm_sale)(main, 20)
             Assert.Equal("101", sale.GridViewRoom.GetFocusedRowCellValue("Roomcode"))
             CheckIn(sale)
@@ -75,7 +77,7 @@ Public Class SaleTests
             Assert.Equal("OCC", ReadValue("Select Roomstatus From Roomcode Where Roomcode='101'"))
         Finally
             answering.Dispose()
-            CloseMain()
+            CloseMain(screensFirst:=True)
         End Try
     End Sub
 
