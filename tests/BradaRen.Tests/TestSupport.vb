@@ -43,6 +43,8 @@ Public Module TestSupport
         myModule.myStrConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & DatabaseFile
         myModule.myConn = Activator.CreateInstance(myModule.myConn.GetType(), myModule.myStrConn)
 
+        ' Login writes the business day into the Company row (Frm_login.SetCompany).
+        Execute("Update Company Set Transdays=?", Now.Date)
         myModule.myUserCode = "001"
         myModule.myUserName = "Admin"
         myModule.myCompanyName = "Example Hospitality Systems Co."

@@ -1,4 +1,5 @@
--- The rows needed to start and log in: the company settings (the defaults Frm_main starts with),
+-- The rows needed to start and log in: the company settings (the defaults Frm_main starts with;
+-- no business day yet, so the first login offers today, Frm_login.ShowTransdays),
 -- one user who may log in (code 001, password admin) and the running numbers of the documents.
 INSERT INTO Company (Companyname, CompanySname, Companyaddr1, Companyaddr2, Companytel,
   Companyfax, Companymail, Companyweb, Companytax, Companyreg, Settax, Taxrate, Runningdoc,
@@ -8,7 +9,7 @@ INSERT INTO Company (Companyname, CompanySname, Companyaddr1, Companyaddr2, Comp
 VALUES ('Example Hospitality Systems Co.', 'EH', '123 ถนนตัวอย่าง ตำบลตัวอย่าง',
   'อำเภอตัวอย่าง จังหวัดตัวอย่าง 10000', '02-5550100', '02-5550101',
   'info@examplehospitality.example', 'http://www.examplehospitality.example', '0 00 0 00000 0',
-  'REG-0000', '1', 7, 'Y', 5, '2006-01-01 00:00:00', '2006-01-01 00:00:00', 'Y', '1', '', 'Y',
+  'REG-0000', '1', 7, 'Y', 5, '2006-01-01 00:00:00', NULL, 'Y', '1', '', 'Y',
   '', 'Y', '', 'Y', '1', '', 'Y', '06:00', '12:00', '3', 'N', 0);
 
 INSERT INTO Personcode (Personcode, Persontitle, Personname, Passwords, Prguser)
