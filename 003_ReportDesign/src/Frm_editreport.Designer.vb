@@ -290,6 +290,7 @@ Partial Class Frm_editreport
         Me.Controls.Add(Me.PictureBoxBg)
         Me.Controls.Add(Me.ToolStrip)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
         Me.MaximizeBox = False
         Me.Name = "Frm_editreport"
         Me.ShowInTaskbar = False

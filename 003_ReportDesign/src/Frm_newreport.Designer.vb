@@ -245,6 +245,7 @@ Partial Class Frm_newreport
         Me.Controls.Add(Me.PictureBoxBg)
         Me.Controls.Add(Me.ToolStrip)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
         Me.MaximizeBox = False
         Me.Name = "Frm_newreport"
         Me.ShowInTaskbar = False

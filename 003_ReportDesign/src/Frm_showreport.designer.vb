@@ -294,6 +294,7 @@ Partial Class Frm_showreport
         Me.Controls.Add(Me.PictureBoxBg)
         Me.Controls.Add(Me.ToolStrip)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
         Me.MaximizeBox = False
         Me.Name = "Frm_showreport"
         Me.ShowInTaskbar = False

@@ -179,7 +179,8 @@ Public Class JobTests
                 Find(Of Button)(designer, "Save").PerformClick()
                 Find(Of Button)(designer, "Close").PerformClick()
             End Sub)
-        form.ToolStripEdit.PerformClick()
+        form.TxtTbName.Focus()
+        PressKey(form.ActiveControl, Keys.F3)
 
         Assert.Empty(messages)
         Assert.Equal({"Company"}, registered)

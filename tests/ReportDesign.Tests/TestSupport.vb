@@ -99,6 +99,16 @@ Public Module TestSupport
         Return True
     End Function
 
+    ''' <summary>
+    ''' Presses a key in a control as the keyboard does: the message loop's preprocessing, then the
+    ''' key-down message to the control, which its form sees first only with KeyPreview.
+    ''' </summary>
+    Public Sub PressKey(ByVal control As Control, ByVal key As Keys)
+        Dim message As Message = Message.Create(control.Handle, &H100, New IntPtr(key), IntPtr.Zero)
+        If control.PreProcessMessage(message) Then Return
+        GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {message})
+    End Sub
+
     ''' <summary>A control of a window by its name (the stand-ins' windows name theirs).</summary>
     Public Function Find(Of T As Control)(ByVal window As Form, ByVal name As String) As T
         Return CType(window.Controls.Find(name, True).Single(), T)
