@@ -15,9 +15,12 @@ Public Class ReportFormsTests
         End Try
     End Function
 
-    <Fact>
-    Public Sub ProgramLogListsTheEventsWrittenOnTheDays()
-        NewDatabase()
+    ''' <summary>The day is written as CheckDate's text and found by SeekDate's literal, on an Access and on a SQL Server database.</summary>
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub ProgramLogListsTheEventsWrittenOnTheDays(ByVal sqlServer As Boolean)
+        NewDatabase(sqlServer)
         ' Written as Frm_roomtrans.5.vb SaveLog writes it: the day as CheckDate text, the time as Timenow.
         myConn.Open()
         Run("Insert Into Programlog(Systemevent,Refdoc,Days,Times,Eventdata,Usercode) Values (?,?,?,?,?,?)", "SA", "S0001", CheckDate(Date.Now), Timenow(), "T", "001")

@@ -155,9 +155,9 @@ Public Class StockTests
         NewDatabase()
         AddItem(20D)
         Execute("Insert Into Opencode (Opencode, Opendes) Values ('K', 'ครัว')")
-        ' An earlier receipt of a pack of 12 for 60: the average cost of a bottle is 5.
-        Execute("Insert Into Recvsthead (Docno, Days, Totalall) Values ('RC00009', ?, 60)", Now.Date.AddDays(-1))
-        Execute("Insert Into Recvstdetail (Docno, Stcode, Stitem, Stcut, Quan, Addquan, Cost, Amount) Values ('RC00009', 'W01', 2, 12, 1, 12, 60, 60)")
+        ' An earlier receipt of a pack of 12 for 66: the average cost of a bottle is 5.50.
+        Execute("Insert Into Recvsthead (Docno, Days, Totalall) Values ('RC00009', ?, 66)", Now.Date.AddDays(-1))
+        Execute("Insert Into Recvstdetail (Docno, Stcode, Stitem, Stcut, Quan, Addquan, Cost, Amount) Values ('RC00009', 'W01', 2, 12, 1, 12, 66, 66)")
         Dim messages As New List(Of String)
         Dim answering As Timer = AnswerYes(messages,
             Sub(w)
@@ -173,13 +173,13 @@ Public Class StockTests
             Assert.Equal("K", issue.TxtOpencode.Text)
             issue.TxtJobno.Text = "J-7"
             SetCell(issue.GridView, 0, "Stcode", "W01")
-            Assert.Equal(5D, CDec(issue.GridView.GetRowCellValue(0, "Cost")))
+            Assert.Equal(5.5D, CDec(issue.GridView.GetRowCellValue(0, "Cost")))
             SetCell(issue.GridView, 0, "Quan", 3D)
-            Assert.Equal(15D, issue.TxtTotalall.Value)
+            Assert.Equal(16.5D, issue.TxtTotalall.Value)
             issue.ToolStripSave.PerformClick()
             Assert.Equal(17D, CDec(ReadValue("Select Stquan From Stcodehead Where Stcode='W01'")))
             Assert.Equal(17D, CDec(ReadValue("Select Totalstquan From Stcodehead Where Stcode='W01'")))
-            Assert.Equal("K|J-7|3|15", ReadValue("Select Opencode || '|' || Jobno || '|' || Cutquan || '|' || Totalall From View_open Where Docno='OP00001'"))
+            Assert.Equal("K|J-7|3|16.5", ReadValue("Select Opencode || '|' || Jobno || '|' || Cutquan || '|' || Totalall From View_open Where Docno='OP00001'"))
 
             issue.BtnSeekcode.PerformClick()
             Assert.Equal("E", ChkMode(issue.Text))

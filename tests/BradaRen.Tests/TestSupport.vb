@@ -18,14 +18,16 @@ Public Module TestSupport
 
     ''' <summary>
     ''' Builds a new database file from Database/*.sql in a temp folder and points myModule at it
-    ''' as TimerLogin_Tick does for an Access database, then sets the session as login leaves it
-    ''' for user 001 (Frm_main_Load's defaults, which are also the shipped Company row). Returns
-    ''' the file.
+    ''' as TimerLogin_Tick does for an Access database (or for a SQL Server one, when asked: the
+    ''' catalog BradaRenSql, the file BradaRenSql.mdb in the program's folder), then sets the
+    ''' session as login leaves it for user 001 (Frm_main_Load's defaults, which are also the
+    ''' shipped Company row). Returns the file.
     ''' </summary>
-    Public Function NewDatabase() As String
-        Dim folder As String = Path.Combine(Path.GetTempPath(), "BradaRen.Tests", Guid.NewGuid().ToString("N"))
+    Public Function NewDatabase(Optional ByVal sqlServer As Boolean = False) As String
+        Dim folder As String = If(sqlServer, TestFolder, Path.Combine(Path.GetTempPath(), "BradaRen.Tests", Guid.NewGuid().ToString("N")))
         Directory.CreateDirectory(folder)
-        DatabaseFile = Path.Combine(folder, "BradaRen.mdb")
+        DatabaseFile = Path.Combine(folder, If(sqlServer, "BradaRenSql.mdb", "BradaRen.mdb"))
+        IO.File.Delete(DatabaseFile)
         Dim sql As New Text.StringBuilder
         For Each file As String In Directory.GetFiles(Path.Combine(TestFolder, "Database"), "*.sql").OrderBy(Function(f) f)
             sql.AppendLine(IO.File.ReadAllText(file))
@@ -39,8 +41,9 @@ Public Module TestSupport
         End Using
 
         If myModule.myConn IsNot Nothing Then myModule.myConn.Close()
-        myModule.myDatabasetype = 0
-        myModule.myStrConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & DatabaseFile
+        myModule.myDatabasetype = If(sqlServer, 1, 0)
+        myModule.myStrConn = If(sqlServer, "Provider=sqloledb;Data Source=localhost;Initial Catalog=BradaRenSql;Persist Security Info=True;User ID=sa;Password=",
+                                "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & DatabaseFile)
         myModule.myConn = Activator.CreateInstance(myModule.myConn.GetType(), myModule.myStrConn)
 
         ' Login writes the business day into the Company row (Frm_login.SetCompany).
@@ -122,8 +125,8 @@ Public Module TestSupport
         Return cmd
     End Function
 
-    Public Function Query(ByVal sql As String, ByVal ParamArray values() As Object) As Object
-        Dim reader As Object = Command(sql, values).ExecuteReader()
+    Public Function Query(ByVal sql As String) As Object
+        Dim reader As Object = Command(sql).ExecuteReader()
         reader.Read()
         Dim value As Object = If(reader.HasRows, reader(0), Nothing)
         reader.Close()
