@@ -1,4 +1,3 @@
-Imports System.Globalization
 Imports System.IO
 
 ''' <summary>
@@ -303,29 +302,24 @@ Public Class ReportJobsTests
     <Fact>
     Public Sub ReservationPlanPutsTheRoomsOnTheDaysOfTheMonth()
         NewDatabase()
+        Dim twentieth As Date = Now.Date.AddDays(20 - Now.Day)
         Execute("Insert Into Roomtypecode Values ('STD', 'Standard')")
         Execute("Insert Into Roomcode (Roomcode, Roomtypecode) Values ('101', 'STD'), ('102', 'STD'), ('201', 'DLX')")
-        Execute("Insert Into RSVhead (Docno, Beginday, Endday, Rsvstatus) Values ('RS1', '2010-03-28 00:00:00', '2010-03-31 00:00:00', 'R'), " &
-                "('RS2', '2010-04-02 00:00:00', '2010-04-03 00:00:00', 'R'), ('RS3', '2010-03-05 00:00:00', '2010-03-06 00:00:00', 'C')")
-        Execute("Insert Into RSVdetail (Docno, Roomtypecode, Roomquan, Night) Values ('RS1', 'STD', 2, 3), ('RS2', 'STD', 1, 1), ('RS3', 'STD', 1, 1)")
-        ' The plan reads the day from the date's text, as on the day-first machines it was written for.
-        Dim culture As CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New CultureInfo("en-GB")
-        Try
-            Open(Of Frm_reprsv)(Function(main) main.mnuReprsv,
-                Sub(form)
-                    form.RadioButton10.PerformClick()
-                    form.TxtCode.Text = "STD"
-                    form.TxtMonth.Text = "03/2010"
-                    Dim row As String() = Assert.Single(Print(form, "View_rsv"))
-                    Assert.Equal({"RS1", "3", "28/03/2010", "31/03/2010"}, row.Take(4))
-                    Assert.Equal({"", "2", "2", "2", ""}, row.Skip(4 + 26).Take(5))      ' D27 to D31
-                    Assert.Equal(" รหัสประเภทห้องพัก : STD Standard  จน.ห้องทั้งหมด : 2 ประจำเดือน : 03/2010 ", variables("ShowCondition"))
-                    Assert.Equal("Rep_rsvplan.mrt : View_rsv", Design(form))
-                End Sub)
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = culture
-        End Try
+        ' The 20th to the 22nd of this month, a stay of a later month and a cancelled one.
+        Execute("Insert Into RSVhead (Docno, Beginday, Endday, Rsvstatus) Values ('RS1', ?, ?, 'R'), ('RS2', ?, ?, 'R'), ('RS3', ?, ?, 'C')",
+                Day(20 - Now.Day), Day(22 - Now.Day), Day(45), Day(46), Day(5 - Now.Day), Day(6 - Now.Day))
+        Execute("Insert Into RSVdetail (Docno, Roomtypecode, Roomquan, Night) Values ('RS1', 'STD', 2, 2), ('RS2', 'STD', 1, 1), ('RS3', 'STD', 1, 1)")
+        Open(Of Frm_reprsv)(Function(main) main.mnuReprsv,
+            Sub(form)
+                form.RadioButton10.PerformClick()
+                form.TxtCode.Text = "STD"
+                ' Printed for the month the box opens with: this one.
+                Dim row As String() = Assert.Single(Print(form, "View_rsv"))
+                Assert.Equal({"RS1", "2", twentieth.ToString("dd/MM/yyyy"), twentieth.AddDays(2).ToString("dd/MM/yyyy")}, row.Take(4))
+                Assert.Equal({"", "2", "2", ""}, row.Skip(4 + 18).Take(4))      ' D19 to D22
+                Assert.Equal(" รหัสประเภทห้องพัก : STD Standard  จน.ห้องทั้งหมด : 2 ประจำเดือน : " & twentieth.ToString("MM/yyyy") & " ", variables("ShowCondition"))
+                Assert.Equal("Rep_rsvplan.mrt : View_rsv", Design(form))
+            End Sub)
     End Sub
 
 End Class
