@@ -73,10 +73,6 @@ Partial Public Class Frm_sale
                 If GridViewRoom.RowCount = 1 Then DecCount = 1
                 ChkRoomno = FuncCalRoomremain(mRoomtype, DecCount, mRoomcode, TxtRsvdocno.Text)
                 GridViewRoom.FocusedRowHandle = lCurRec
-                If myModule.mySaleMode = "A" Or myModule.mySaleMode = "O" Then
-                    GridViewRoom.MoveLast()
-                    GridViewRoom.DeleteRow(GridViewRoom.FocusedRowHandle)
-                End If
             Else
                 ' An unknown code skips the availability count, but the rate query below still
                 ' runs.

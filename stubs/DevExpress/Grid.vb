@@ -104,6 +104,49 @@ Namespace DevExpress.XtraGrid
             OnKeyDown(e)
         End Sub
 
+        ' Mono raises Enter also on the nearest parent the focus moves within when that parent is not
+        ' a ContainerControl (a tab page, the tab control), although the focus never left it; WinForms
+        ' raises Enter only when the focus comes in from outside. Once its form is on screen, the grid
+        ' has the Enter handlers of the form's containers run only then: after the container's Leave.
+        Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            EnterFromOutside.Mend(FindForm())
+        End Sub
+
+        Private Class EnterFromOutside
+            Private Shared ReadOnly EnterKey As Reflection.FieldInfo = GetType(Control).GetField("EnterEvent", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic)
+            Private Shared ReadOnly EventsOf As Reflection.PropertyInfo = GetType(System.ComponentModel.Component).GetProperty("Events", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            Private ReadOnly mHandler As EventHandler
+            Private mInside As Boolean
+
+            Private Sub New(ByVal control As Control, ByVal handler As EventHandler)
+                mHandler = handler
+                mInside = control.ContainsFocus
+                AddHandler control.Leave, Sub(s, e) mInside = False
+            End Sub
+
+            Private Sub Raise(ByVal sender As Object, ByVal e As EventArgs)
+                If mInside Then Return
+                mInside = True
+                mHandler(sender, e)
+            End Sub
+
+            Friend Shared Sub Mend(ByVal parent As Control)
+                If parent Is Nothing OrElse EnterKey Is Nothing Then Return
+                Dim key As Object = EnterKey.GetValue(Nothing)
+                For Each c As Control In parent.Controls
+                    If c.Controls.Count = 0 Then Continue For
+                    Dim events As System.ComponentModel.EventHandlerList = CType(EventsOf.GetValue(c), System.ComponentModel.EventHandlerList)
+                    Dim handler As EventHandler = TryCast(events(key), EventHandler)
+                    If handler IsNot Nothing AndAlso Not Array.Exists(handler.GetInvocationList(), Function(d) TypeOf d.Target Is EnterFromOutside) Then
+                        events.RemoveHandler(key, handler)
+                        events.AddHandler(key, New EventHandler(AddressOf New EnterFromOutside(c, handler).Raise))
+                    End If
+                    Mend(c)
+                Next
+            End Sub
+        End Class
+
         Protected Overrides Sub OnTabStopChanged(ByVal e As EventArgs)
             MyBase.OnTabStopChanged(e)
             mGrid.TabStop = TabStop
@@ -265,6 +308,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private Const InvalidRow As Integer = Integer.MinValue
         Private mRows As System.Data.DataView
         Private mFocused As Integer = InvalidRow
+        Private mNewRow As System.Data.DataRow
 
         Public ReadOnly Property Columns As DevExpress.XtraGrid.Columns.GridColumnCollection
         Public Event CellValueChanged As CellValueChangedEventHandler
@@ -322,6 +366,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Get
             Set(ByVal value As Integer)
                 If value < 0 OrElse value >= RowCount Then Return
+                If RowAt(value) IsNot mNewRow Then mNewRow = Nothing
                 mFocused = value
                 If GridControl IsNot Nothing Then GridControl.Display.ShowFocused()
             End Set
@@ -382,14 +427,17 @@ Namespace DevExpress.XtraGrid.Views.Base
                 value = DBNull.Value
             End If
             row(field) = value
+            If row Is mNewRow Then mNewRow = Nothing
             RaiseEvent CellValueChanged(Me, New CellValueChangedEventArgs(column, row(field)))
         End Sub
 
-        ''' <summary>Adds a blank row to the bound table and focuses it.</summary>
+        ''' <summary>Adds a blank row to the bound table and focuses it. While the focused row is the
+        ''' one the last call added and nothing has been written into it yet, the call does nothing.</summary>
         Public Sub AddNewRow()
-            If mRows Is Nothing Then Return
+            If mRows Is Nothing OrElse (mNewRow IsNot Nothing AndAlso RowAt(mFocused) Is mNewRow) Then Return
             Dim row As System.Data.DataRow = mRows.Table.NewRow()
             mRows.Table.Rows.Add(row)
+            mNewRow = row
             For i As Integer = RowCount - 1 To 0 Step -1
                 If mRows(i).Row Is row Then
                     FocusedRowHandle = i

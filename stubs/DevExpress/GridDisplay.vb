@@ -287,10 +287,16 @@ Namespace DevExpress.XtraGrid
         ' Mono takes a cell editor away (Escape, Enter) without first giving the focus back to the grid,
         ' so the form would pass it on to its next control and the grid's Leave (the view's LostFocus)
         ' never come: while the editor is still the form's active control, the grid takes the focus.
+        ' The form's active control (Mono's field) is the grid first, as when the focus goes from the
+        ' editor to the grid: from an editor no longer in the grid Mono would raise Enter on each of
+        ' the grid's containers (a tab page, the tab control), as if the focus came in from outside.
         Protected Overrides Sub OnControlRemoved(ByVal e As ControlEventArgs)
             MyBase.OnControlRemoved(e)
             Dim form As ContainerControl = TryCast(GetContainerControl(), ContainerControl)
-            If form IsNot Nothing AndAlso form.ActiveControl Is e.Control Then Focus()
+            If form Is Nothing OrElse form.ActiveControl IsNot e.Control Then Return
+            Dim active As Reflection.FieldInfo = GetType(ContainerControl).GetField("active_control", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            If active IsNot Nothing Then active.SetValue(form, Me)
+            Focus()
         End Sub
 
         ' Keys typed in a cell editor reach the view's KeyDown too; a function key (F2 save...)

@@ -138,6 +138,13 @@ Public Module MainWindow
         view.SetFocusedRowCellValue(view.Columns(field), value)
     End Sub
 
+    ''' <summary>Clicks a button as the mouse does: the button takes the focus, then its Click runs.</summary>
+    Public Sub ClickButton(ByVal button As Button)
+        button.Focus()
+        Application.DoEvents()
+        button.PerformClick()
+    End Sub
+
     ''' <summary>Clicks a row of a grid on screen (a double click when asked), as the mouse does.</summary>
     Public Sub ClickRow(ByVal grid As Control, ByVal row As Integer, Optional ByVal twice As Boolean = False)
         Dim cells As DataGridView = CType(grid.Controls(0), DataGridView)

@@ -4,37 +4,56 @@
 ''' </summary>
 Public Class SaleTests
 
-    ''' <summary>A room type with rate A (1000 room, 200 breakfast), room 101 in normal use, a shift.</summary>
+    ''' <summary>A room type with rate A (1000 room, 200 breakfast), rooms 101 and 102 in normal use, a shift.</summary>
     Private Shared Sub Masters()
         NewDatabase()
         Execute("Insert Into Roomtypecode (Roomtypecode, Roomtypedes) Values ('STD', 'Standard')")
         Execute("Insert Into Roomrate (Roomtypecode, Pricetype, Roomprice, Roombfprice, Roomcost, Bfcost) Values ('STD', 'A', 1000, 200, 300, 50)")
-        Execute("Insert Into Roomcode (Roomcode, Roomname, Roomtypecode, Roomtypedes, Roomstatus) Values ('101', 'Room 101', 'STD', 'Standard', 'OCC')")
+        Execute("Insert Into Roomcode (Roomcode, Roomname, Roomtypecode, Roomtypedes, Floordes, Builddes, Roomstatus) Values ('101', 'Room 101', 'STD', 'Standard', 'F1', 'B1', 'OCC'), ('102', 'Room 102', 'STD', 'Standard', 'F1', 'B1', 'OCC')")
         Execute("Insert Into Roundcode (Roundcode, Roundbegin, Roundend, Roundchkend) Values ('R1', '00:00', '23:59', '24:00')")
     End Sub
 
     ''' <summary>
     ''' Checks room 101 in on the sale form (mode I, the room handed over in StrC): running folio
     ''' number, guest John Smith, a deposit of 500 and, when stquan is given, a line of stock item
-    ''' W01. The form then shows the folio in adjust mode, as AddData leaves it.
+    ''' W01. With a second room, the folio is a group, room 102 is typed into the row "+" adds, and
+    ''' the guest and the stock line go to that room. The boxes and buttons are focused in turn as
+    ''' the user clicks them. The form then shows the folio in adjust mode, as AddData leaves it.
     ''' </summary>
-    Private Shared Function CheckIn(ByVal sale As Frm_sale, Optional ByVal stquan As Decimal = 0) As Frm_sale
+    Private Shared Function CheckIn(ByVal sale As Frm_sale, Optional ByVal stquan As Decimal = 0, Optional ByVal secondRoom As String = Nothing) As Frm_sale
         sale.Show()
         sale.BtnAutorun.PerformClick()
+        If secondRoom IsNot Nothing Then
+            sale.ComboChktype.SelectedIndex = 1
+            ClickButton(sale.BtnAddRoom)
+            Dim cells As DataGridView = CType(sale.GridControlRoom.Controls(0), DataGridView)
+            cells.CurrentCell = cells.Rows(1).Cells("Roomcode")
+            cells.Focus()
+            cells.BeginEdit(True)
+            cells.EditingControl.Focus()
+            cells.EditingControl.Text = secondRoom
+            Application.DoEvents()
+            GetType(DataGridView).GetMethod("ProcessDialogKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(cells, {Keys.Enter})
+            Application.DoEvents()
+        End If
         sale.TabControl.SelectedTab = sale.TabPage3
-        sale.ComboRoomcodeGuest.SelectedIndex = 1
+        Application.DoEvents()
+        sale.ComboRoomcodeGuest.Focus()
+        sale.ComboRoomcodeGuest.SelectedIndex = sale.ComboRoomcodeGuest.Items.Count - 1
+        sale.TxtGuestname.Focus()
         sale.TxtGuestname.Text = "John Smith"
-        sale.BtnAddGuestitem.PerformClick()
+        ClickButton(sale.BtnAddGuestitem)
         If stquan > 0 Then
             sale.TabControl.SelectedTab = sale.TabPage4
             sale.TxtStcode.Focus()                       ' clicking into the page lists its rooms
             Application.DoEvents()
-            sale.ComboRoomcodest.SelectedIndex = 1
+            sale.ComboRoomcodest.Focus()
+            sale.ComboRoomcodest.SelectedIndex = sale.ComboRoomcodest.Items.Count - 1
+            sale.TxtStcode.Focus()
             sale.TxtStcode.Text = "W01"
-            LeaveBox(sale.TxtStcode)
+            sale.TxtStquan.Focus()
             sale.TxtStquan.Value = stquan
-            LeaveBox(sale.TxtStquan)
-            sale.BtnAddSaleitem.PerformClick()
+            ClickButton(sale.BtnAddSaleitem)
         End If
         sale.TabControl.SelectedTab = sale.TabPage2
         SetCell(sale.GridViewRecvDiposit, 0, "Paymoney", 500D)
@@ -165,7 +184,7 @@ Public Class SaleTests
     End Sub
 
     <Fact>
-    Public Sub StockLineOnTheFolioCutsTheMainStock()
+    Public Sub GroupFolioOfTwoRoomsTakesTheSecondRoomsGuestAndStockLineAndCutsTheMainStock()
         Masters()
         Execute("Insert Into Stcodehead (Stcode, Stdes, Cuttype, Costtype, Stdcost, Stcount, Incomecode, Stquan, Totalstquan) Values ('W01', 'Water', 'Y', '1', 5, 'Bottle', 'I1', 10, 10)")
         Execute("Insert Into Stcodedetail (Stcode, Stitem, Usecount, Stcut, PriceA, PriceB, PriceC, PriceD, PriceE) Values ('W01', 1, 'Bottle', 1, 20, 20, 20, 20, 20)")
@@ -173,12 +192,14 @@ Public Class SaleTests
         Dim answering As Timer = AnswerYes(messages)
         mySaleMode = "I"
         myFormParameterStrC = "101"
-        Dim sale As Frm_sale = CheckIn(New Frm_sale, 3)
+        Dim sale As Frm_sale = CheckIn(New Frm_sale, 3, "102")
         Try
             Assert.Equal({"ต้องการบันทึกข้อมูลนี้หรือไม่ ?"}, messages)
-            Assert.Equal("W01|3|3|M|60|15", ReadValue("Select Stcode || '|' || Stquan || '|' || Cutquan || '|' || Cutlocation || '|' || Sumstprice || '|' || Sumstcost From Salestlink Where Docno='FO00001'"))
+            Assert.Equal("101:1000:0,102:1000:60", ReadValue("Select Group_Concat(Roomcode || ':' || Roomamount || ':' || Stamount) From (Select * From Saledetail Where Docno='FO00001' Order By Roomcode)"))
+            Assert.Equal("102|John Smith", ReadValue("Select Roomcode || '|' || Guestname From Saleguestname Where Docno='FO00001'"))
+            Assert.Equal("102|W01|3|3|M|60|15", ReadValue("Select Roomcode || '|' || Stcode || '|' || Stquan || '|' || Cutquan || '|' || Cutlocation || '|' || Sumstprice || '|' || Sumstcost From Salestlink Where Docno='FO00001'"))
             Assert.Equal("7|7", ReadValue("Select Stquan || '|' || Totalstquan From Stcodehead Where Stcode='W01'"))
-            Assert.Equal("60|1060", ReadValue("Select Totalstamount || '|' || Totalall From Salehead Where Docno='FO00001'"))
+            Assert.Equal("60|2060", ReadValue("Select Totalstamount || '|' || Totalall From Salehead Where Docno='FO00001'"))
 
             sale.ToolStripEdit.PerformClick()                   ' adjusting gives the stock back and cuts it again
             Assert.Equal("7|1", ReadValue("Select Stquan || '|' || (Select Count(*) From Salestlink) From Stcodehead"))
