@@ -133,10 +133,11 @@ Public Class SaleTests
     End Sub
 
     <Fact>
-    Public Sub AdjustChangesTheNightsOfACheckedInFolio()
+    Public Sub AdjustChangesTheNightsAndAddsARoomPickedAmongTheFreeRooms()
         Masters()
+        Execute("Insert Into Roomcode (Roomcode, Roomname, Roomtypecode, Roomtypedes, Floordes, Builddes, Roomstatus) Values ('103', 'Room 103', 'STD', 'Standard', 'F1', 'B1', 'OCC')")
         Dim messages As New List(Of String)
-        Dim answering As Timer = AnswerYes(messages)
+        Dim answering As Timer = AnswerYes(messages, Sub(w) Pick(w, 1, "GridControlRoom"))
         CheckedIn(messages)
         mySaleMode = "A"
         myFormParameterStrC = "FO00001"          ' as Frm_roomstatus.ShowAdjustsale hands the folio over
@@ -144,13 +145,16 @@ Public Class SaleTests
         Try
             sale.Show()
             Assert.Equal("FO00001", sale.TxtDocno.Text)
+            sale.TxtTotalnight.Focus()                  ' leaving the folio number shows the folio again
             sale.TxtTotalnight.Value = 2
-            LeaveBox(sale.TxtTotalnight)
+            sale.ComboChktype.Focus()
+            sale.ComboChktype.SelectedIndex = 1          ' a group, which may hold more rooms
+            ClickButton(sale.BtnAddRoom)                ' "+": room 102 picked in Frm_seekroomremain
             sale.ToolStripEdit.PerformClick()
 
             Assert.Equal({"ต้องการปรับปรุงข้อมูลนี้หรือไม่ ?"}, messages)
-            Assert.Equal("I|2|2000|1500", ReadValue("Select Salestatus || '|' || Totalnight || '|' || Totalall || '|' || Totalremain From Salehead Where Docno='FO00001'"))
-            Assert.Equal("2|2000", ReadValue("Select Night || '|' || Roomamount From Saledetail Where Docno='FO00001'"))
+            Assert.Equal("101:2:2000,102:2:2000", ReadValue("Select Group_Concat(Roomcode || ':' || Night || ':' || Roomamount) From (Select * From Saledetail Where Docno='FO00001' Order By Roomcode)"))
+            Assert.Equal("I|2|4000|3500", ReadValue("Select Salestatus || '|' || Totalnight || '|' || Totalall || '|' || Totalremain From Salehead Where Docno='FO00001'"))
             Assert.Equal("E", ReadValue("Select Eventdata From Programlog Where Refdoc='FO00001' Order By rowid Desc"))
         Finally
             answering.Dispose()
