@@ -106,7 +106,7 @@ Public Class Frm_occcode
                 mCanprint = myData.Item("Canprint")
                 mCandesign = myData.Item("Candesign")
 
-                If mCanadd = False Then Me.ToolStripSave.Enabled = False
+                If mCanadd = False And mCanedit = False Then Me.ToolStripSave.Enabled = False
                 If mCandelete = False Then Me.ToolStripDel.Enabled = False
                 If mCanprint = False Then Me.ToolStripPrint.Enabled = False
                 If mCandesign = False Then Me.ToolStripDesign.Enabled = False
@@ -269,8 +269,9 @@ Public Class Frm_occcode
                 Me.Text = SetMode(mFormtext, "Edit")
                 Me.TxtOcccode.Text = myData.Item("Occcode")
                 Me.TxtOccdes.Text = myData.Item("Occdes")
-                myConn.Close()
             End If
+            myData.Close()
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, _
             "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -318,6 +319,7 @@ Public Class Frm_occcode
             End With
             myData.Read()
             If myData.HasRows = False Then
+                Me.Text = SetMode(mFormtext, "Add")
                 MessageBox.Show("ไม่พบข้อมูลที่ต้องการแก้ไข โปรดตรวจสอบ !", "Message", _
                 MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 myData.Close()
@@ -354,9 +356,6 @@ Public Class Frm_occcode
             End Try
             Exit Sub
         Finally
-            ' Runs after every edit attempt, including not found and errors, so the next save adds
-            ' unless the code is looked up again.
-            Me.Text = SetMode(mFormtext, "Add")
             myConn.Close()
         End Try
     End Sub
