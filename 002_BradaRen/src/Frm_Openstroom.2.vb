@@ -183,7 +183,7 @@ ByVal sender As System.Object,  _
                 GridView.SetFocusedRowCellValue(GridView.Columns("Stcount"), "")
                 GridView.SetFocusedRowCellValue(GridView.Columns("Stcut"), 0.0)
                 GridView.SetFocusedRowCellValue(GridView.Columns("Cuttype"), "")
-                GridView.SetFocusedRowCellValue(GridView.Columns("Costype"), "")
+                GridView.SetFocusedRowCellValue(GridView.Columns("Costtype"), "")
                 GridView.SetFocusedRowCellValue(GridView.Columns("Quan"), 0.0)
                 GridView.SetFocusedRowCellValue(GridView.Columns("Cutquan"), 0.0)
                 GridView.SetFocusedRowCellValue(GridView.Columns("Cost"), 0.0)
@@ -290,8 +290,9 @@ ByVal e As System.EventArgs) Handles BtnAutorun.Click
                 ' here and never written back.
                 TxtDocno.Text = myDataR("Openstroomdocref") & RunDigit(myDataR("Openstroomdocrun") + 1)
                 '-------------------
-                myConn.Close()
             End If
+            myDataR.Close()
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             myConn.Close()
