@@ -45,7 +45,7 @@ Partial Public Class Frm_apcode
 
             myDr.Read()
 
-            ' When no row matches, the fields and the title mode stay as they were.
+            ' When no row matches, the fields stay as they were and the form switches to Add mode.
             If myDr.HasRows Then
 
                 Me.Text = SetMode(mFormtext, "Edit")
@@ -139,6 +139,10 @@ Partial Public Class Frm_apcode
                 'Close Connect
                 myConn.Close()
 
+            Else
+                Me.Text = SetMode(mFormtext, "Add")
+                myDr.Close()
+                myConn.Close()
             End If
 
 
@@ -478,8 +482,8 @@ Partial Public Class Frm_apcode
             Exit Sub
         End If
 
-        ' Declining here exits before the Try, so the title keeps Edit mode. Every exit from
-        ' inside the Try switches it back to Add.
+        ' Declining here exits before the Try, so the title keeps Edit mode. Only the not-found
+        ' exit inside the Try switches it back to Add.
         If MessageBox.Show("ต้องการแก้ไขข้อมูลนี้หรือไม่ ?", "Message", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.No Then Exit Sub
 
         Try
@@ -513,6 +517,7 @@ Partial Public Class Frm_apcode
             ' Editing requires the code to exist. A changed code cannot rename a supplier, because
             ' the code itself is the Where key and is never updated.
             If Not myDr.HasRows Then
+                Me.Text = SetMode(mFormtext, "Add")
                 MessageBox.Show("ไม่พบข้อมูลที่ต้องการแก้ไข โปรดตรวจสอบ ! ", "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
@@ -684,9 +689,6 @@ Partial Public Class Frm_apcode
             End Try
         Finally
             Cursor.Current = Cursors.Default
-            ' Runs after success, failure or the not-found exit, so the next save is treated as an
-            ' add unless a supplier is loaded again.
-            Me.Text = SetMode(mFormtext, "Add")
             myConn.Close()
         End Try
 
