@@ -198,6 +198,7 @@ Public Class Frm_company
             If myFormcolor = "1" Then My.Forms.Frm_main.MainRibbonControl.Office2007ColorTable = eOffice2007ColorScheme.Black
             If myFormcolor = "2" Then My.Forms.Frm_main.MainRibbonControl.Office2007ColorTable = eOffice2007ColorScheme.Silver
             If myFormcolor = "3" Then My.Forms.Frm_main.MainRibbonControl.Office2007ColorTable = eOffice2007ColorScheme.Blue
+            Close()
 
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -208,7 +209,6 @@ Public Class Frm_company
         Finally
             myConn.Close()
         End Try
-        Close()
 
     End Sub
 
