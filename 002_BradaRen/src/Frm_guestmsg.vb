@@ -180,6 +180,8 @@ Public Class Frm_guestmsg
                 mItem = 0
             End If
         End If
+        mDbReader.Close()
+        myConn.Close()
 
         Me.TxtItem.Text = mItem
         Me.TxtMsgday.DateTime = Now()
@@ -480,7 +482,7 @@ Public Class Frm_guestmsg
             mSQL = mSQL & "Msg5=?,"
             mSQL = mSQL & "Msgstatus=? "
 
-            mSQL = mSQL & "  Where Item='" & CInt(TxtItem.Text) & "'"
+            mSQL = mSQL & "  Where Item=" & CInt(TxtItem.Text) & ""
 
             With myComm
                 .CommandType = CommandType.Text
@@ -787,8 +789,9 @@ Public Class Frm_guestmsg
             If mDbReader.HasRows = True Then
                 Me.TxtUsercode.Text = mDbReader("Personcode")
                 Me.TxtUsername.Text = mDbReader("Personname")
-                myConn.Close()
             End If
+            mDbReader.Close()
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             myConn.Close()
@@ -839,8 +842,9 @@ Public Class Frm_guestmsg
                 Me.TxtGuesttitle.Text = mDbReader("Guesttitle")
                 Me.TxtGuestname.Text = mDbReader("Guestname")
 
-                myConn.Close()
             End If
+            mDbReader.Close()
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             myConn.Close()
