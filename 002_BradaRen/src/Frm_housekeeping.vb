@@ -138,6 +138,7 @@ Public Class Frm_housekeeping
         ' Any detail row whose Docno is 'Blank' would also appear.
         mSql = "Select * From Housekeepingdetail Where Docno='Blank'"
         Try
+            If myConn IsNot Nothing Then myConn.Close()
             myConn = New OleDb.OleDbConnection(myStrConn)
             If myConn.State = ConnectionState.Open Then myConn.Close()
             myConn.Open()
@@ -353,8 +354,8 @@ Public Class Frm_housekeeping
                 ' Choosing a room resets that row's Comments to empty.
                 GridView.SetFocusedRowCellValue(GridView.Columns("Comments"), "")
 
-                myConn.Close()
             End If
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             myConn.Close()
@@ -436,8 +437,8 @@ Public Class Frm_housekeeping
                 TxtPersoncode.Text = myDa!Personcode
                 TxtPersontitle.Text = myDa!Persontitle
                 TxtPersonname.Text = myDa!Personname
-                myConn.Close()
             End If
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             myConn.Close()
