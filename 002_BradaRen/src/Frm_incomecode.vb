@@ -142,7 +142,7 @@ Public Class Frm_incomecode
                 mCanprint = myReader.Item("Canprint")
                 mCandesign = myReader.Item("Candesign")
                 '-----------------------------------------
-                If mCanadd = False Then ToolStripSave.Enabled = False
+                If mCanadd = False And mCanedit = False Then ToolStripSave.Enabled = False
                 If mCandelete = False Then ToolStripDel.Enabled = False
                 If mCanprint = False Then ToolStripPrint.Enabled = False
                 If mCandesign = False Then ToolStripDesign.Enabled = False
@@ -338,8 +338,9 @@ Public Class Frm_incomecode
                 ' The stored code replaces what was typed.
                 TxtIncomecode.Text = myReader.Item("Incomecode")
                 TxtIncomedes.Text = myReader.Item("Incomedes")
-                myConn.Close()
             End If
+            myReader.Close()
+            myConn.Close()
 
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -399,6 +400,7 @@ Public Class Frm_incomecode
             ' An update needs an existing row. The code itself is the key and is never changed,
             ' and only the description is rewritten.
             If Not myReader.HasRows Then
+                Me.Text = SetMode(mFormtext, "Add")
                 MessageBox.Show("ไม่พบข้อมูลที่ต้องการแก้ไข โปรดตรวจสอบ !", "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 myReader.Close()
                 myConn.Close()
@@ -435,10 +437,6 @@ Public Class Frm_incomecode
             Catch
             End Try
         Finally
-            ' On every exit after the confirmation, including not-found and failure, the caption
-            ' goes back to Add mode even when the fields are kept. Answering No leaves the mode
-            ' unchanged.
-            Me.Text = SetMode(mFormtext, "Add")
             myConn.Close()
         End Try
 
