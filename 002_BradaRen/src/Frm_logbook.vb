@@ -216,6 +216,8 @@ Public Class Frm_logbook
                 mItem = 0
             End If
         End If
+        Dr.Close()
+        myConn.Close()
         TxtItem.Text = mItem
 
         TxtLogday.DateTime = Now()
@@ -524,7 +526,7 @@ Public Class Frm_logbook
             Sql = Sql & "Logmsg5=?,"
             Sql = Sql & "Logstatus=? "
             ' The ? marks above take parameters by position, in the order they are added below.
-            Sql = Sql & "  Where Item='" & CInt(TxtItem.Text) & "'"
+            Sql = Sql & "  Where Item=" & CInt(TxtItem.Text) & ""
             With Cmd
                 .CommandType = CommandType.Text
                 .CommandText = Sql
@@ -755,7 +757,7 @@ Public Class Frm_logbook
 
         Dim filename As String
 
-        If mCanprint = False Then
+        If mCandesign = False Then
             Exit Sub
         End If
 
@@ -871,8 +873,9 @@ Public Class Frm_logbook
             If Dr.HasRows Then
                 TxtUsercode.Text = Dr("Personcode")
                 TxtUsername.Text = Dr("Personname")
-                myConn.Close()
             End If
+            Dr.Close()
+            myConn.Close()
 
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -924,8 +927,9 @@ Public Class Frm_logbook
             If Dr.HasRows Then
                 TxtPersoncode.Text = Dr("Personcode")
                 TxtPersonname.Text = Dr("Personname")
-                myConn.Close()
             End If
+            Dr.Close()
+            myConn.Close()
 
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
