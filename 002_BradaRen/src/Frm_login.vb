@@ -556,9 +556,9 @@ Public Class Frm_login
                 Else
                     TxtTransdays.DateTime = Reader("Transdays")
                 End If
-
-                myConn.Close()
             End If
+
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             myConn.Close()
