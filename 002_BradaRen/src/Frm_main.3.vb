@@ -572,6 +572,7 @@ Partial Public Class Frm_main
                 ' ShowDialog blocks until the login form closes, so the value below is read only
                 ' after that.
                 New_Form.ShowDialog(Me)
+                New_Form.Dispose()
 
                 ' An empty value closes the main window, and every open child screen with it. Any
                 ' other value is shown as the current user.
