@@ -117,7 +117,7 @@ Public Class Frm_nationcode
 
                 ' Only the toolbar buttons are disabled here. The F2 to F6 keys still reach the
                 ' actions, which is why each action checks its own flag again.
-                If Not mCanadd Then ToolStripSave.Enabled = False
+                If Not mCanadd And Not mCanedit Then ToolStripSave.Enabled = False
                 If Not mCandelete Then ToolStripDel.Enabled = False
                 If Not mCanprint Then ToolStripPrint.Enabled = False
                 If Not mCandesign Then ToolStripDesign.Enabled = False
@@ -291,8 +291,9 @@ Public Class Frm_nationcode
                 ' below reports.
                 Me.TxtNationcode.Text = mDr!Nationcode
                 Me.TxtNationdes.Text = mDr!Nationdes
-                myConn.Close()
             End If
+            mDr.Close()
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             myConn.Close()
@@ -346,6 +347,7 @@ Public Class Frm_nationcode
             End With
             mDr.Read()
             If Not mDr.HasRows Then
+                Me.Text = SetMode(mFormtext, "Add")
                 MessageBox.Show("ไม่พบข้อมูลที่ต้องการแก้ไข โปรดตรวจสอบ !", "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 mDr.Close()
                 myConn.Close()
@@ -381,9 +383,6 @@ Public Class Frm_nationcode
             Catch
             End Try
         Finally
-            ' Every edit attempt that passed the confirm box, including "not found" and failures,
-            ' puts the form back in Add mode, even when the fields are not cleared.
-            Me.Text = SetMode(mFormtext, "Add")
             myConn.Close()
         End Try
     End Sub
