@@ -196,6 +196,7 @@ Public Class Frm_opencode
             End With
             myDr.Read()
             If myDr.HasRows = False Then
+                Me.Text = SetMode(mFormtext, "Add")
                 MessageBox.Show("ไม่พบข้อมูลที่ต้องการแก้ไข โปรดตรวจสอบ ! ", "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
             End If
@@ -224,7 +225,6 @@ Public Class Frm_opencode
 
             End Try
         Finally
-            Me.Text = SetMode(mFormtext, "Add")
             myConn.Close()
         End Try
     End Sub
@@ -379,7 +379,7 @@ Public Class Frm_opencode
                 mCandelete = MydataReader!Candelete
                 mCanprint = MydataReader!Canprint
                 mCandesign = MydataReader!Candesign
-                If mCanadd = False Then ToolStripSave.Enabled = False
+                If mCanadd = False And mCanedit = False Then ToolStripSave.Enabled = False
                 If mCandelete = False Then ToolStripDel.Enabled = False
                 If mCanprint = False Then ToolStripPrint.Enabled = False
                 If mCandesign = False Then ToolStripDesign.Enabled = False
