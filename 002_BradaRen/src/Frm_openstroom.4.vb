@@ -143,7 +143,7 @@ Partial Public Class Frm_openstroom
                     For I = 0 To GridView.RowCount - 1
                         ' Rows with an empty item code are skipped. MoveNext still runs for them,
                         ' so the focus stays aligned with I.
-                        If GridView.GetFocusedRowCellValue("Stcode").Length > 0 Then
+                        If ("" & GridView.GetFocusedRowCellValue("Stcode")).Length > 0 Then
                             sql = "Select * From Stcodehead Where Stcode=?"
                             With objCmd
                                 .CommandType = CommandType.Text
