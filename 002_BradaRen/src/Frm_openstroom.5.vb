@@ -144,7 +144,7 @@ Partial Public Class Frm_openstroom
                 ' This reverses each old line's stock movement. Central stock gets the old Cutquan
                 ' back, e.g. Stquan 20 with Cutquan 5 becomes 25. Only items whose Cuttype is "Y"
                 ' are touched.
-                For Rowc = 0 To isrecord
+                For Rowc = 0 To isrecord - 1
                     Stcode = Stcodetemp(Rowc)
                     stquan = CutStquantemp(Rowc)
                     Roomcode = Roomcodetemp(Rowc)
@@ -229,7 +229,7 @@ Partial Public Class Frm_openstroom
                 Next
 
             End If
-            dr2.Close()
+            If dr2 IsNot Nothing Then dr2.Close()
             dr.Close()
 
             ' The old detail rows are deleted only after their stock has been reversed, because
@@ -250,7 +250,7 @@ Partial Public Class Frm_openstroom
             GridView.MoveFirst()
             For Rowc = 0 To GridView.RowCount - 1
                 ' Grid lines with an empty Stcode are skipped and not saved.
-                If GridView.GetFocusedRowCellValue("Stcode").Length > 0 Then
+                If ("" & GridView.GetFocusedRowCellValue("Stcode")).Length > 0 Then
                     strsql = "Select * From Stcodehead Where Stcode=?"
                     SetQueryParameters(myCm, GridView.GetFocusedRowCellValue("Stcode"))
                     With myCm
