@@ -453,8 +453,9 @@ Partial Public Class Frm_openstroom
             If mrd.HasRows Then
                 GridView.SetFocusedRowCellValue(GridView.Columns("Roomtypecode"), mrd!Roomtypecode)
                 GridView.SetFocusedRowCellValue(GridView.Columns("Roomtypedes"), mrd!Roomtypedes)
-                myConn.Close()
             End If
+            mrd.Close()
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             myConn.Close()
