@@ -377,8 +377,10 @@ Public Class Frm_printbill
                 End If
             End If
             '--------------
-            myAmount = CDec(myDs.Tables("View_sale").Rows(0).Item("Totalall"))
-            myTaxtype = myDs.Tables("View_sale").Rows(0).Item("Taxtype").ToString()
+            If myDs.Tables("View_sale").Rows.Count > 0 Then
+                myAmount = CDec(myDs.Tables("View_sale").Rows(0).Item("Totalall"))
+                myTaxtype = myDs.Tables("View_sale").Rows(0).Item("Taxtype").ToString()
+            End If
             If (Not myTaxtype = "3") Then
                 Reportfile = myReportPath & "\Rep_billtranstax.mrt"
             Else
@@ -455,8 +457,10 @@ Public Class Frm_printbill
                 End If
             End If
             '--------------
-            myAmount = CDec(myDs.Tables("View_sale").Rows(0).Item("Totalall"))
-            myTaxtype = myDs.Tables("View_sale").Rows(0).Item("Taxtype").ToString()
+            If myDs.Tables("View_sale").Rows.Count > 0 Then
+                myAmount = CDec(myDs.Tables("View_sale").Rows(0).Item("Totalall"))
+                myTaxtype = myDs.Tables("View_sale").Rows(0).Item("Taxtype").ToString()
+            End If
             If (Not myTaxtype = "3") Then
                 Reportfile = myReportPath & "\Rep_billnormaltax.mrt"
             Else
@@ -608,8 +612,10 @@ Public Class Frm_printbill
             End If
 
             '--------------
-            myAmount = CDec(myDs.Tables("View_sale").Rows(0).Item("Totalall"))
-            myTaxtype = myDs.Tables("View_sale").Rows(0).Item("Taxtype").ToString()
+            If myDs.Tables("View_sale").Rows.Count > 0 Then
+                myAmount = CDec(myDs.Tables("View_sale").Rows(0).Item("Totalall"))
+                myTaxtype = myDs.Tables("View_sale").Rows(0).Item("Taxtype").ToString()
+            End If
             If (Not myTaxtype = "3") Then                       '-----------ถ้าเลือก Tax
                 ' With a custom folio setting, the same myFoliofile is used for taxed and untaxed
                 ' bills, so that one template must serve both.
@@ -697,8 +703,10 @@ Public Class Frm_printbill
             End If
 
             '--------------
-            myTotalmoney = CDec(myDs.Tables("View_sale").Rows(0).Item("Totalroomamount"))
-            myTaxtype = myDs.Tables("View_sale").Rows(0).Item("Taxtype").ToString()
+            If myDs.Tables("View_sale").Rows.Count > 0 Then
+                myTotalmoney = CDec(myDs.Tables("View_sale").Rows(0).Item("Totalroomamount"))
+                myTaxtype = myDs.Tables("View_sale").Rows(0).Item("Taxtype").ToString()
+            End If
             '--
             If (myTaxtype = "1") Then         'รวมภาษี
                 myTaxmoney = (myTotalmoney * myTaxrate) / (100 + myTaxrate)
@@ -825,8 +833,10 @@ Public Class Frm_printbill
             myDA.SelectCommand.Parameters.AddWithValue("@Docno", myFormParameterStrA & "")
             myDA.Fill(myDs, "Salestlink")
             '-----------------------
-            myTaxtype = myDs.Tables("Salehead").Rows(0).Item("Taxtype").ToString()
-            myTotalmoney = CDec(myDs.Tables("Salehead").Rows(0).Item("Totalstamount"))
+            If myDs.Tables("Salehead").Rows.Count > 0 Then
+                myTaxtype = myDs.Tables("Salehead").Rows(0).Item("Taxtype").ToString()
+                myTotalmoney = CDec(myDs.Tables("Salehead").Rows(0).Item("Totalstamount"))
+            End If
             '------------------------------------------------------คำนวณภาษี-----------------------------------------------
             If (myTaxtype = "1") Then         'รวมภาษี
                 ' Same split as PrintfolioRoom, applied to the goods total. For example, 535.00
@@ -935,8 +945,10 @@ Public Class Frm_printbill
             myDA.SelectCommand.Parameters.AddWithValue("@Docno", myFormParameterStrA & "")
             myDA.Fill(myDs, "Salestlink")
             '-----------------------
-            myAmount = CDec(myDs.Tables("Salehead").Rows(0).Item("Totalall"))
-            myTaxtype = myDs.Tables("Salehead").Rows(0).Item("Taxtype").ToString()
+            If myDs.Tables("Salehead").Rows.Count > 0 Then
+                myAmount = CDec(myDs.Tables("Salehead").Rows(0).Item("Totalall"))
+                myTaxtype = myDs.Tables("Salehead").Rows(0).Item("Taxtype").ToString()
+            End If
             If (Not myTaxtype = "3") Then                      '-----------ถ้าเลือก Tax
                 Reportfile = myReportPath & "\Rep_foliotaxdetail.mrt"
             Else
