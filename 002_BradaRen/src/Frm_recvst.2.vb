@@ -263,8 +263,8 @@ Partial Public Class Frm_recvst
                 ' RunDigit of the stored run plus one, so a stored run of 41 proposes
                 ' RunDigit(42). Nothing here writes the incremented run back.
                 TxtDocno.Text = mySqlR.Item("Recvstdocref") & RunDigit(mySqlR.Item("Recvstdocrun") + 1)
-                myConn.Close()
             End If
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             myConn.Close()
