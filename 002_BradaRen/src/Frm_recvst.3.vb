@@ -149,6 +149,7 @@ Partial Public Class Frm_recvst
             mChkLoop = True
             GridView.UpdateTotalSummary()
         Catch ex As Exception
+            mChkLoop = True
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message(), "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
     End Sub
@@ -254,8 +255,9 @@ Partial Public Class Frm_recvst
                 ' Choosing an item resets Quan to 1, so Addquan starts equal to Stcut.
                 GridView.SetFocusedRowCellValue(GridView.Columns("Quan"), 1.0)
                 GridView.SetFocusedRowCellValue(GridView.Columns("Addquan"), myReader.Item("Stcut") * 1.0)
-                myConn.Close()
             End If
+            myReader.Close()
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message(), "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             myConn.Close()
@@ -314,8 +316,9 @@ Partial Public Class Frm_recvst
                 ' Changing the unit keeps the current quantity: Stcut 24 with Quan 2 gives Addquan
                 ' 48.
                 GridView.SetFocusedRowCellValue(GridView.Columns("Addquan"), myReader.Item("Stcut") * (myQuan))
-                myConn.Close()
             End If
+            myReader.Close()
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message(), "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             myConn.Close()
@@ -392,7 +395,7 @@ Partial Public Class Frm_recvst
                 Do While myReader.Read()
                     ' Phone rows are split between the two boxes by Apphonetype; only rows of type
                     ' "4" go to the fax list.
-                    If myReader.Item("Apphonetype") <> ("1" Or "4") Then
+                    If myReader.Item("Apphonetype") <> "4" Then
                         myLimitfax += 1
                         ' Only the first two matching numbers are kept; later rows still raise the
                         ' counter but add nothing.
@@ -422,9 +425,10 @@ Partial Public Class Frm_recvst
                 End If
                 If myFax.ToString.Length > 0 Then
                     TxtApfax.Text = Mid(myFax, 2, myFax.ToString.Length)
-                    myConn.Close()
                 End If
             End If
+            myReader.Close()
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message(), "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             myConn.Close()
