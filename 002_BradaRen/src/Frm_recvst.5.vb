@@ -85,6 +85,10 @@ Partial Public Class Frm_recvst
             i = 0
             count = 0
             While dr.Read()
+                If CInt(i) > UBound(stcode_arr) Then
+                    ReDim Preserve stcode_arr(CInt(i) * 2)
+                    ReDim Preserve quan_arr(CInt(i) * 2)
+                End If
                 stcode_arr(i) = dr.Item("Stcode")
                 quan_arr(i) = dr.Item("Addquan")
                 i = i + 1
