@@ -462,10 +462,10 @@ Public Class Frm_repanalysis
                     If Iyear = 11 Then Smonth = "11:พฤศจิกายน"
                     If Iyear = 12 Then Smonth = "12:ธันวาคม"
                     StrSql = "SELECT Sum(Roomquan) As Roomquans,Sum(Price) As Prices "
-                    ' Month and year are tested separately, each against the month and year of
-                    ' Beginday and Endday.
-                    StrSql = StrSql & " From View_rsv  Where (" & Iyear & " Between Month(Beginday) And Month(Endday))"
-                    StrSql = StrSql & " And (" & Ayear & " Between Year(Beginday) And Year(Endday))"
+                    ' A stay is counted once, in the month and year of its Beginday, so a stay
+                    ' that runs into the next month or year adds its rooms and price only once.
+                    StrSql = StrSql & " From View_rsv  Where Month(Beginday)=" & Iyear & " "
+                    StrSql = StrSql & " And Year(Beginday)=" & Ayear & " "
                     StrSql = StrSql & " And Rsvstatus='R' "
                     myDataAdapters = New OleDbDataAdapter(StrSql, myConn)
                     mydatasets = New DataSet()
@@ -480,8 +480,8 @@ Public Class Frm_repanalysis
                         Sumrsvmoney = Sumrsvmoney + myTables.Rows(Imonth)("Prices")
                     End If
                     StrSql = "SELECT Count(Roomcode) As Roomquans,Sum(Price) As Prices "
-                    StrSql = StrSql & " From View_sale  Where (" & Iyear & " Between Month(Beginday) And Month(Endday))  "
-                    StrSql = StrSql & " And (" & Ayear & " Between Year(Beginday) And Year(Endday)) "
+                    StrSql = StrSql & " From View_sale  Where Month(Beginday)=" & Iyear & " "
+                    StrSql = StrSql & " And Year(Beginday)=" & Ayear & " "
                     StrSql = StrSql & " And Salestatus<>'C' "
                     myDataAdapters = New OleDbDataAdapter(StrSql, myConn)
                     mydatasets = New DataSet()
@@ -714,7 +714,7 @@ Public Class Frm_repanalysis
                         DRow("Salecode") = myTables.Rows(Imonth)("Salecode")
                         ' The name is looked up only for a non-empty code. An empty code leaves
                         ' Salename unset in the row.
-                        If myTables.Rows(Imonth)("Salecode") <> "" Then
+                        If Not IsDBNull(myTables.Rows(Imonth)("Salecode")) AndAlso myTables.Rows(Imonth)("Salecode") <> "" Then
                             StrSql = "Select * From Personcode Where Personcode=? "
                             With cmd
                                 .CommandType = CommandType.Text
