@@ -128,11 +128,10 @@ Public Class Frm_repguestinhouse
                 rptStr = rptStr & " Guestaddr1,Guestaddr2,Guesttel,Guestfax,Guestemail,IDCard,PassportNo,VisaNo,Carregno,Guestbirthday,"
                 rptStr = rptStr & " Nationcode,Usercode,Arr,Dep,Bytrans,Guestcomment "
                 rptStr = rptStr & " From View_saleguest"
-                ' A stay qualifies when its Beginday or its Endday falls in the range, and Between
-                ' includes both ends. A stay that starts before the range and ends after it
-                ' matches neither test.
-                rptStr = rptStr & " Where  (Beginday  Between " & SeekDate(TxtBeginday.DateTime) & " And " & SeekDate(TxtEndday.DateTime) & ") "
-                rptStr = rptStr & " OR (Endday  Between " & SeekDate(TxtBeginday.DateTime) & " And " & SeekDate(TxtEndday.DateTime) & ") "
+                ' A stay qualifies when it overlaps the range, both ends included: it begins on or
+                ' before the last day and ends on or after the first day.
+                rptStr = rptStr & " Where  (Beginday <= " & SeekDate(TxtEndday.DateTime) & ") "
+                rptStr = rptStr & " And (Endday >= " & SeekDate(TxtBeginday.DateTime) & ") "
                 ' Grouping on every selected column collapses identical rows, so a stay that
                 ' appears several times in View_saleguest is listed once.
                 rptStr = rptStr & " Group by Docno,Roomcode,Days,Beginday,Begintime,Endday,Endtime,Guestcode,Guesttitle,Guestname,"
@@ -429,8 +428,8 @@ Public Class Frm_repguestinhouse
                 rptStr = rptStr & " Guestaddr1,Guestaddr2,Guesttel,Guestfax,Guestemail,IDCard,PassportNo,VisaNo,Carregno,Guestbirthday,"
                 rptStr = rptStr & " Nationcode,Usercode,Arr,Dep,Bytrans,Guestcomment "
                 rptStr = rptStr & " From View_saleguest"
-                rptStr = rptStr & " Where  (Beginday  Between " & SeekDate(TxtBeginday.DateTime) & " And " & SeekDate(TxtEndday.DateTime) & ") "
-                rptStr = rptStr & " OR (Endday  Between " & SeekDate(TxtBeginday.DateTime) & " And " & SeekDate(TxtEndday.DateTime) & ") "
+                rptStr = rptStr & " Where  (Beginday <= " & SeekDate(TxtEndday.DateTime) & ") "
+                rptStr = rptStr & " And (Endday >= " & SeekDate(TxtBeginday.DateTime) & ") "
                 rptStr = rptStr & " Group by Docno,Roomcode,Days,Beginday,Begintime,Endday,Endtime,Guestcode,Guesttitle,Guestname,"
                 rptStr = rptStr & " Guestaddr1,Guestaddr2,Guesttel,Guestfax,Guestemail,IDCard,PassportNo,VisaNo,Carregno,Guestbirthday,"
                 rptStr = rptStr & " Nationcode,Usercode,Arr,Dep,Bytrans,Guestcomment "
@@ -732,6 +731,7 @@ Public Class Frm_repguestinhouse
             Dim myfrmSeekCode As New Frm_seekarcode
             myfrmSeekCode.Location = New Point(159, 101)
             myfrmSeekCode.ShowDialog(Me)
+            myfrmSeekCode.Dispose()
             Me.TxtCodeBegin.Text = myFormParameterStrA
         End If
 
@@ -739,6 +739,7 @@ Public Class Frm_repguestinhouse
             Dim myfrmSeekCode As New Frm_seeknationcode
             myfrmSeekCode.Location = New Point(159, 101)
             myfrmSeekCode.ShowDialog(Me)
+            myfrmSeekCode.Dispose()
             Me.TxtCodeBegin.Text = myFormParameterStrA
         End If
 
@@ -746,6 +747,7 @@ Public Class Frm_repguestinhouse
             Dim myfrmSeekCode As New Frm_seekocccode
             myfrmSeekCode.Location = New Point(159, 101)
             myfrmSeekCode.ShowDialog(Me)
+            myfrmSeekCode.Dispose()
             Me.TxtCodeBegin.Text = myFormParameterStrA
         End If
 
@@ -760,6 +762,7 @@ Public Class Frm_repguestinhouse
             Dim myfrmSeekCode As New Frm_seekarcode
             myfrmSeekCode.Location = New Point(159, 101)
             myfrmSeekCode.ShowDialog(Me)
+            myfrmSeekCode.Dispose()
             Me.TxtCodeEnd.Text = myFormParameterStrA
         End If
     End Sub
