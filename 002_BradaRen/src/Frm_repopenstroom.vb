@@ -412,6 +412,7 @@ Public Class Frm_repopenstroom
                 mSQL = "Select * From  View_openstroom "
                 mSQL = mSQL & " Where Days Between" & SeekDate(Txtdaybegin.DateTime) & " And " & SeekDate(Txtdayend.DateTime) & " "
                 mSQL = mSQL & " And Stcode =? "
+                mSQL = mSQL & " Order By Docno"
                 mRepname = "View_openstroom"
                 dbAdapter = New OleDb.OleDbDataAdapter(mSQL, myConn)
                 dbAdapter.SelectCommand.Parameters.AddWithValue("@Stcode", TxtCode.Text)
@@ -629,6 +630,7 @@ Public Class Frm_repopenstroom
             Dim frm2 As New Frm_seekpersoncode
             frm2.Location = New Point(159, 101)
             frm2.ShowDialog(Me)
+            frm2.Dispose()
             TxtCode.Text = myFormParameterStrA
         End If
         ' Recorder codes are chosen from the same person lookup as requester codes.
@@ -636,18 +638,21 @@ Public Class Frm_repopenstroom
             Dim frm4 As New Frm_seekpersoncode
             frm4.Location = New Point(159, 101)
             frm4.ShowDialog(Me)
+            frm4.Dispose()
             TxtCode.Text = myFormParameterStrA
         End If
         If RadioButton4.Checked = True Then
             Dim frm4 As New Frm_seekstcode
             frm4.Location = New Point(159, 101)
             frm4.ShowDialog(Me)
+            frm4.Dispose()
             TxtCode.Text = myFormParameterStrA
         End If
         If RadioButton5.Checked = True Then
             Dim frm3 As New Frm_seekroomcode
             frm3.Location = New Point(159, 101)
             frm3.ShowDialog(Me)
+            frm3.Dispose()
             TxtCode.Text = myFormParameterStrA
         End If
     End Sub
