@@ -780,7 +780,7 @@ Public Class Frm_repreceive
                     myReader.Read()
                     If myReader.HasRows Then
                         If Not IsDBNull(myReader("Paymoneys")) Then
-                            amount5 = myReader("Paymoneys")
+                            amount5 = amount5 + myReader("Paymoneys")
                         End If
                     Else
                         amount5 = 0
@@ -1492,6 +1492,7 @@ Public Class Frm_repreceive
             myFormSeekRoundCode = New Frm_seekroundcode
             myFormSeekRoundCode.Location = New Point(159, 101)
             myFormSeekRoundCode.ShowDialog(Me)
+            myFormSeekRoundCode.Dispose()
             ' TxtCode is overwritten with myFormParameterStrA after the dialog closes, whether or
             ' not a code was picked.
             TxtCode.Text = myFormParameterStrA
@@ -1500,6 +1501,7 @@ Public Class Frm_repreceive
             myFormSeekPersonCode = New Frm_seekpersoncode
             myFormSeekPersonCode.Location = New Point(159, 101)
             myFormSeekPersonCode.ShowDialog(Me)
+            myFormSeekPersonCode.Dispose()
             TxtCode.Text = myFormParameterStrA
         End If
     End Sub
