@@ -612,11 +612,13 @@ Public Class Frm_repstinfo
             Dim frm As New Frm_seekstgroupcode
             frm.Location = New Point(159, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             Call Me.ShowStgroupcode(myFormParameterStrA)
         Else
             Dim frm As New Frm_seekstcode
             frm.Location = New Point(159, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             Call Me.ShowSeekcodebegin(myFormParameterStrA)
         End If
     End Sub
@@ -685,8 +687,9 @@ Public Class Frm_repstinfo
             If mydr.HasRows = True Then
                 Me.TxtCodebegin.Text = mydr("Stgroupcode")
                 Me.TxtCodeend.Text = mydr("Stgroupdes")
-                myConn.Close()
             End If
+            mydr.Close()
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             myConn.Close()
@@ -701,6 +704,7 @@ Public Class Frm_repstinfo
         Dim frm As New Frm_seekstcode
         frm.Location = New Point(159, 101)
         frm.ShowDialog(Me)
+        frm.Dispose()
         Call Me.ShowSeekcodeend(myFormParameterStrA)
     End Sub
 #End Region
