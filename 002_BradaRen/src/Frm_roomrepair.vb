@@ -391,8 +391,9 @@ Public Class Frm_roomrepair
                 Me.GridView.SetFocusedRowCellValue(Me.GridView.Columns("Roomtypedes"), mReader("Roomtypedes"))
                 Me.GridView.SetFocusedRowCellValue(Me.GridView.Columns("Repairpart"), "")
                 Me.GridView.SetFocusedRowCellValue(Me.GridView.Columns("Repairstatus"), "N")
-                myConn.Close()
             End If
+            mReader.Close()
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             myConn.Close()
@@ -481,8 +482,9 @@ Public Class Frm_roomrepair
                 Me.TxtPersoncode.Text = mReader("Personcode")
                 Me.TxtPersontitle.Text = mReader("Persontitle")
                 Me.TxtPersonname.Text = mReader("Personname")
-                myConn.Close()
             End If
+            mReader.Close()
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             myConn.Close()
