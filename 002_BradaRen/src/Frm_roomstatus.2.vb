@@ -52,11 +52,13 @@ Partial Public Class Frm_roomstatus
             Else
                 ds.Tables("Tmpstatus").DefaultView.RowFilter = "Docno = 'BLANK'"
             End If
-        Catch
+        Catch ex As Exception
+            MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            If myConn IsNot Nothing Then myConn.Close()
         End Try
     End Sub
     Private Sub BtnRSVseek_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRSVseek.Click
-        If GridViewRSV.RowCount = 0 Then Exit Sub
+        If dsRSV Is Nothing OrElse Not dsRSV.Tables.Contains("View_rsv") Then Exit Sub
         If TxtRSVName.Text.Length = 0 Then
             ' Empty text clears the filter, listing every reservation.
             dsRSV.Tables("View_rsv").DefaultView.RowFilter = ""
