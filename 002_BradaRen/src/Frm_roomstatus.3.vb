@@ -155,7 +155,7 @@ Partial Public Class Frm_roomstatus
                         .Load(RepForm)
                         .Compile()
                         .Item("Companyname") = myCompanyName
-                        .Item("ShowCondition") = "ประจำวันที่   " & TxtBeginday.Text
+                        .Item("ShowCondition") = "ประจำวันที่   " & TxtDaychart.Text
                         .Item("Printname") = myUserName
                         .RegData(TmpDs)
                         .Show()
@@ -463,9 +463,9 @@ Partial Public Class Frm_roomstatus
         Frm_main.TimerSale.Enabled = True
     End Sub
     Private Sub BtnRoomseek_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRoomseek.Click
-        ' This does nothing while the grid shows no rows, which includes when a filter has hidden
-        ' every row.
-        If GridView.RowCount = 0 Then Exit Sub
+        ' This does nothing while the room table is not loaded or holds no rows. A filter that
+        ' hides every row can still be changed or cleared.
+        If GridView.RowCount = 0 AndAlso (ds Is Nothing OrElse ds.Tables("Tmpstatus") Is Nothing OrElse ds.Tables("Tmpstatus").Rows.Count = 0) Then Exit Sub
         If TxtRoomcode.Text.Length = 0 Then
             ds.Tables("Tmpstatus").DefaultView.RowFilter = ""
         Else
@@ -476,7 +476,7 @@ Partial Public Class Frm_roomstatus
         End If
     End Sub
     Private Sub ComboSeekroomtype_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboSeekroomtype.SelectedValueChanged
-        If GridView.RowCount > 0 Then
+        If ds IsNot Nothing AndAlso ds.Tables.Contains("Tmpstatus") Then
             ' Index 0 clears the filter and shows all room types.
             If ComboSeekroomtype.SelectedIndex = 0 Then
                 ds.Tables("Tmpstatus").DefaultView.RowFilter = ""
