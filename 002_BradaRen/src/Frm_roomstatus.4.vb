@@ -418,11 +418,11 @@ Partial Public Class Frm_roomstatus
     End Sub
 
     Private Sub GridViewMessage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GridViewMessage.Click
-        LabelMsg1.Text = Me.GridViewMessage.GetFocusedRowCellValue("Msg1")
-        LabelMsg2.Text = Me.GridViewMessage.GetFocusedRowCellValue("Msg2")
-        LabelMsg3.Text = Me.GridViewMessage.GetFocusedRowCellValue("Msg3")
-        LabelMsg4.Text = Me.GridViewMessage.GetFocusedRowCellValue("Msg4")
-        LabelMsg5.Text = Me.GridViewMessage.GetFocusedRowCellValue("Msg5")
+        LabelMsg1.Text = Convert.ToString(Me.GridViewMessage.GetFocusedRowCellValue("Msg1"))
+        LabelMsg2.Text = Convert.ToString(Me.GridViewMessage.GetFocusedRowCellValue("Msg2"))
+        LabelMsg3.Text = Convert.ToString(Me.GridViewMessage.GetFocusedRowCellValue("Msg3"))
+        LabelMsg4.Text = Convert.ToString(Me.GridViewMessage.GetFocusedRowCellValue("Msg4"))
+        LabelMsg5.Text = Convert.ToString(Me.GridViewMessage.GetFocusedRowCellValue("Msg5"))
 
         LabelMsgUsername.Text = "ผู้บันทึก : " & Me.GridViewMessage.GetFocusedRowCellValue("Username")
     End Sub
