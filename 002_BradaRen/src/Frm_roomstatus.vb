@@ -5,6 +5,8 @@ Imports DevExpress.XtraGrid.Views.Base
 Partial Public Class Frm_roomstatus
     Inherits System.Windows.Forms.Form
 
+    Private mImageCache As New System.Collections.Generic.Dictionary(Of String, Image)
+
     Private Sub Frm_roomstatus_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ToolTip.SetToolTip(BtnCalstatus, "คำนวณตารางห้องพัก")
         ToolTip.SetToolTip(BtnGuestseek, "ค้นหาผู้เข้าพัก")
@@ -122,7 +124,7 @@ Partial Public Class Frm_roomstatus
             Dim myCmd As New OleDbCommand
             ComboSeekroomtype.Items.Clear()
             ' The "all" entry is always at index 0, ahead of the room type codes. If loading
-            ' fails, it is silently the only item.
+            ' fails, a message says why and it is the only item.
             ComboSeekroomtype.Items.Add("ทั้งหมด")
 
             myConn = New OleDbConnection(myStrConn)
@@ -144,6 +146,7 @@ Partial Public Class Frm_roomstatus
             myConn.Close()
 
         Catch ex As Exception
+            MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             myConn.Close()
             Exit Sub
         End Try
@@ -211,9 +214,12 @@ Partial Public Class Frm_roomstatus
             Else
                 imagefilepath = ""
             End If
-            ' Each bitmap is loaded from the startup folder every time the grid asks for the cell.
+            ' Each bitmap is loaded from the startup folder once and then reused for every cell.
             ' A missing file makes Image.FromFile throw.
-            If imagefilepath.Length > 0 Then e.Value = Image.FromFile(imagefilepath)
+            If imagefilepath.Length > 0 Then
+                If Not mImageCache.ContainsKey(imagefilepath) Then mImageCache(imagefilepath) = Image.FromFile(imagefilepath)
+                e.Value = mImageCache(imagefilepath)
+            End If
         End If
     End Sub
 
@@ -277,6 +283,7 @@ Partial Public Class Frm_roomstatus
                 For i = 0 To reCount - 1
                     Dim MyRow As DataRow = .NewRow
                     MyRow("Roomcode") = proomcode(i)
+                    myDocno = ""
                     ' Room status codes used on this screen are 1 empty, 2 cleaning, 3 guest, 4
                     ' guest and cleaning, 5 due out on the chart day, and 6 not in use. The image
                     ' column, the status filter and the click labels all read these same codes.
