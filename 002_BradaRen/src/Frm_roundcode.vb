@@ -106,7 +106,7 @@ Public Class Frm_roundcode
                 mCandelete = Myview("Candelete")
                 mCanprint = Myview("Canprint")
                 mCandesign = Myview("Candesign")
-                If mCanadd = False Then
+                If mCanadd = False And mCanedit = False Then
                     ToolStripSave.Enabled = False
                 End If
                 If mCandelete = False Then
@@ -135,8 +135,7 @@ Public Class Frm_roundcode
         Call SaveData()
     End Sub
     Private Sub SaveData()
-        ' Save is blocked only when both add and edit are denied. For that reason the Save button
-        ' is disabled on mCanadd alone and not on mCanedit.
+        ' Save is blocked only when both add and edit are denied.
         If mCanadd = False And mCanedit = False Then Exit Sub
         ' The add or edit mode is carried in the window title. ShowRoundcode switches it to Edit
         ' when a code is found, and ClearText or EditData switch it back to Add.
@@ -298,10 +297,9 @@ Public Class Frm_roundcode
                 TxtRoundcode.Text = Myview("Roundcode")
                 TxtRoundbegin.Text = Myview("Roundbegin")
                 TxtRoundend.Text = Myview("Roundend")
-
-
-                myConn.Close()
             End If
+            Myview.Close()
+            myConn.Close()
 
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, _
@@ -367,6 +365,7 @@ Public Class Frm_roundcode
             Myview = Cmd.ExecuteReader
             Myview.Read()
             If Not Myview.HasRows Then
+                Me.Text = SetMode(mFormtext, "Add")
                 MessageBox.Show("ไม่พบข้อมูลที่ต้องการแก้ไข โปรดตรวจสอบ ! ", _
                                    "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
@@ -407,9 +406,6 @@ Public Class Frm_roundcode
             Catch
             End Try
         Finally
-            ' This runs even when the record was not found or the update failed, so the form
-            ' always returns to Add mode afterwards.
-            Me.Text = SetMode(mFormtext, "Add")
             myConn.Close()
         End Try
     End Sub
