@@ -77,7 +77,7 @@ Partial Public Class Frm_rsv
                 Do While mReader.Read
 
                     'Read TELNO
-                    If mReader("Arphonetype") <> ("1" Or "4") Then
+                    If mReader("Arphonetype") <> "4" Then
                         GetFaxcnt = GetFaxcnt + 1
                         If GetFaxcnt < 3 Then
                             GetTelno = GetTelno & "," + mReader("Arphoneno")
@@ -310,10 +310,10 @@ Partial Public Class Frm_rsv
             MyCal_date = TxtBeginday.DateTime
             mGetRsve = 0
             mGetIn = 0
-            ' The loop runs from TxtBeginday through TxtEndday itself, because the bound is one
-            ' day past the end date. For example, a stay from the 1st to the 3rd checks the 1st,
-            ' 2nd and 3rd.
-            Do While MyCal_date < DateAdd(DateInterval.Day, 1, TxtEndday.DateTime)
+            ' The loop runs from TxtBeginday up to the day before TxtEndday, because the guest
+            ' leaves on the end date. For example, a stay from the 1st to the 3rd checks the 1st
+            ' and 2nd.
+            Do While MyCal_date < TxtEndday.DateTime.Date
 
                 '- RSV
                 mStrSQL = "Select Sum(Roomquan) As GRSV From View_rsv Where " & SeekDate(MyCal_date)
@@ -362,6 +362,7 @@ Partial Public Class Frm_rsv
                 '-Check remain
                 If (mGetAll - mGetNoug - mGetRsve - mGetIn) < Roomqeq Then
                     MessageBox.Show("ห้องพักไม่พอในวันที่ " & MyCal_date.Date & " จำนวนคงเหลือ : " & (mGetAll - mGetNoug - mGetRsve - mGetIn), "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    myConn.Close()
                     Return False
                 End If
 
@@ -454,6 +455,7 @@ Partial Public Class Frm_rsv
             If myConn.State = ConnectionState.Open Then myConn.Close() ' close connection 
             myConn.ConnectionString = myStrConn  ' Connect to connection 
             myConn.Open()
+            Try
 
             ' Only the first round whose Roundbegin to Roundchkend range contains Timepay is used.
             ' Timepay is passed as text.
@@ -504,6 +506,9 @@ Partial Public Class Frm_rsv
                 GridViewPay.SetFocusedRowCellValue(GridViewPay.Columns("Roundcode"), mSelStrCode)
                 mReader.Close()
             End If
+            Finally
+                myConn.Close()
+            End Try
 
             CalAmount()
 
