@@ -45,10 +45,11 @@ Partial Public Class Frm_rsv
             End If
 
             If e.Column.Name = "Roomquan" Then
+                Dim rowhandle As Integer = GridView.FocusedRowHandle
                 CalAmount()
+                GridView.FocusedRowHandle = rowhandle
                 Dim mQuan As Decimal = GridView.GetFocusedRowCellValue("Roomquan")
                 Dim mLoop As Boolean = True
-                Dim rowhandle As Integer = GridView.FocusedRowHandle
                 mLoop = FuncCalRoomremain((GridView.GetFocusedRowCellValue("Roomtypecode")), mQuan)
                 GridView.FocusedRowHandle = rowhandle
             End If
@@ -207,6 +208,7 @@ Partial Public Class Frm_rsv
             CalCost()
 
         Catch ex As Exception
+            mChkLoop = True
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             myModule.myConn.Close()
         End Try
@@ -251,6 +253,8 @@ Partial Public Class Frm_rsv
                         rdr = .ExecuteReader
                     End With
 
+                    mRoomcost = 0
+                    mBfcost = 0
                     rdr.Read()
                     If rdr.HasRows Then
                         mRoomcost = rdr.Item("Roomcost")
@@ -304,6 +308,7 @@ Partial Public Class Frm_rsv
 
 
         Catch ex As Exception
+            mChkLoop = True
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             myModule.myConn.Close()
         End Try
@@ -352,6 +357,8 @@ Partial Public Class Frm_rsv
                     .Parameters.AddWithValue("@Pricetype", Mid(GridView.GetFocusedRowCellValue("Roompricetype"), 1, 1))
                     rdr = .ExecuteReader
                 End With
+                mRoomcost = 0
+                mBfcost = 0
                 rdr.Read()
                 If (rdr.HasRows) Then
                     mRoomcost = rdr.Item("Roomcost")
@@ -397,6 +404,7 @@ Partial Public Class Frm_rsv
         Dim FrmSeekrsv As New Frm_seekrsv
         FrmSeekrsv.Location = New Point(159, 101)
         FrmSeekrsv.ShowDialog(Me)
+        FrmSeekrsv.Dispose()
 
         ShowRSV(myModule.myFormParameterStrA)
 
