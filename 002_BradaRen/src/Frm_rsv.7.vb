@@ -48,8 +48,8 @@ Partial Public Class Frm_rsv
             ' When no booking matches, the form fields keep whatever they held before.
             If mReader.HasRows = True Then
                 Me.Text = SetMode(mFormtext, "Edit")
-                ' A NULL in any of these columns fails the assignment and jumps to the Catch,
-                ' leaving the later fields unfilled.
+                ' A NULL in any of these columns not read through ToString fails the assignment
+                ' and jumps to the Catch, leaving the later fields unfilled.
                 Me.TxtDocno.Text = mReader!Docno
                 Me.TxtDays.DateTime = mReader!Days
                 Me.TxtTimes.Text = mReader!Times
@@ -61,16 +61,16 @@ Partial Public Class Frm_rsv
                 Me.TxtEndday.DateTime = mReader!Endday
                 Me.TxtEndtime.Text = mReader!Endtime
                 Me.TxtTotalnight.Value = mReader!Totalnight
-                Me.TxtRsvcode.Text = mReader!Rsvcode
-                Me.TxtRsvtitle.Text = mReader!Rsvtitle
-                Me.TxtRsvname.Text = mReader!Rsvname
-                Me.TxtRsvaddr1.Text = mReader!Rsvaddr1
-                Me.TxtRsvaddr2.Text = mReader!Rsvaddr2
-                Me.TxtRsvtel.Text = mReader!Rsvtel
-                Me.TxtRsvfax.Text = mReader!Rsvfax
-                Me.TxtRsvemail.Text = mReader!Rsvemail
-                Me.ComboRsvpricetype.Text = mReader!Rsvpricetype
-                Me.TxtComments.Text = mReader!Comments
+                Me.TxtRsvcode.Text = mReader("Rsvcode").ToString()
+                Me.TxtRsvtitle.Text = mReader("Rsvtitle").ToString()
+                Me.TxtRsvname.Text = mReader("Rsvname").ToString()
+                Me.TxtRsvaddr1.Text = mReader("Rsvaddr1").ToString()
+                Me.TxtRsvaddr2.Text = mReader("Rsvaddr2").ToString()
+                Me.TxtRsvtel.Text = mReader("Rsvtel").ToString()
+                Me.TxtRsvfax.Text = mReader("Rsvfax").ToString()
+                Me.TxtRsvemail.Text = mReader("Rsvemail").ToString()
+                Me.ComboRsvpricetype.Text = mReader("Rsvpricetype").ToString()
+                Me.TxtComments.Text = mReader("Comments").ToString()
                 Me.TxtTotalroomamount.Value = mReader!Totalroomamount
                 Me.TxtTotalreducepercent.Value = mReader!Totalreducepercent
                 Me.TxtTotalreduce.Value = mReader!Totalreduce
