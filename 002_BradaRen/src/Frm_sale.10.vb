@@ -91,10 +91,10 @@ Partial Public Class Frm_sale
         Counstart = 0
         counlast = 0
 
-        ' Every date from arrival through the departure date is checked, because the loop runs
-        ' while the date is before departure plus one day. It returns on the first night that
-        ' fails, so only that night is reported.
-        While ChkDate < DateAdd(DateInterval.Day, 1, TxtEndday.DateTime)
+        ' Every date from arrival up to the day before departure is checked, because the guest
+        ' leaves on the departure date. It returns on the first night that fails, so only that
+        ' night is reported.
+        While ChkDate < TxtEndday.DateTime.Date
 
 
             'เช็คในระบบว่ามีการเข้าพักไหม
@@ -192,7 +192,7 @@ Partial Public Class Frm_sale
             ' against itself. Example: 10 - 1 - 3 - 4 + 2 = 4, so asking for 5 fails.
             If (mGall - mGnouse - Counstart - counlast + mGRSV) < Roomqeq Then
                 ' จำนวนห้อง - คนเข้าพัก
-                MessageBox.Show("จำนวนห้องพักแบบ " & ChkRoomtypecode & " ไม่พอในวันที่ " & ChkDate.Date & " จำนวนคงเหลือ : " & (mGall - mGnouse - Counstart - counlast), "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                MessageBox.Show("จำนวนห้องพักแบบ " & ChkRoomtypecode & " ไม่พอในวันที่ " & ChkDate.Date & " จำนวนคงเหลือ : " & (mGall - mGnouse - Counstart - counlast + mGRSV), "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Me.KeyPreview = False
 
                 Return False
