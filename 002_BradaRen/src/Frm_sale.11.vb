@@ -325,10 +325,10 @@ Partial Public Class Frm_sale
             ClearText()
         End If
         If e.KeyCode = Keys.F5 Then
-            ' After printing, the document is reloaded by its number, but only if one is set.
+            ' After printing, the customer is shown again by its code, but only if a document is set.
             Call PrintData()
             If TxtDocno.Text.Length > 0 Then
-                ShowArcode(TxtDocno.Text)
+                ShowArcode(TxtArcode.Text)
             End If
         End If
         If e.KeyCode = Keys.F9 Then
@@ -355,7 +355,7 @@ Partial Public Class Frm_sale
         If e.KeyCode = Keys.F5 Then
             Call PrintData()
             If TxtDocno.Text.Length > 0 Then
-                ShowArcode(TxtDocno.Text)
+                ShowArcode(TxtArcode.Text)
             End If
         End If
         If e.KeyCode = Keys.F9 Then
@@ -383,7 +383,7 @@ Partial Public Class Frm_sale
         If e.KeyCode = Keys.F5 Then
             Call PrintData()
             If TxtDocno.Text.Length > 0 Then
-                ShowArcode(TxtDocno.Text)
+                ShowArcode(TxtArcode.Text)
             End If
         End If
         If e.KeyCode = Keys.F9 Then
@@ -482,7 +482,7 @@ Partial Public Class Frm_sale
                     Dim mChkRoom As Boolean = (dsSaleguest.Tables("Saleguestname").Rows(mI).Item("Roomcode") = ComboRoomcodeGuest.Text)
                     ' A guest row matches on either code or name within the selected room, so a
                     ' guest with no code can still be removed by name; only the first match goes.
-                    Dim mChkstcode As Boolean = (dsSaleguest.Tables("Saleguestname").Rows(mI).Item("Guestcode") = mGuestcode Or dsSaleguest.Tables("Saleguestname").Rows(mI).Item("Guestname") = mGuestname)
+                    Dim mChkstcode As Boolean = ((mGuestcode.Length <> 0 AndAlso dsSaleguest.Tables("Saleguestname").Rows(mI).Item("Guestcode") = mGuestcode) OrElse dsSaleguest.Tables("Saleguestname").Rows(mI).Item("Guestname") = mGuestname)
 
                     If mChkRoom And mChkstcode Then
                         ' Exit For is required here too, since RemoveAt shifts indexes while the
