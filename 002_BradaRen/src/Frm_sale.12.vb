@@ -73,7 +73,7 @@ Partial Public Class Frm_sale
                 Dim telcount As Integer = 0
                 Dim faxcount As Integer = 0
                 Do While dr.Read
-                    If dr.Item("Arphonetype") <> ("1" Or "4") Then
+                    If dr.Item("Arphonetype") <> "4" Then
                         telcount += 1
                         If telcount < 3 Then
                             ' Every number is prefixed with a comma, and Mid(...,2,...) later
