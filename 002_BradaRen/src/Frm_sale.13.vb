@@ -50,6 +50,8 @@ Partial Public Class Frm_sale
             Call sdr.Read()
             If (sdr.HasRows = False) Then
                 MessageBox.Show("ไม่พบข้อมูลคลังสินค้าในห้องพักนี้โปรดตรวจสอบ ! ", "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                sdr.Close()
+                myConn.Close()
                 Exit Sub
             End If
             sdr.Close()
@@ -106,6 +108,7 @@ Partial Public Class Frm_sale
         Dr("Sumstcost") = TxtSumstcost.Value
         Dr("Sumstprice") = TxtSumstprice.Value
         Dr("Incomecode") = TxtIncomecode.Text
+        Dr("Stusercode") = myUserCode
         Dr("Saleday") = TxtSaleday.DateTime
         dsSalest.Tables("Salestlink").Rows.Add(Dr)
         Call ClearsubSt()
@@ -386,14 +389,15 @@ Partial Public Class Frm_sale
                 .ConnectionString = myStrConn
                 .Open()
             End With
-            ' Only the code is matched here, not the variant, so the first row the view returns
-            ' supplies the price.
+            ' The code and the variant currently shown are both matched here.
             sqlSelect = "Select * From View_stcode Where Stcode=?"
+            sqlSelect = sqlSelect & " And Stitem=?"
             With scmd
                 .CommandType = CommandType.Text
                 .CommandText = sqlSelect
                 .Connection = myConn
                 .Parameters.AddWithValue("?", SeekCode)
+                .Parameters.AddWithValue("?", TxtStitem.Value)
                 sdr = .ExecuteReader
             End With
             Call sdr.Read()
