@@ -380,7 +380,7 @@ Partial Public Class Frm_sale
             With myReader
                 .Read()
                 ' With no matching Arcode row, the due date keeps its previous value.
-                If .HasRows Then
+                If .HasRows AndAlso Not IsDBNull(myReader("Arcreditday")) Then
                     mcreditday = CType(myReader("Arcreditday"), Integer)
 
                     ' The due date is counted from the date part of TxtDays, so any time is
