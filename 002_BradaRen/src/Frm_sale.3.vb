@@ -251,7 +251,7 @@ Partial Public Class Frm_sale
             GridControlGuest.DataSource = dsSaleguest.Tables("Saleguestname")
 
             For i = 0 To GridViewGuest.RowCount - 1
-                If GridViewGuest.GetFocusedRowCellValue("Roomcode") Then
+                If Convert.ToString(GridViewGuest.GetFocusedRowCellValue("Roomcode")) = Convert.ToString(GridViewRoom.GetFocusedRowCellValue("Roomcode")) Then
                     GridViewGuest.DeleteRow(GridViewGuest.FocusedRowHandle)
                 Else
                     GridViewGuest.MoveNext()
@@ -264,7 +264,7 @@ Partial Public Class Frm_sale
             GridControlSt.DataSource = dsSalest.Tables("Salestlink")
 
             For i = 0 To GridViewSt.RowCount - 1
-                If GridViewSt.GetFocusedRowCellValue("Roomcode") Then
+                If Convert.ToString(GridViewSt.GetFocusedRowCellValue("Roomcode")) = Convert.ToString(GridViewRoom.GetFocusedRowCellValue("Roomcode")) Then
                     GridViewSt.DeleteRow(GridViewSt.FocusedRowHandle)
                 Else
                     GridViewSt.MoveNext()
