@@ -75,7 +75,7 @@ Partial Public Class Frm_sale
             Mytransaction = myConn.BeginTransaction(IsolationLevel.ReadCommitted)
 
             'ตรวจสอบความถูกต้อง
-            Str = "Select * From Salehead Where Docno='" & TxtDocno.Text & "'"
+            Str = "Select * From Salehead Where Docno='" & QuoteSql(TxtDocno.Text) & "'"
             With cmdTmp
                 .CommandType = CommandType.Text
                 .CommandText = Str
@@ -93,7 +93,7 @@ Partial Public Class Frm_sale
 
             'เช็คสถานะเก่า
             mTaxdocno = ""
-            Str = "Select * From Salehead Where Docno='" & TxtDocno.Text & "'"
+            Str = "Select * From Salehead Where Docno='" & QuoteSql(TxtDocno.Text) & "'"
             With cmdTmp
                 .CommandType = CommandType.Text
                 .CommandText = Str
@@ -135,7 +135,7 @@ Partial Public Class Frm_sale
 
             'ลบรายการเก่าออก
             Str = "Delete From Saledetail "
-            Str = Str & "Where Docno='" & TxtDocno.Text & "'"
+            Str = Str & "Where Docno='" & QuoteSql(TxtDocno.Text) & "'"
 
             With cmdTmp
                 .CommandType = CommandType.Text
@@ -146,7 +146,7 @@ Partial Public Class Frm_sale
             End With
 
             Str = "Delete From Saleguestname "
-            Str = Str & "Where Docno='" & TxtDocno.Text & "'"
+            Str = Str & "Where Docno='" & QuoteSql(TxtDocno.Text) & "'"
 
             With cmdTmp
                 .CommandType = CommandType.Text
@@ -157,7 +157,7 @@ Partial Public Class Frm_sale
             End With
 
             Str = "Delete From Salestlink "
-            Str = Str & "Where Docno='" & TxtDocno.Text & "'"
+            Str = Str & "Where Docno='" & QuoteSql(TxtDocno.Text) & "'"
 
             With cmdTmp
                 .CommandType = CommandType.Text
@@ -176,7 +176,7 @@ Partial Public Class Frm_sale
                 If GridViewRoom.GetFocusedRowCellValue("Roomcode").Length > 0 Then
                     Str = "Insert Into Saledetail(Docno,Roomcode,Roomtypecode,Roomtypedes,Roompricetype,ABF,"
                     Str = Str & " Roomprice,Roombfprice,Price,Night,Roomamount,Stamount,Stcostamount,Saleamount,Roomcost,Bfcost,Totalpax)"
-                    Str = Str & " Values ('" & TxtDocno.Text & "',"
+                    Str = Str & " Values ('" & QuoteSql(TxtDocno.Text) & "',"
                     Str = Str & "'" & GridViewRoom.GetFocusedRowCellValue("Roomcode") & "',"
                     Str = Str & "'" & GridViewRoom.GetFocusedRowCellValue("Roomtypecode") & "',"
                     Str = Str & "'" & GridViewRoom.GetFocusedRowCellValue("Roomtypedes") & "',"
@@ -215,12 +215,12 @@ Partial Public Class Frm_sale
                             Str = "Insert Into Saleguestname (Docno,Roomcode,Item,Guestcode,Guesttitle,Guestname, "
                             Str = Str & " Guestaddr1 , Guestaddr2 , Guesttel ,Guestfax ,Guestemail , Nationcode ,"
                             Str = Str & " Occcode , IDCard , PassportNo , VisaNo , Carregno , Guestbirthday , Arr , Dep , Bytrans , Guestcomment)"
-                            Str = Str & " Values ('" & TxtDocno.Text & "',"
+                            Str = Str & " Values ('" & QuoteSql(TxtDocno.Text) & "',"
                             Str = Str & "'" & GridViewGuest.GetFocusedRowCellValue("Roomcode") & "',"
-                            Str = Str & "" & i + 1 & ","
+                            Str = Str & "" & n + 1 & ","
                             Str = Str & "'" & GridViewGuest.GetFocusedRowCellValue("Guestcode") & "',"
                             Str = Str & "'" & GridViewGuest.GetFocusedRowCellValue("Guesttitle") & "',"
-                            Str = Str & "'" & GridViewGuest.GetFocusedRowCellValue("Guestname") & "',"
+                            Str = Str & "'" & QuoteSql(GridViewGuest.GetFocusedRowCellValue("Guestname")) & "',"
                             Str = Str & "'" & GridViewGuest.GetFocusedRowCellValue("Guestaddr1") & "',"
                             Str = Str & "'" & GridViewGuest.GetFocusedRowCellValue("Guestaddr2") & "',"
                             Str = Str & "'" & GridViewGuest.GetFocusedRowCellValue("Guesttel") & "',"
@@ -236,7 +236,7 @@ Partial Public Class Frm_sale
                             Str = Str & "'" & GridViewGuest.GetFocusedRowCellValue("Arr") & "',"
                             Str = Str & "'" & GridViewGuest.GetFocusedRowCellValue("Dep") & "',"
                             Str = Str & "'" & GridViewGuest.GetFocusedRowCellValue("Bytrans") & "',"
-                            Str = Str & "'" & GridViewGuest.GetFocusedRowCellValue("Guestcomment") & "')"
+                            Str = Str & "'" & QuoteSql(GridViewGuest.GetFocusedRowCellValue("Guestcomment")) & "')"
 
                             With cmdTmp
                                 .CommandType = CommandType.Text
@@ -258,9 +258,9 @@ Partial Public Class Frm_sale
                             Str = "Insert Into Salestlink(Docno,Roomcode,Item,Stcode,Stdes,Stitem,"
                             Str = Str & "Stcount,Cutlocation,Stcut,Cuttype,Costtype,Stquan,Cutquan,Stcost,Stpricetype,"
                             Str = Str & "Stprice,Sumstcost,Sumstprice,Incomecode,Stusercode,Saleday)"
-                            Str = Str & " Values ('" & TxtDocno.Text & "',"
+                            Str = Str & " Values ('" & QuoteSql(TxtDocno.Text) & "',"
                             Str = Str & "'" & GridViewSt.GetFocusedRowCellValue("Roomcode") & "',"
-                            Str = Str & "" & i + 1 & ","
+                            Str = Str & "" & m + 1 & ","
                             Str = Str & "'" & GridViewSt.GetFocusedRowCellValue("Stcode") & "',"
                             Str = Str & "'" & GridViewSt.GetFocusedRowCellValue("Stdes") & "',"
                             Str = Str & "" & GridViewSt.GetFocusedRowCellValue("Stitem") & ","
@@ -437,7 +437,7 @@ Partial Public Class Frm_sale
 
             Str = Str & "Arstatus='" & mArstatus & "' "
 
-            Str = Str & " Where Docno='" & TxtDocno.Text & "'"
+            Str = Str & " Where Docno='" & QuoteSql(TxtDocno.Text) & "'"
 
             With cmdTmp
                 .CommandType = CommandType.Text
@@ -449,7 +449,7 @@ Partial Public Class Frm_sale
 
             'ลบรายการรับมัดจำ และรับชำระเงิน
             Str = "Delete From Receivemoney "
-            Str = Str & "Where Docno='" & TxtDocno.Text & "'"
+            Str = Str & "Where Docno='" & QuoteSql(TxtDocno.Text) & "'"
             Str = Str & " And Receivetype='2' "
             With cmdTmp
                 .CommandType = CommandType.Text
@@ -466,7 +466,7 @@ Partial Public Class Frm_sale
 
                     Str = "Insert Into Receivemoney(Docno,Receivetype,Item,Daypay,Timepay,Paytype, "
                     Str = Str & " Paypart,Accnumber,Accday,Paymoney,Userpay,Roundcode,Transdays )"
-                    Str = Str & " Values ('" & TxtDocno.Text & "',"
+                    Str = Str & " Values ('" & QuoteSql(TxtDocno.Text) & "',"
                     Str = Str & "'2',"
                     Str = Str & "" & i + 1 & ","
                     Str = Str & "'" & CheckDate(GridViewRecvDiposit.GetFocusedRowCellValue("Daypay")) & "',"
@@ -494,7 +494,7 @@ Partial Public Class Frm_sale
 
             'ลบรายการรับชำระเงิน
             Str = "Delete From Receivemoney "
-            Str = Str & "Where Docno='" & TxtDocno.Text & "'"
+            Str = Str & "Where Docno='" & QuoteSql(TxtDocno.Text) & "'"
             Str = Str & " And Receivetype='3' "
             With cmdTmp
                 .CommandType = CommandType.Text
@@ -511,7 +511,7 @@ Partial Public Class Frm_sale
 
                     Str = "Insert Into Receivemoney(Docno,Receivetype,Item,Daypay,Timepay,Paytype, "
                     Str = Str & " Paypart,Accnumber,Accday,Paymoney,Userpay,Roundcode,Transdays )"
-                    Str = Str & " Values ('" & TxtDocno.Text & "',"
+                    Str = Str & " Values ('" & QuoteSql(TxtDocno.Text) & "',"
                     Str = Str & "'3',"
                     Str = Str & "" & i + 1 & ","
                     Str = Str & "'" & CheckDate(GridViewRecvPay.GetFocusedRowCellValue("Daypay")) & "',"
@@ -569,7 +569,7 @@ Partial Public Class Frm_sale
             GridViewRoom.MoveFirst()
             GridViewRecvDiposit.MoveFirst()
             GridViewRecvPay.MoveFirst()
-            If Not mySaleMode = "O" Or Not mySaleMode = "A" Then
+            If Not mySaleMode = "O" And Not mySaleMode = "A" Then
                 If myClearText = "Y" Then
                     ClearText()
                 End If
