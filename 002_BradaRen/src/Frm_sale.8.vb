@@ -286,7 +286,7 @@ Partial Public Class Frm_sale
         If e.KeyCode = Keys.F5 Then
             PrintData()
             If TxtDocno.Text.Length > 0 Then
-                ShowArcode(TxtDocno.Text)
+                ShowArcode(TxtArcode.Text)
             End If
         End If
         If e.KeyCode = Keys.F9 Then Me.Close()
@@ -316,7 +316,7 @@ Partial Public Class Frm_sale
         If e.KeyCode = Keys.F5 Then
             PrintData()
             If TxtDocno.Text.Length > 0 Then
-                ShowArcode(TxtDocno.Text)
+                ShowArcode(TxtArcode.Text)
             End If
         End If
         If e.KeyCode = Keys.F9 Then Me.Close()
@@ -394,7 +394,7 @@ Partial Public Class Frm_sale
                     ' Only the first two entries of each kind are kept, in the order Arphone
                     ' returns them. Each entry is prefixed with a comma and an extension is added
                     ' after a hyphen.
-                    If tReaderArcode("Arphonetype") <> ("1" Or "4") Then
+                    If tReaderArcode("Arphonetype") <> "4" Then
                         tTelloop += 1
                         If tTelloop < 3 Then
                             mTel = mTel & "," + tReaderArcode("Arphoneno")
@@ -453,8 +453,9 @@ Partial Public Class Frm_sale
                 .ConnectionString = myStrConn
                 .Open()
             End With
-            Dim tReader As OleDbDataReader
+            Dim tReader As OleDbDataReader = Nothing
             Dim tSql As String
+            Try
             ''Read Roomrate
             tSql = "Select * From View_roomrate Where Roomcode=?"
             tSql = tSql & " And Pricetype=? "
@@ -487,6 +488,10 @@ Partial Public Class Frm_sale
                 myConn.Close()
                 CalAmount()
             End If
+            Finally
+                If tReader IsNot Nothing Then tReader.Close()
+                myConn.Close()
+            End Try
 
         End If
 
