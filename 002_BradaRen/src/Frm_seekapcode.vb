@@ -76,6 +76,7 @@ Public Class Frm_seekapcode
     End Sub
 
     Private Sub GridView_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridView.DoubleClick
+        If GridView.GetFocusedRowCellValue("Apcode") Is Nothing Then Exit Sub
         myFormParameterStrA = GridView.GetFocusedRowCellValue("Apcode").ToString
         Me.Close()
     End Sub
