@@ -105,7 +105,9 @@ Public Class Frm_seekguestmsg
     Private Sub GridView_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridView.DoubleClick
         ' The caller reads the chosen document number from myFormParameterStrA after this form
         ' closes.
-        myFormParameterStrA = GridView.GetFocusedRowCellValue("Item").ToString
+        Dim myItemValue As Object = GridView.GetFocusedRowCellValue("Item")
+        If myItemValue Is Nothing Then Exit Sub
+        myFormParameterStrA = myItemValue.ToString
         Me.Close()
     End Sub
 
