@@ -88,7 +88,9 @@ Public Class Frm_seekincomecode
     End Sub
 
     Private Sub GridView_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridView.DoubleClick
-        myFormParameterStrA = GridView.GetFocusedRowCellValue("Incomecode").ToString
+        Dim myCellValue As Object = GridView.GetFocusedRowCellValue("Incomecode")
+        If myCellValue Is Nothing Then Exit Sub
+        myFormParameterStrA = myCellValue.ToString
         Me.Close()
     End Sub
 
