@@ -95,7 +95,11 @@ Public Class Frm_seeklogbook
     Private Sub GridView_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridView.DoubleClick
         ' Item holds the document number. The caller reads it from myFormParameterStrA after this
         ' form closes.
-        myFormParameterStrA = Me.GridView.GetFocusedRowCellValue("Item").ToString
+        Dim myItemValue As Object = Me.GridView.GetFocusedRowCellValue("Item")
+        If myItemValue Is Nothing Then
+            Exit Sub
+        End If
+        myFormParameterStrA = myItemValue.ToString
         Me.Close()
     End Sub
 
