@@ -135,6 +135,9 @@ Public Class Frm_seekrecvst
     End Sub
 
     Private Sub GridView_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridView.DoubleClick
+        If GridView.GetFocusedRowCellValue("Docno") Is Nothing Then
+            Exit Sub
+        End If
         MyFormParameterStrA = GridView.GetFocusedRowCellValue("Docno").ToString
         Me.Close()
     End Sub
