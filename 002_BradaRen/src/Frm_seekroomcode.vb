@@ -238,7 +238,9 @@ Public Class Frm_seekroomcode
     End Sub
 
     Private Sub GridView_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GridView.DoubleClick
-        myFormParameterStrA = GridView.GetFocusedRowCellValue("Roomcode").ToString
+        Dim mValue As Object = GridView.GetFocusedRowCellValue("Roomcode")
+        If mValue Is Nothing Then Exit Sub
+        myFormParameterStrA = mValue.ToString
         Me.Close()
     End Sub
 
