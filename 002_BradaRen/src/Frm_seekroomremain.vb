@@ -43,7 +43,8 @@ Public Class Frm_seekroomremain
 
             End While
             myConn.Close()
-        Catch
+        Catch ex As Exception
+            MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             myConn.Close()
         End Try
     End Sub
@@ -249,7 +250,7 @@ Public Class Frm_seekroomremain
 
     Private Sub ComboRoomtypecode_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboRoomtypecode.SelectedIndexChanged
         ' The guard keeps ds from being used before the first search has filled it.
-        If GridViewRoom.RowCount > 0 Then
+        If ds IsNot Nothing AndAlso ds.Tables.Contains("Tmpstatus") Then
             If ComboRoomtypecode.SelectedIndex = 0 Then
                 ds.Tables("Tmpstatus").DefaultView.RowFilter = ""
             Else
@@ -261,7 +262,7 @@ Public Class Frm_seekroomremain
     End Sub
 
     Private Sub BtnSeekroom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSeekroom.Click
-        If GridViewRoom.RowCount > 0 Then
+        If ds IsNot Nothing AndAlso ds.Tables.Contains("Tmpstatus") Then
             If Trim(TxtSeekroom.Text).Length = 0 Then
                 ds.Tables("Tmpstatus").DefaultView.RowFilter = ""
             Else
