@@ -94,6 +94,7 @@ Public Class Frm_seekroomrepair
     Private Sub GridView_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridView.DoubleClick
         ' The calling screen reads the chosen document number from this shared value after the
         ' window closes.
+        If GridView.GetFocusedRowCellValue("Docno") Is Nothing Then Exit Sub
         myFormParameterStrA = GridView.GetFocusedRowCellValue("Docno").ToString()
         Me.Close()
     End Sub
