@@ -378,7 +378,8 @@ Public Class Frm_seekroomrsv
                 ComboRoomtypecode.Items.Add(myReader("Roomtypecode"))
             End While
             myConn.Close()
-        Catch
+        Catch myException As Exception
+            MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & myException.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             myConn.Close()
         End Try
     End Sub
@@ -392,7 +393,11 @@ Public Class Frm_seekroomrsv
     ''' through myFormParameterStrA.
     ''' </summary>
     Private Sub GridViewRoom_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridViewAVGRoom.DoubleClick
-        myFormParameterStrA = GridViewAVGRoom.GetFocusedRowCellValue("Roomtypecode").ToString
+        Dim myValue As Object = GridViewAVGRoom.GetFocusedRowCellValue("Roomtypecode")
+        If myValue Is Nothing Then
+            Exit Sub
+        End If
+        myFormParameterStrA = myValue.ToString
         Me.Close()
     End Sub
 
