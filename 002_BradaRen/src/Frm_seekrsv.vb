@@ -122,7 +122,9 @@ Public Class Frm_seekrsv
     End Sub
 
     Private Sub GridView_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GridView.DoubleClick
-        myFormParameterStrA = GridView.GetFocusedRowCellValue("Docno").ToString
+        Dim docnoValue As Object = GridView.GetFocusedRowCellValue("Docno")
+        If docnoValue Is Nothing Then Exit Sub
+        myFormParameterStrA = docnoValue.ToString
         Me.Close()
     End Sub
 
