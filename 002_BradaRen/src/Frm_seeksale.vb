@@ -277,11 +277,16 @@ Public Class Frm_seeksale
             End If
             If RadioButton6.Checked = True Then
                 myCmd = "Select * From  View_sale " & " Where Docno Like ? "
-                Pars.Add(TxtSeek.Text & "%")
+                Pars.Add("%" & TxtSeek.Text & "%")
                 myCmd = myCmd & " And Salestatus=? "
                 Pars.Add(Mid(ComboSalestatus.Text, 1, 1))
                 myCmd = myCmd & " And Beginday Between  " & SeekDate(TxtBeginday2.DateTime) & " And " & SeekDate(TxtEndday2.DateTime)
                 myCmd = myCmd & " Order By Days,Docno,Roomcode"
+            End If
+            ' "A" means all statuses: the status condition and its value (always the last one) are dropped.
+            If Mid(ComboSalestatus.Text, 1, 1) = "A" Then
+                myCmd = myCmd.Replace(" And Salestatus=? ", " ")
+                Pars.RemoveAt(Pars.Count - 1)
             End If
 
             myConn = New OleDbConnection(myStrConn)
@@ -299,12 +304,12 @@ Public Class Frm_seeksale
 
             Pars.Clear()
             If RadioButton1.Checked = True Then
-                myCmd = "Select * From  View_saleguest  " & " Where Days Between  " & SeekDate(TxtBeginday.DateTime) & " And " & SeekDate(TxtEndday.DateTime) & " And Salestatus=? "
+                myCmd = "Select * From  View_saleguest  " & " Where Beginday Between  " & SeekDate(TxtBeginday.DateTime) & " And " & SeekDate(TxtEndday.DateTime) & " And Salestatus=? "
                 Pars.Add(Mid(ComboSalestatus.Text, 1, 1))
                 myCmd = myCmd & " Order By Docno"
             End If
             If RadioButton2.Checked = True Then
-                myCmd = "Select * From  View_saleguest " & " Where Beginday Between  " & SeekDate(TxtBeginday.DateTime) & " And " & SeekDate(TxtEndday.DateTime) & " And Salestatus=? "
+                myCmd = "Select * From  View_saleguest " & " Where Days Between  " & SeekDate(TxtBeginday.DateTime) & " And " & SeekDate(TxtEndday.DateTime) & " And Salestatus=? "
                 Pars.Add(Mid(ComboSalestatus.Text, 1, 1))
                 myCmd = myCmd & " Order By Docno,Roomcode"
             End If
@@ -341,11 +346,15 @@ Public Class Frm_seeksale
             End If
             If RadioButton6.Checked = True Then
                 myCmd = "Select * From  View_saleguest  Where Docno Like ? "
-                Pars.Add(TxtSeek.Text & "%")
+                Pars.Add("%" & TxtSeek.Text & "%")
                 myCmd = myCmd & " And Salestatus=? "
                 Pars.Add(Mid(ComboSalestatus.Text, 1, 1))
                 myCmd = myCmd & " And Beginday Between  " & SeekDate(TxtBeginday2.DateTime) & " And " & SeekDate(TxtEndday2.DateTime)
                 myCmd = myCmd & " Order By Days,Docno,Roomcode"
+            End If
+            If Mid(ComboSalestatus.Text, 1, 1) = "A" Then
+                myCmd = myCmd.Replace(" And Salestatus=? ", " ")
+                Pars.RemoveAt(Pars.Count - 1)
             End If
 
             myConn = New OleDbConnection(myStrConn)
@@ -450,6 +459,7 @@ Public Class Frm_seeksale
     ''' filter. This replaces the search results in those two grids.
     ''' </summary>
     Private Sub GridView_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridView.Click
+        If GridView.GetFocusedRowCellValue("Docno") Is Nothing Then Exit Sub
         Try
             Dim myCmd As String
             Dim Da As System.Data.OleDb.OleDbDataAdapter
@@ -495,6 +505,7 @@ Public Class Frm_seeksale
     ''' folio grid then no longer holds the search results until the next search.
     ''' </summary>
     Private Sub GridViewRoom_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridViewRoom.Click
+        If GridViewRoom.GetFocusedRowCellValue("Docno") Is Nothing Then Exit Sub
         Try
             Dim myCmd As String
             Dim Da As System.Data.OleDb.OleDbDataAdapter
@@ -541,6 +552,7 @@ Public Class Frm_seeksale
     ''' room grids.
     ''' </summary>
     Private Sub GridViewGuest_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridViewGuest.Click
+        If GridViewGuest.GetFocusedRowCellValue("Docno") Is Nothing Then Exit Sub
         Try
             Dim myCmd As String
             Dim Da As System.Data.OleDb.OleDbDataAdapter
