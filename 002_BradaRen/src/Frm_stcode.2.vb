@@ -86,9 +86,8 @@ Partial Public Class Frm_stcode
                 mCandelete = dr("Candelete")
                 mCanprint = dr("Canprint")
                 mCandesign = dr("Candesign")
-                ' Save is disabled only by the add right; the edit right does not affect this
-                ' button.
-                If mCanadd = False Then ToolStripSave.Enabled = False
+                ' Save stays enabled while either adding or editing is allowed.
+                If mCanadd = False And mCanedit = False Then ToolStripSave.Enabled = False
                 If mCandelete = False Then ToolStripDel.Enabled = False
                 If mCanprint = False Then ToolStripPrint.Enabled = False
                 If mCandesign = False Then ToolStripDesign.Enabled = False
@@ -280,11 +279,18 @@ Partial Public Class Frm_stcode
 
         OpenFileDialog.FilterIndex = 1
 
-        OpenFileDialog.ShowDialog()
+        If OpenFileDialog.ShowDialog() <> DialogResult.OK Then Exit Sub
         TxtStpictpath.Text = OpenFileDialog.FileName
         ' A cancelled dialog leaves the path as it was; nothing is loaded when the path is empty.
         If TxtStpictpath.TextLength > 0 Then
-            Picture.Image = Image.FromFile(TxtStpictpath.Text)
+            Try
+                Dim myImage As Image = Image.FromFile(TxtStpictpath.Text)
+                Dim oldImage As Image = Picture.Image
+                Picture.Image = myImage
+                If oldImage IsNot Nothing Then oldImage.Dispose()
+            Catch ex As Exception
+                MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            End Try
         End If
 
     End Sub
