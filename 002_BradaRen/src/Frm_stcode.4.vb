@@ -55,9 +55,10 @@ Partial Public Class Frm_stcode
             ' save before anything is written.
             dtrRec.Read()
             If (dtrRec.HasRows = False) Then
+                Me.Text = SetMode(mFormtext, "Add")
                 MessageBox.Show("ไม่พบข้อมูลที่ต้องการแก้ไข โปรดตรวจสอบ ! ", "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                ' Leaving here skips Commit, but the Finally block still runs. It closes the
-                ' connection and resets the title.
+                ' Leaving here skips Commit, but the Finally block still runs and closes the
+                ' connection.
                 Exit Sub
             End If
             dtrRec.Close()
@@ -223,8 +224,6 @@ Partial Public Class Frm_stcode
 
             End Try
         Finally
-            ' The title returns to Add mode whether the save succeeded or failed.
-            Me.Text = SetMode(mFormtext, "Add")
             myConn.Close()
         End Try
     End Sub
@@ -509,7 +508,7 @@ Partial Public Class Frm_stcode
     ''' and CInt limits the file to Integer range.
     ''' </summary>
     Private Sub AddImageRow(ByRef tbl As DataTable, ByVal Setcode As String, ByVal filename As String)
-        Dim fs As New FileStream(filename, FileMode.Open)
+        Dim fs As New FileStream(filename, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
         Dim br As New BinaryReader(fs)
         Dim row As DataRow = tbl.NewRow()
         row(0) = Setcode
@@ -560,7 +559,11 @@ Partial Public Class Frm_stcode
             dtrRec.Read()
             If (dtrRec.HasRows) Then
                 TxtStgroupcode.Text = CStr(dtrRec!Stgroupcode)
-                ' The connection is closed here only when a row was found, or in the catch block.
+                ' The connection is closed here when a row was found, in the Else branch otherwise,
+                ' or in the catch block.
+                myConn.Close()
+            Else
+                dtrRec.Close()
                 myConn.Close()
             End If
 
@@ -648,7 +651,7 @@ Partial Public Class Frm_stcode
     ''' Totalstquan = Stquan + sum of Roomstquan.
     ''' </summary>
     Private Sub TxtStquan_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtStquan.Leave
-        GridView.UpdateTotalSummary()
+        GridViewRoomstock.UpdateTotalSummary()
         Dim tRoomstquan As Decimal = CDec(Me.Roomstquan.SummaryItem.SummaryValue)
         Me.TxtTotalstquan.Value = TxtStquan.Value + tRoomstquan
     End Sub
