@@ -112,8 +112,8 @@ Public Class Frm_stgroupcode
                 mCandelete = mdr.Item("Candelete")
                 mCanprint = mdr.Item("Canprint")
                 mCandesign = mdr.Item("Candesign")
-                ' There is no edit button, so Canedit is checked only in SaveData and EditData.
-                If Not mCanadd Then ToolStripSave.Enabled = False
+                ' There is no edit button, so the save button stays enabled while either add or edit is allowed.
+                If Not mCanadd And Not mCanedit Then ToolStripSave.Enabled = False
                 If Not mCandelete Then ToolStripDel.Enabled = False
                 If Not mCanprint Then ToolStripPrint.Enabled = False
                 If Not mCandesign Then ToolStripDesign.Enabled = False
@@ -218,8 +218,7 @@ Public Class Frm_stgroupcode
         End Try
     End Sub
     ''' <summary>
-    ''' Leaving the code box with a stored code switches the form to Edit. An unknown code leaves
-    ''' the mode as it was.
+    ''' Leaving the code box with a stored code switches the form to Edit, an unknown code to Add.
     ''' </summary>
     Private Sub Txtstgroupcode_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtStgroupcode.Leave
         If TxtStgroupcode.Text.Length > 0 Then
@@ -236,8 +235,7 @@ Public Class Frm_stgroupcode
     End Sub
 
     ''' <summary>
-    ''' Loads a stored group into the fields and switches to Edit mode. When nothing is found, the
-    ''' connection stays open until the next call closes it.
+    ''' Loads a stored group into the fields and switches to Edit mode.
     ''' </summary>
     Private Sub ShowStgroupcode(ByVal SeekCode As String)
         Dim mcmd As New OleDbCommand
@@ -265,8 +263,10 @@ Public Class Frm_stgroupcode
                 Me.Text = SetMode(mFormtext, "Edit")
                 Me.TxtStgroupcode.Text = mdr.Item("Stgroupcode")
                 Me.TxtStgroupdes.Text = mdr.Item("Stgroupdes")
-                myConn.Close()
+            Else
+                Me.Text = SetMode(mFormtext, "Add")
             End If
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             myConn.Close()
@@ -318,6 +318,7 @@ Public Class Frm_stgroupcode
             mdr.Read()
             ' A code that was deleted since it was loaded is reported rather than updated.
             If Not mdr.HasRows Then
+                Me.Text = SetMode(mFormtext, "Add")
                 MessageBox.Show("ไม่พบข้อมูลที่ต้องการแก้ไข โปรดตรวจสอบ !", "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 mdr.Close()
                 myConn.Close()
@@ -348,9 +349,6 @@ Public Class Frm_stgroupcode
             Catch
             End Try
         Finally
-            ' This runs on every path that reached the Try, including not-found and errors. The
-            ' form returns to Add mode even though the fields may still hold text.
-            Me.Text = SetMode(mFormtext, "Add")
             myConn.Close()
         End Try
     End Sub
