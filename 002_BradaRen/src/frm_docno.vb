@@ -163,6 +163,7 @@ Public Class Frm_docno
                 .ExecuteNonQuery()
             End With
             Tx.Commit()
+            Me.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             ' A failed rollback is ignored so the original error message stays the one shown.
@@ -173,8 +174,6 @@ Public Class Frm_docno
         Finally
             myConn.Close()
         End Try
-        ' The form closes whether the save succeeded or not.
-        Me.Close()
     End Sub
 
 
@@ -227,8 +226,8 @@ Public Class Frm_docno
                 TxtHousekeepingdocrun.Value = Record("Housekeepingdocrun")
                 TxtOpenstroomdocref.Text = Record("Openstroomdocref")
                 TxtOpenstroomdocrun.Value = Record("Openstroomdocrun")
-                myConn.Close()
             End If
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             myConn.Close()
