@@ -254,8 +254,9 @@ Public Class Frm_floorcode
                     Text = SetMode(mFormtext, "Edit")
                     TxtFloorcode.Text = myDrSql("Floorcode")
                     TxtFloordes.Text = myDrSql("Floordes")
-                    myConn.Close()
                 End If
+                myDrSql.Close()
+                myConn.Close()
             End With
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -301,6 +302,7 @@ Public Class Frm_floorcode
                 Dim myDrSql As OleDbDataReader = .ExecuteReader
                 myDrSql.Read()
                 If myDrSql.HasRows = False Then
+                    Text = SetMode(mFormtext, "Add")
                     MessageBox.Show("ไม่พบข้อมูลที่ต้องการแก้ไข โปรดตรวจสอบ !", "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     myDrSql.Close()
                     myConn.Close()
@@ -332,9 +334,6 @@ Public Class Frm_floorcode
             Catch
             End Try
         Finally
-            ' This runs even for the not-found exit inside Try. The mode always returns to Add, so
-            ' a second F2 on the same fields takes the add path.
-            Text = SetMode(mFormtext, "Add")
             myConn.Close()
         End Try
     End Sub
