@@ -3,8 +3,9 @@ Public Class Frm_datalogin
     Private Sub BtnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOpen.Click
         OpenFileDialog.Filter = "Access data files (*.mdb)|*.mdb|All files (*.*)|*.*"
         OpenFileDialog.FilterIndex = 1
-        OpenFileDialog.ShowDialog()
-        TxtAccData.Text = OpenFileDialog.FileName
+        If OpenFileDialog.ShowDialog() = DialogResult.OK Then
+            TxtAccData.Text = OpenFileDialog.FileName
+        End If
     End Sub
     Private Sub BtnConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnConnect.Click
         Dim i, C As Integer
@@ -24,11 +25,11 @@ Public Class Frm_datalogin
                 End If
             Next
             If C = 0 Then
-                myStrConn = "Provider=sqloledb;Data Source=" & TxtServerName.Text & ";Initial Catalog=" & TxtDBName.Text & ";"
-                myStrConn = myStrConn & "User ID=" & TxtUsername.Text & ";Password=" & TxtPassword.Text & ";"
+                myStrConn = "Provider=sqloledb;Data Source=" & QuoteConnValue(TxtServerName.Text) & ";Initial Catalog=" & QuoteConnValue(TxtDBName.Text) & ";"
+                myStrConn = myStrConn & "User ID=" & QuoteConnValue(TxtUsername.Text) & ";Password=" & QuoteConnValue(TxtPassword.Text) & ";"
             Else
-                myStrConn = "Provider=sqloledb;Data Source=" & TxtServerName.Text & ",1433;Network Library=DBMSSOCN;"
-                myStrConn = myStrConn & "Initial Catalog=" & TxtDBName.Text & ";User ID=" & TxtUsername.Text & ";Password=" & TxtPassword.Text & ";"
+                myStrConn = "Provider=sqloledb;Data Source=" & QuoteConnValue(TxtServerName.Text & ",1433") & ";Network Library=DBMSSOCN;"
+                myStrConn = myStrConn & "Initial Catalog=" & QuoteConnValue(TxtDBName.Text) & ";User ID=" & QuoteConnValue(TxtUsername.Text) & ";Password=" & QuoteConnValue(TxtPassword.Text) & ";"
             End If
         End If
         Try
@@ -60,6 +61,11 @@ Public Class Frm_datalogin
         End Try
         System.Windows.Forms.Cursor.Current = Cursors.Default
     End Sub
+
+    Friend Shared Function QuoteConnValue(ByVal Value As String) As String
+        If Value.IndexOfAny(";=""'".ToCharArray()) < 0 Then Return Value
+        Return """" & Value.Replace("""", """""") & """"
+    End Function
 
     Private Sub RadioButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         TabControl.SelectedTab = TabPage1
