@@ -11,12 +11,12 @@ Public Class Frm_editreport
 
         ' กำหนดคุณสมบัติของกล่องโต้ตอบไฟล์เปิด
         OpenFileDialog.Filter = "Report files (*.mrt)|*.mrt|All files (*.*)|*.*"
-        ' If the dialog is cancelled FileName keeps its previous value, so the text box is not
-        ' cleared.
         OpenFileDialog.FilterIndex = 1
 
         ' เปิดกล่องโต้ตอบไฟล์เปิด
-        OpenFileDialog.ShowDialog()
+        If OpenFileDialog.ShowDialog() <> DialogResult.OK Then
+            Exit Sub
+        End If
 
         ' ดึงชื่อไฟล์ และที่อยู่ มาใส่ใน TextBox
         TxtReportfile.Text = OpenFileDialog.FileName
@@ -200,7 +200,9 @@ Public Class Frm_editreport
         SaveFileDialog.FilterIndex = 1
 
         ' เปิดกล่องโต้ตอบไฟล์บันทึก
-        SaveFileDialog.ShowDialog()
+        If SaveFileDialog.ShowDialog() <> DialogResult.OK Then
+            Exit Sub
+        End If
 
         Dim strFileName As String = ""
         strFileName = SaveFileDialog.FileName
@@ -232,7 +234,9 @@ Public Class Frm_editreport
         OpenFileDialogTxt.FilterIndex = 1
 
         ' เปิดกล่องโต้ตอบไฟล์เปิด
-        OpenFileDialogTxt.ShowDialog()
+        If OpenFileDialogTxt.ShowDialog() <> DialogResult.OK Then
+            Exit Sub
+        End If
 
         Dim strFileName As String = ""
         strFileName = OpenFileDialogTxt.FileName
