@@ -50,7 +50,7 @@ Public Class Frm_showreport
         OpenFileDialog.Filter = "Report files (*.mrt)|*.mrt|All files (*.*)|*.*"
 
         OpenFileDialog.FilterIndex = 1
-        OpenFileDialog.ShowDialog()
+        If OpenFileDialog.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
 
         TxtReportfile.Text = OpenFileDialog.FileName
 
@@ -219,7 +219,7 @@ Public Class Frm_showreport
         SaveFileDialog.Filter = "Text Files (*.txt)|*.txt|All files (*.*)|*.*"
 
         SaveFileDialog.FilterIndex = 1
-        SaveFileDialog.ShowDialog()
+        If SaveFileDialog.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
 
         fpath = ""
         fpath = SaveFileDialog.FileName
@@ -260,7 +260,7 @@ Public Class Frm_showreport
         OpenFileDialogTxt.Filter = "Text Files (*.txt)|*.txt|All files (*.*)|*.*"
 
         OpenFileDialogTxt.FilterIndex = 1
-        OpenFileDialogTxt.ShowDialog()
+        If OpenFileDialogTxt.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
 
         fpath = ""
         fpath = OpenFileDialogTxt.FileName
