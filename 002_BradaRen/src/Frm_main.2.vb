@@ -388,6 +388,7 @@ Partial Public Class Frm_main
                 Dim frmLogin As New Frm_login
                 frmLogin.Location = New Point(159, 101)
                 frmLogin.ShowDialog(Me)
+                frmLogin.Dispose()
                 If myFormParameterStrA.Length = 0 Then
                     Me.Close()
                 Else
@@ -414,6 +415,7 @@ Partial Public Class Frm_main
                 Dim frmLogin As New Frm_login
                 frmLogin.Location = New Point(159, 101)
                 frmLogin.ShowDialog(Me)
+                frmLogin.Dispose()
                 If myFormParameterStrA.Length = 0 Then
                     Me.Close()
                 Else
