@@ -44,6 +44,7 @@ Partial Public Class Frm_arcode
             ' Nothing has been written when this exit is taken. The Finally block still runs and
             ' closes the connection without a commit.
             If myDr.HasRows = False Then  ' ถ้าไม่พบเอกสารที่เลขที่นี้  ให้หยุดคำสั่ง
+                Me.Text = SetMode(mFormtext, "Add")
                 MessageBox.Show("ไม่พบข้อมูลที่ต้องการแก้ไข โปรดตรวจสอบ ! ", "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
@@ -233,8 +234,6 @@ Partial Public Class Frm_arcode
             Catch ex2 As Exception
             End Try
         Finally
-            ' The title is switched back to Add mode whether or not the edit succeeded.
-            Me.Text = SetMode(mFormtext, "Add")
             myConn.Close()
         End Try
 
@@ -313,6 +312,8 @@ Partial Public Class Frm_arcode
                 myDs = New DataSet
                 myDa.Fill(myDs, "Arcontact")
                 GridControlContact.DataSource = myDs.Tables("Arcontact")
+            Else
+                Me.Text = SetMode(mFormtext, "Add")
             End If
             myConn.Close()
 
@@ -762,7 +763,7 @@ Partial Public Class Frm_arcode
     ''' Adds one row with the given code and the whole file content as a byte array.
     ''' </summary>
     Private Sub AddImageRow(ByRef tbl As DataTable, ByVal Setcode As String, ByVal filename As String) ' เนื่อฝจาก load picure จะไ้มได้ ให้ใส่ scripts รูปแทน
-        Dim fs As New FileStream(filename, FileMode.Open)               '  ไม้ได้ export เอง จ่ะใำช้วิธีนี้
+        Dim fs As New FileStream(filename, FileMode.Open, FileAccess.Read, FileShare.ReadWrite) '  ไม้ได้ export เอง จ่ะใำช้วิธีนี้
         Dim br As New BinaryReader(fs)
         Dim NewRow As DataRow = tbl.NewRow()
 
