@@ -11,7 +11,7 @@ Partial Public Class Frm_stcode
     End Sub
     ''' <summary>
     ''' Loads one item by code into the fields, the picture and both grids. If no row matches, the
-    ''' fields and grids keep what they held before.
+    ''' fields and grids keep what they held before and the form switches to Add mode.
     ''' </summary>
     Private Sub ShowStcode(ByVal SeekCode As String)
         ClearPicture()
@@ -92,6 +92,8 @@ Partial Public Class Frm_stcode
                 Dts.Clear()
                 Dtp.Fill(Dts, "Stcoderoom")
                 GridControlRoomstock.DataSource = Dts.Tables("Stcoderoom")
+            Else
+                Me.Text = SetMode(mFormtext, "Add")
             End If
             myConn.Close()
         Catch ex As Exception
