@@ -215,6 +215,8 @@ Public Class Frm_apgroupcode
                 Me.Text = SetMode(mFormtext, "Edit")
                 TxtApgroupcode.Text = myDataReader.Item("Apgroupcode")
                 TxtApgroupdes.Text = myDataReader.Item("Apgroupdes")
+            Else
+                Me.Text = SetMode(mFormtext, "Add")
             End If
             myConn.Close()
         Catch ex As Exception
@@ -283,6 +285,7 @@ Public Class Frm_apgroupcode
             End With
             myDataReader.Read()
             If myDataReader.HasRows = False Then
+                Me.Text = SetMode(mFormtext, "Add")
                 MessageBox.Show("ไม่พบข้อมูลที่ต้องการแก้ไข โปรดตรวจสอบ !", _
                                 "Message", _
                                 MessageBoxButtons.OK, _
@@ -323,7 +326,6 @@ Public Class Frm_apgroupcode
             Catch
             End Try
         Finally
-            Me.Text = SetMode(mFormtext, "Add")
             ' ปิดการเชื่อมข้อมูล
             myConn.Close()
         End Try
