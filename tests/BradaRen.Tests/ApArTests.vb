@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The supplier (Frm_apcode) and customer (Frm_arcode) screens: a record with a phone and a contact
 ''' row is added, found by its code, edited and deleted through the form, and the function keys
-''' reach the form's handlers.
+''' reach the form's handlers; a customer group keeps its Add or Edit mode across saves.
 ''' </summary>
 Public Class ApArTests
 
@@ -118,6 +118,38 @@ Public Class ApArTests
         Finally
             answering.Dispose()
             ap.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CustomerGroupTypedOverAFoundOneIsAddedAndAFoundOneIsEditedTwice()
+        NewDatabase()
+        myModule.myClearText = "N"
+        Execute("Insert Into Argroupcode (Argroupcode, Argroupdes) Values ('G1', 'Corporate')")
+        Dim messages As New List(Of String)
+        Dim answering As Timer = AnswerMessages(messages)
+        Dim group As New Frm_argroupcode
+        Try
+            group.Show()
+            group.TxtArgroupcode.Text = "G1"
+            LeaveBox(group.TxtArgroupcode)
+            group.TxtArgroupcode.Text = "G2"
+            LeaveBox(group.TxtArgroupcode)
+            group.TxtArgroupdes.Text = "Travel agents"
+            group.ToolStripSave.PerformClick()
+            Assert.Equal("Travel agents", ReadValue("Select Argroupdes From Argroupcode Where Argroupcode='G2'"))
+
+            group.TxtArgroupcode.Text = "G1"
+            LeaveBox(group.TxtArgroupcode)
+            group.TxtArgroupdes.Text = "Corporate A"
+            group.ToolStripSave.PerformClick()
+            group.TxtArgroupdes.Text = "Corporate B"
+            group.ToolStripSave.PerformClick()
+            Assert.Equal("Corporate B", ReadValue("Select Argroupdes From Argroupcode Where Argroupcode='G1'"))
+            Assert.All(messages, Sub(m) Assert.EndsWith("?", m))
+        Finally
+            answering.Dispose()
+            group.Dispose()
         End Try
     End Sub
 
