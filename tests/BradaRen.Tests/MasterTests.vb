@@ -37,6 +37,19 @@ Public Class MasterTests
         Return file
     End Function
 
+    ''' <summary>Clicks the button that opens the form's file dialog and picks the file there (Nothing: cancels).</summary>
+    Private Shared Sub ChooseFile(ByVal button As Button, ByVal dialog As OpenFileDialog, ByVal file As String)
+        If file IsNot Nothing Then dialog.FileName = file
+        Dim choosing As Timer = Answer(
+            Sub(window)
+                If window.GetType().Name = "DialogForm" Then
+                    window.Controls.OfType(Of Button)().First(Function(b) b.Text = If(file Is Nothing, "Cancel", "Open")).PerformClick()
+                End If
+            End Sub)
+        button.PerformClick()
+        choosing.Dispose()
+    End Sub
+
     <Fact>
     Public Sub CodeTableRefusesAnEmptyOrTakenCodeThenSavesFindsEditsAndDeletes()
         NewDatabase()
@@ -245,7 +258,13 @@ Public Class MasterTests
             form.GridViewRoomstock.FocusedRowHandle = 0
             ClickCellButton(form.GridControlRoomstock, 0, "Roomcode")
             SetCell(form.GridViewRoomstock, 0, "Roomstquan", 2D)
-            form.TxtStpictpath.Text = PictureFile()
+            Dim picture As String = PictureFile()
+            Dim notAPicture As String = Path.ChangeExtension(picture, ".txt")
+            File.WriteAllText(notAPicture, "text")
+            ChooseFile(form.BtnOpenfile, form.OpenFileDialog, notAPicture)   ' refused with a message, no crash
+            Assert.StartsWith("ไม่สามารถจัดการข้อมูล", messages.Last())
+            messages.Remove(messages.Last())
+            form.TxtStpictpath.Text = picture
             form.ToolStripSave.PerformClick()
             Assert.Equal(1L, ReadValue("Select Stcoderun From Docno"))
             Assert.Equal("G1|I1|กระป๋อง|10|12", ReadValue("Select Stgroupcode || '|' || Incomecode || '|' || Stcount || '|' || Stquan || '|' || Totalstquan From Stcodehead Where Stcode=?", code))
@@ -256,9 +275,11 @@ Public Class MasterTests
             Assert.Equal("E", ChkMode(form.Text))
             Assert.NotNull(form.Picture.Image)
             Assert.Equal(2, form.GridView.RowCount)
+            ChooseFile(form.BtnOpenfile, form.OpenFileDialog, Nothing)       ' cancelled: the picture stays
             SetCell(form.GridView, 1, "PriceB", 130D)
             form.ToolStripSave.PerformClick()
             Assert.Equal("1:25:0,2:140:130", ReadValue("Select Group_concat(Stitem || ':' || PriceA || ':' || PriceB) From (Select * From Stcodedetail Order By Stitem)"))
+            Assert.Equal(picture, ReadValue("Select Stpictpath From Stcodehead"))
             Assert.Equal(1L, ReadValue("Select Count(*) From Stcoderoom"))
 
             form.TxtStcode.Text = code
