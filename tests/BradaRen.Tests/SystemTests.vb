@@ -211,6 +211,13 @@ Public Class SystemTests
             company.TxtCompanyname.Text = "Riverside Inn"
             company.ComboFormcolor.SelectedIndex = 0                ' 1 = Black
             company.TxtLogclear.Value = 30
+            company.ComboRunningdigit.Text = ""                    ' refused with a message, the edits stay
+            company.ToolStripAdd.PerformClick()
+            Assert.StartsWith("ไม่สามารถจัดการข้อมูล", messages.Last())
+            Assert.False(company.IsDisposed)
+            Assert.Equal("Riverside Inn", company.TxtCompanyname.Text)
+            messages.Clear()
+            company.ComboRunningdigit.Text = "5"
             company.ToolStripAdd.PerformClick()
 
             Assert.Equal({"ต้องการบันทึกข้อมูลนี้หรือไม่ ?"}, messages)
