@@ -268,10 +268,9 @@ Public Class Frm_buildcode
                     ' block, and fields already filled keep their new values.
                     TxtBuildcode.Text = CStr(Rd!Buildcode)
                     TxtBuilddes.Text = CStr(Rd!Builddes)
-
-                    myConn.Close()
-
                 End If
+                Rd.Close()
+                myConn.Close()
             End With
 
         Catch ex As Exception
@@ -318,6 +317,7 @@ Public Class Frm_buildcode
             With Rd
                 .Read()
                 If Not .HasRows Then
+                    Me.Text = SetMode(mFormtext, "Add")
                     MessageBox.Show("ไม่พบข้อมูลที่ต้องการแก้ไข โปรดตรวจสอบ !", "Message", _
                     MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Rd.Close()
@@ -352,9 +352,6 @@ Public Class Frm_buildcode
             Catch
             End Try
         Finally
-            ' This runs even when the record was not found, because Exit Sub inside Try still
-            ' passes through Finally. Every edit attempt therefore returns the form to Add mode.
-            Me.Text = SetMode(mFormtext, "Add")
             myConn.Close()
         End Try
     End Sub
