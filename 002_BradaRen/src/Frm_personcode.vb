@@ -295,6 +295,7 @@ Public Class Frm_personcode
             End With
             myDataReader.Read()
             If myDataReader.HasRows = False Then
+                Me.Text = SetMode(mFormtext, "Add")
                 MessageBox.Show("ไม่พบข้อมูลที่ต้องการแก้ไข โปรดตรวจสอบ !", _
                                 "Message", _
                                 MessageBoxButtons.OK, _
@@ -341,7 +342,6 @@ Public Class Frm_personcode
             Catch
             End Try
         Finally
-            Me.Text = SetMode(mFormtext, "Add")
             ' ปิดการเชื่อมข้อมูล
             myConn.Close()
         End Try
