@@ -275,6 +275,7 @@ Public Class Frm_premission
             End With
             mDr.Read()
             If mDr.HasRows = False Then
+                Me.Text = SetMode(mFormtext, "Add")
                 MessageBox.Show("ไม่พบข้อมูลที่ต้องการแก้ไข โปรดตรวจสอบ ! ", "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
@@ -303,7 +304,6 @@ Public Class Frm_premission
             Catch
             End Try
         Finally
-            Me.Text = SetMode(mFormtext, "Add")
             Cursor.Current = Cursors.Default
             myConn.Close()
         End Try
