@@ -100,7 +100,7 @@ Public Class Frm_roomcode
                 mCandelete = CBool(myDataReader.Item("Candelete"))
                 mCanprint = CBool(myDataReader.Item("Canprint"))
                 mCandesign = CBool(myDataReader.Item("Candesign"))
-                If mCanadd = False Then ToolStripSave.Enabled = False
+                If mCanadd = False And mCanedit = False Then ToolStripSave.Enabled = False
                 If mCandelete = False Then ToolStripDel.Enabled = False
                 If mCanprint = False Then ToolStripPrint.Enabled = False
                 If mCandesign = False Then ToolStripDesign.Enabled = False
@@ -395,6 +395,7 @@ Public Class Frm_roomcode
             End With
             myDataReader.Read()
             If myDataReader.HasRows = False Then
+                Text = SetMode(mFormtext, "Add")
                 MessageBox.Show("ไม่พบข้อมูลที่ต้องการแก้ไข โปรดตรวจสอบ ! ", "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
             End If
@@ -443,11 +444,6 @@ Public Class Frm_roomcode
             Catch
             End Try
         Finally
-            ' The title goes back to Add mode whenever the Try block is entered, whether the
-            ' update succeeds, fails or finds no row. When myClearText is not "Y" the fields stay
-            ' filled, so saving the same room again goes through AddData and is refused as a
-            ' duplicate.
-            Text = SetMode(mFormtext, "Add")
             myConn.Close()
         End Try
     End Sub
@@ -693,8 +689,9 @@ Public Class Frm_roomcode
             If myDataReader.HasRows Then
                 TxtRoomtypecode.Text = CStr(myDataReader.Item("Roomtypecode"))
                 TxtRoomtypedes.Text = CStr(myDataReader.Item("Roomtypedes"))
-                myConn.Close()
             End If
+            myDataReader.Close()
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             myConn.Close()
@@ -731,8 +728,9 @@ Public Class Frm_roomcode
             If myDataReader.HasRows Then
                 TxtFloorcode.Text = CStr(myDataReader.Item("Floorcode"))
                 TxtFloordes.Text = CStr(myDataReader.Item("Floordes"))
-                myConn.Close()
             End If
+            myDataReader.Close()
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             myConn.Close()
@@ -769,8 +767,9 @@ Public Class Frm_roomcode
             If myDataReader.HasRows Then
                 TxtBuildcode.Text = CStr(myDataReader.Item("Buildcode"))
                 TxtBuilddes.Text = CStr(myDataReader.Item("Builddes"))
-                myConn.Close()
             End If
+            myDataReader.Close()
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             myConn.Close()
