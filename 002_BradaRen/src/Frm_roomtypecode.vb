@@ -110,7 +110,7 @@ Public Class Frm_roomtypecode
 
                 ' Disabling buttons does not block the F keys. SaveData, DeleteData, PrintData and
                 ' DesignReport each check their own flag again.
-                If mCanadd = False Then ToolStripSave.Enabled = False
+                If mCanadd = False And mCanedit = False Then ToolStripSave.Enabled = False
                 If mCandelete = False Then ToolStripDel.Enabled = False
                 If mCanprint = False Then ToolStripPrint.Enabled = False
                 If mCandesign = False Then ToolStripDesign.Enabled = False
@@ -379,8 +379,8 @@ Public Class Frm_roomtypecode
             End With
             mDr.Read()
             If mDr.HasRows = False Then
+                Me.Text = SetMode(mFormtext, "Add")
                 MessageBox.Show("ไม่พบข้อมูลที่ต้องการแก้ไข โปรดตรวจสอบ ! ", "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                ' Exiting here still runs Finally, which switches the caption back to Add mode.
                 Exit Sub
             End If
 
@@ -450,9 +450,6 @@ Public Class Frm_roomtypecode
             Catch
             End Try
         Finally
-            ' After any attempt that got past the confirmation, the caption returns to Add mode. A
-            ' following F2 then inserts, unless the code box is left again or a lookup is done.
-            Me.Text = SetMode(mFormtext, "Add")
             myConn.Close()
         End Try
     End Sub
