@@ -315,4 +315,29 @@ Public Class MasterTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub CodeKeptOnScreenIsEditedTwiceByAUserWhoMayEditButNotAdd()
+        NewDatabase()
+        myModule.myClearText = "N"
+        Execute("Insert Into Permission (Personcode, Formname, Canopen, Canadd, Canedit, Candelete, Canprint, Candesign) Values ('001', 'Frm_opencode', 1, 0, 1, 1, 1, 1)")
+        Execute("Insert Into Opencode (Opencode, Opendes) Values ('O1', 'เบิกใช้')")
+        Dim messages As New List(Of String)
+        Dim answering As Timer = AnswerJob(messages)
+        Try
+            Dim form As Frm_opencode = OpenScreen(Of Frm_opencode)(Function(main) main.mnuOpencode)
+            Assert.True(form.ToolStripSave.Enabled)
+            form.TxtOpencode.Text = "O1"
+            LeaveBox(form.TxtOpencode)
+            For Each text As String In {"เบิกใช้ห้องพัก", "เบิกใช้ครัว"}
+                form.TxtOpendes.Text = text
+                form.ToolStripSave.PerformClick()
+                Assert.Equal(text, ReadValue("Select Opendes From Opencode Where Opencode='O1'"))
+            Next
+            Assert.Equal({"ต้องการแก้ไขข้อมูลนี้หรือไม่ ?", "ต้องการแก้ไขข้อมูลนี้หรือไม่ ?"}, messages)
+        Finally
+            answering.Dispose()
+            CloseMain()
+        End Try
+    End Sub
+
 End Class
