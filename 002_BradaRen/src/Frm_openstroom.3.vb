@@ -42,7 +42,7 @@ Partial Public Class Frm_openstroom
                 dr = .ExecuteReader
             End With
             ' Only the first matching record is used. If nothing matches, the row is left as it
-            ' was and the connection stays open until the next lookup closes it.
+            ' was.
             dr.Read()
             If dr.HasRows Then
                 GridView.SetFocusedRowCellValue(GridView.Columns("Stdes"), dr("Stdes"))
@@ -60,6 +60,8 @@ Partial Public Class Frm_openstroom
                 ' Totals are recalculated only when a match filled the row.
                 CalCost()
                 CalAmount()
+            Else
+                myConn.Close()
             End If
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", _
@@ -124,6 +126,8 @@ Partial Public Class Frm_openstroom
                 myConn.Close()
                 CalCost()
                 CalAmount()
+            Else
+                myConn.Close()
             End If
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", _
@@ -168,8 +172,8 @@ Partial Public Class Frm_openstroom
                 ' The code box is overwritten with the stored code.
                 TxtPersoncode.Text = dr("Personcode")
                 TxtPersonname.Text = dr("Personname")
-                myConn.Close()
             End If
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", _
             MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
