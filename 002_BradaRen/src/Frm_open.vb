@@ -253,8 +253,8 @@ Public Class Frm_open
                 ' again when saving, so the saved number can differ if another save raised the
                 ' counter in between.
                 TxtDocno.Text = myReader("Opendocref") & RunDigit(myReader("Opendocrun") + 1)
-                myConn.Close()
             End If
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             myConn.Close()
@@ -504,6 +504,8 @@ Public Class Frm_open
                 ' that CalCost has just set.
                 Call Me.CalCost()
                 Call Me.CalAmount()
+            Else
+                myConn.Close()
             End If
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -547,6 +549,8 @@ Public Class Frm_open
                 myConn.Close()
                 Call Me.CalCost()
                 Call Me.CalAmount()
+            Else
+                myConn.Close()
             End If
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -627,8 +631,8 @@ Public Class Frm_open
             If myReader.HasRows = True Then
                 Me.TxtPersoncode.Text = myReader("Personcode")
                 Me.TxtPersonname.Text = myReader("Personname")
-                myConn.Close()
             End If
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             myConn.Close()
