@@ -386,15 +386,18 @@ Partial Public Class Frm_recvst
                 myReader = .ExecuteReader
             End With
             ' The old lines are buffered and the reader closed before any stock query or update
-            ' runs on the same connection and transaction. Indexes 0 to 500 give room for 501
-            ' lines; a 502nd raises an exception, which the Catch turns into a message and a
-            ' rollback.
+            ' runs on the same connection and transaction. The buffers start with room for 501
+            ' lines and grow when a receipt has more.
             Dim vstock(500) As String
             Dim aaa(500) As Decimal
             Dim zz1, sum As Object
             zz1 = 0
             sum = 0
             While myReader.Read = True
+                If CInt(zz1) > UBound(vstock) Then
+                    ReDim Preserve vstock(CInt(zz1) * 2)
+                    ReDim Preserve aaa(CInt(zz1) * 2)
+                End If
                 vstock(zz1) = myReader.Item("Stcode")
                 aaa(zz1) = myReader.Item("Addquan")
                 zz1 = zz1 + 1
