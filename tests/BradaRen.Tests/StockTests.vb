@@ -99,6 +99,7 @@ Public Class StockTests
         NewDatabase()
         AddItem(5D)
         Execute("Insert Into Apcode (Apcode, Apname, Apaddr1, Apaddr2) Values ('S01', 'ร้านน้ำดี', 'ถนนหนึ่ง', 'เมือง')")
+        Execute("Insert Into Apphone (Apcode, Apphonetype, Apphoneno, Apphoneext) Values ('S01', '3', '02-5551234', ''), ('S01', '4', '02-5551235', '')")
         Dim messages As New List(Of String)
         Dim answering As Timer = AnswerYes(messages,
             Sub(w)
@@ -111,7 +112,7 @@ Public Class StockTests
             Assert.Equal("RC00001", receipt.TxtDocno.Text)
             receipt.TxtApcode.Text = "S01"
             LeaveBox(receipt.TxtApcode)
-            Assert.Equal("ร้านน้ำดี", receipt.TxtApname.Text)
+            Assert.Equal("ร้านน้ำดี|02-5551234|02-5551235", receipt.TxtApname.Text & "|" & receipt.TxtAptel.Text & "|" & receipt.TxtApfax.Text)   ' the fax number not among the phones
             receipt.ComboTaxtype.SelectedIndex = 1                  ' 2 = tax added on top
             ClickCellButton(receipt.GridControl, 0, "Stcode")
             Assert.Equal("W01", receipt.GridView.GetRowCellValue(0, "Stcode"))
