@@ -152,6 +152,39 @@ Public Class StockTests
     End Sub
 
     <Fact>
+    Public Sub GoodsReceiptOfMoreThan501LinesIsEditedAndDeleted()
+        NewDatabase()
+        AddItem(502D)
+        Execute("Insert Into Recvsthead (Docno, Refdoc, Days, Times, Apcode, Apname, Apaddr1, Apaddr2, Aptel, Apfax, Recvtype, Taxtype, Taxrate, " &
+                "Totalamount, Reducepercent, Totalreduce, Totalall, Totaltrade, Totaltax, Comments) " &
+                "Values ('RC00009', '', ?, '10:00', '', '', '', '', '', '', '1', '3', 7, 502, 0, 0, 502, 502, 0, '')", Day(0))
+        Execute("With Recursive n(i) As (Select 1 Union All Select i + 1 From n Where i < 502) " &
+                "Insert Into Recvstdetail Select 'RC00009', 'W01', 'น้ำดื่ม', 1, 'ขวด', 1, 'Y', 1, 1, 1, 1, 0, 0, 1 From n")
+        Dim messages As New List(Of String)
+        Dim answering As Timer = AnswerYes(messages)
+        Try
+            Dim receipt As Frm_recvst = OpenScreen(Of Frm_recvst)(Function(main) main.RibbonTabItem3, Function(main) main.ToolsBtnRecvst)
+            receipt.TxtDocno.Text = "RC00009"
+            LeaveBox(receipt.TxtDocno)
+            Assert.Equal(502, receipt.GridView.RowCount)
+            SetCell(receipt.GridView, 0, "Quan", 2D)
+            receipt.ToolStripSave.PerformClick()
+            Assert.Equal(503D, CDec(ReadValue("Select Stquan From Stcodehead Where Stcode='W01'")))
+            Assert.Equal(502L, ReadValue("Select Count(*) From Recvstdetail"))
+
+            receipt.TxtDocno.Text = "RC00009"
+            LeaveBox(receipt.TxtDocno)
+            receipt.ToolStripDel.PerformClick()
+            Assert.Equal(0D, CDec(ReadValue("Select Stquan From Stcodehead Where Stcode='W01'")))
+            Assert.Equal(0L, ReadValue("Select (Select Count(*) From Recvsthead) + (Select Count(*) From Recvstdetail)"))
+            Assert.All(messages, Sub(m) Assert.EndsWith("?", m))
+        Finally
+            answering.Dispose()
+            CloseMain()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub IssueAtAverageCostLowersStockAndIsFoundEditedAndDeleted()
         NewDatabase()
         AddItem(20D)
