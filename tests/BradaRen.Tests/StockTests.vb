@@ -287,4 +287,43 @@ Public Class StockTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub StockToRoomSlipWithNoLinesOrWith501LinesIsEdited()
+        NewDatabase()
+        AddItem(1000D)
+        Execute("Insert Into Roomcode (Roomcode, Roomtypecode, Roomtypedes) Values ('101', 'STD', 'Standard')")
+        Dim messages As New List(Of String)
+        Dim answering As Timer = AnswerYes(messages)
+        Try
+            Dim slip As Frm_openstroom = OpenScreen(Of Frm_openstroom)(Function(main) main.RibbonTabItem3, Function(main) main.ToolsBtnOpenstroom)
+            slip.BtnAutorun.PerformClick()
+            slip.TxtPersoncode.Text = "001"
+            LeaveBox(slip.TxtPersoncode)
+            slip.ToolStripSave.PerformClick()                           ' a slip with no lines yet
+            slip.TxtDocno.Text = "OR00001"
+            LeaveBox(slip.TxtDocno)
+            slip.TxtComments.Text = "ห้องว่าง"
+            slip.ToolStripSave.PerformClick()
+            Assert.Equal("ห้องว่าง", ReadValue("Select Comments From Openstroomhead Where Docno='OR00001'"))
+
+            ' 501 bottles put into room 101, one a line.
+            Execute("With Recursive n(i) As (Select 1 Union All Select i + 1 From n Where i < 501) " &
+                    "Insert Into Openstroomdetail Select 'OR00001', '101', 'STD', 'Standard', 'W01', 'น้ำดื่ม', 1, 'ขวด', 1, 'Y', '2', 1, 1, 0, 0, 'N' From n")
+            Execute("Update Stcodehead Set Stquan=499 Where Stcode='W01'")
+            Execute("Insert Into Stcoderoom (Stcode, Roomcode, Roomstquan) Values ('W01', '101', 501)")
+            slip.TxtDocno.Text = "OR00001"
+            LeaveBox(slip.TxtDocno)
+            Assert.Equal(501, slip.GridView.RowCount)
+            SetCell(slip.GridView, 0, "Quan", 2D)
+            slip.ToolStripSave.PerformClick()
+            Assert.Equal(498D, CDec(ReadValue("Select Stquan From Stcodehead Where Stcode='W01'")))
+            Assert.Equal(502D, CDec(ReadValue("Select Roomstquan From Stcoderoom Where Stcode='W01' And Roomcode='101'")))
+            Assert.Equal(501L, ReadValue("Select Count(*) From Openstroomdetail"))
+            Assert.All(messages, Sub(m) Assert.EndsWith("?", m))
+        Finally
+            answering.Dispose()
+            CloseMain()
+        End Try
+    End Sub
+
 End Class
