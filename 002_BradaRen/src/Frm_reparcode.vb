@@ -892,6 +892,7 @@ Public Class Frm_reparcode
             Dim frm As New Frm_seekarcode
             frm.Location = New Point(159, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             ' The chosen code is taken from myFormParameterStrA after the modal lookup returns.
             TxtCodeBegin.Text = myFormParameterStrA
         End If
@@ -900,6 +901,7 @@ Public Class Frm_reparcode
             Dim frm As New Frm_seekargroupcode
             frm.Location = New Point(159, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             TxtCodeBegin.Text = myFormParameterStrA
         End If
 
@@ -907,6 +909,7 @@ Public Class Frm_reparcode
             Dim frm As New Frm_seeknationcode
             frm.Location = New Point(159, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             TxtCodeBegin.Text = myFormParameterStrA
         End If
 
@@ -914,6 +917,7 @@ Public Class Frm_reparcode
             Dim frm As New Frm_seekocccode
             frm.Location = New Point(159, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             TxtCodeBegin.Text = myFormParameterStrA
         End If
 
@@ -927,6 +931,7 @@ Public Class Frm_reparcode
             Dim frm As New Frm_seekarcode
             frm.Location = New Point(159, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             TxtCodeEnd.Text = myFormParameterStrA
         End If
     End Sub
