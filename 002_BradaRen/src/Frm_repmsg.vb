@@ -577,12 +577,14 @@ Public Class Frm_repmsg
             Dim mForm As New Frm_seekpersoncode
             mForm.Location = New Point(159, 101)
             mForm.ShowDialog(Me)
+            mForm.Dispose()
             Me.TxtCode.Text = myFormParameterStrA
         End If
         If Me.RadioButton5.Checked Then
             Dim mForm As New Frm_seekpersoncode
             mForm.Location = New Point(159, 101)
             mForm.ShowDialog(Me)
+            mForm.Dispose()
             Me.TxtCode.Text = myFormParameterStrA
         End If
     End Sub
