@@ -83,11 +83,13 @@ Public Class Frm_repopenst
             ' closes.
             myFrm_Seekcode.Location = New Point(159, 101)
             myFrm_Seekcode.ShowDialog(Me)
+            myFrm_Seekcode.Dispose()
         End If
         If RadioButton3.Checked = True Then
             Dim myFrm_Seekcode As New Frm_seekopencode
             myFrm_Seekcode.Location = New Point(159, 101)
             myFrm_Seekcode.ShowDialog(Me)
+            myFrm_Seekcode.Dispose()
 
 
         End If
@@ -95,6 +97,7 @@ Public Class Frm_repopenst
             Dim myFrm_Seekcode As New Frm_seekstcode
             myFrm_Seekcode.Location = New Point(159, 101)
             myFrm_Seekcode.ShowDialog(Me)
+            myFrm_Seekcode.Dispose()
 
 
         End If
