@@ -641,6 +641,7 @@ Public Class Frm_reprepairhouse
             ' ShowDialog blocks until the lookup closes. The chosen code is then read back from
             ' the shared myFormParameterStrA.
             frm.ShowDialog(Me)
+            frm.Dispose()
             Me.TxtCode.Text = myFormParameterStrA
 
 
@@ -649,6 +650,7 @@ Public Class Frm_reprepairhouse
             Dim frm As New Frm_seekpersoncode
             frm.Location = New Point(159, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             Me.TxtCode.Text = myFormParameterStrA
 
 
