@@ -809,6 +809,7 @@ Public Class Frm_repapcode
             Dim aForm As New Frm_seekapcode
             aForm.Location = New Point(159, 101)
             aForm.ShowDialog(Me)
+            aForm.Dispose()
             TxtCodeBegin.Text = myFormParameterStrA
         End If
 
@@ -817,6 +818,7 @@ Public Class Frm_repapcode
             Dim aForm As New Frm_seekapgroupcode
             aForm.Location = New Point(159, 101)
             aForm.ShowDialog(Me)
+            aForm.Dispose()
             TxtCodeBegin.Text = myFormParameterStrA
         End If
 
@@ -824,6 +826,7 @@ Public Class Frm_repapcode
             Dim aFom As New Frm_seeknationcode
             aFom.Location = New Point(159, 101)
             aFom.ShowDialog(Me)
+            aFom.Dispose()
             TxtCodeBegin.Text = myFormParameterStrA
         End If
 
@@ -831,6 +834,7 @@ Public Class Frm_repapcode
             Dim aForm As New Frm_seekocccode
             aForm.Location = New Point(159, 101)
             aForm.ShowDialog(Me)
+            aForm.Dispose()
             TxtCodeBegin.Text = myFormParameterStrA
         End If
     End Sub
@@ -841,6 +845,7 @@ Public Class Frm_repapcode
             Dim aForm As New Frm_seekapcode
             aForm.Location = New Point(159, 101)
             aForm.ShowDialog(Me)
+            aForm.Dispose()
             TxtCodeEnd.Text = myFormParameterStrA
         End If
     End Sub
