@@ -92,18 +92,21 @@ Public Class Frm_reprecvst
             f = New Frm_seekpersoncode
             f.Location = New Drawing.Point(159, 101)
             f.ShowDialog(Me)
+            f.Dispose()
         End If
         '
         If RadioButton5.Checked = True Then
             g = New Frm_seekstcode
             g.Location = New Drawing.Point(159, 101)
             g.ShowDialog(Me)
+            g.Dispose()
         End If
         '
         If RadioButton6.Checked = True Then
             h = New Frm_seekapcode
             h.Location = New Drawing.Point(159, 101)
             h.ShowDialog(Me)
+            h.Dispose()
         End If
         '
         Call ShowSeekcode(myModule.myFormParameterStrA)
