@@ -1094,30 +1094,35 @@ Public Class Frm_reprsv
             Dim mySeekform As New Frm_seekarcode
             mySeekform.Location = New Point(159, 101)
             mySeekform.ShowDialog(Me)
+            mySeekform.Dispose()
             TxtCode.Text = myFormParameterStrA
         End If
         If RadioButton4.Checked = True Then
             Dim mySeekform As New Frm_seekpersoncode
             mySeekform.Location = New Point(159, 101)
             mySeekform.ShowDialog(Me)
+            mySeekform.Dispose()
             TxtCode.Text = myFormParameterStrA
         End If
         If RadioButton5.Checked = True Then
             Dim mySeekform As New Frm_seekpersoncode
             mySeekform.Location = New Point(159, 101)
             mySeekform.ShowDialog(Me)
+            mySeekform.Dispose()
             TxtCode.Text = myFormParameterStrA
         End If
         If RadioButton9.Checked = True Then
             Dim mySeekform As New Frm_seekroomtypecode
             mySeekform.Location = New Point(159, 101)
             mySeekform.ShowDialog(Me)
+            mySeekform.Dispose()
             TxtCode.Text = myFormParameterStrA
         End If
         If RadioButton10.Checked = True Then
             Dim mySeekform As New Frm_seekroomtypecode
             mySeekform.Location = New Point(159, 101)
             mySeekform.ShowDialog(Me)
+            mySeekform.Dispose()
             TxtCode.Text = myFormParameterStrA
         End If
 
