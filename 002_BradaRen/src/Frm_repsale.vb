@@ -226,18 +226,21 @@ Public Class Frm_repsale
             Dim mySeekform As New Frm_seekarcode
             mySeekform.Location = New Point(159, 101)
             mySeekform.ShowDialog(Me)
+            mySeekform.Dispose()
             TxtCode.Text = myFormParameterStrA
         End If
         If RadioButton4.Checked = True Or RadioButton5.Checked = True Then
             Dim mySeekform As New Frm_seekpersoncode
             mySeekform.Location = New Point(159, 101)
             mySeekform.ShowDialog(Me)
+            mySeekform.Dispose()
             TxtCode.Text = myFormParameterStrA
         End If
         If RadioButton9.Checked = True Then
             Dim mySeekform As New Frm_seekroomtypecode
             mySeekform.Location = New Point(159, 101)
             mySeekform.ShowDialog(Me)
+            mySeekform.Dispose()
             TxtCode.Text = myFormParameterStrA
         End If
     End Sub
