@@ -287,15 +287,28 @@ Public Class ReportJobsTests
         Execute("Insert Into Salehead (Docno, Days, Beginday, Endday, Totalnight, Salestatus) Values ('S1', '2010-03-10 00:00:00', '2010-03-10 00:00:00', '2010-03-12 00:00:00', 2, 'I')")
         Execute("Insert Into Saledetail (Docno, Roomcode, Price) Values ('S1', '101', 1100)")
         Execute("Insert Into Salestlink (Docno, Roomcode, Item, Sumstprice, Saleday) Values ('S1', '101', 1, 50, '2010-03-11 00:00:00')")
+        ' Stays that run into the next month and into the next year count once, in the month they begin.
+        Execute("Insert Into RSVhead (Docno, Beginday, Endday, Rsvstatus) Values ('RS3', '2010-01-30 00:00:00', '2010-02-02 00:00:00', 'R')")
+        Execute("Insert Into RSVdetail (Docno, Roomtypecode, Roomquan, Price) Values ('RS3', 'STD', 1, 200)")
+        Execute("Insert Into Salehead (Docno, Days, Beginday, Endday, Totalnight, Salestatus, Totalremain) Values ('S2', '2010-12-30 00:00:00', '2010-12-30 00:00:00', '2011-01-02 00:00:00', 3, 'I', 700)")
+        Execute("Insert Into Saledetail (Docno, Roomcode, Price) Values ('S2', '102', 700)")
         Open(Of Frm_repanalysis)(Function(main) main.mnuRepAnalysis,
             Sub(form)
                 form.RadioButton3.PerformClick()
                 form.TxtCode.Text = "2553"                             ' 2010
                 Dim months As String()() = Print(form, "Salehead")
                 Assert.Equal(12, months.Length)
+                Assert.Equal({"01:มกราคม", "1.00", "200.00", "0.00", "0.00", "0.00", "200.00"}, months(0))
+                Assert.Equal({"02:กุมภาพันธ์", "0.00", "0.00", "0.00", "0.00", "0.00", "0.00"}, months(1))
                 Assert.Equal({"03:มีนาคม", "1.00", "1,000.00", "1.00", "1,100.00", "50.00", "2,150.00"}, months(2))
                 Assert.Equal({"04:เมษายน", "0.00", "0.00", "0.00", "0.00", "0.00", "0.00"}, months(3))
+                Assert.Equal({"12:ธันวาคม", "0.00", "0.00", "1.00", "700.00", "0.00", "700.00"}, months(11))
                 Assert.Equal("Rep_analysisbyyear.mrt : Salehead", Design(form))
+
+                ' The sales of the year have no salesperson code: one group without a name.
+                form.RadioButton6.PerformClick()
+                form.TxtCode.Text = "2553"
+                Assert.Equal({"", "", "700.00"}, Assert.Single(Print(form, "Salehead")))
             End Sub)
     End Sub
 
