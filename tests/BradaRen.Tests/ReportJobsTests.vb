@@ -176,6 +176,22 @@ Public Class ReportJobsTests
     End Sub
 
     <Fact>
+    Public Sub NightAuditSummaryAddsUpTheEarlierPaymentsOfEveryStay()
+        NewDatabase()
+        Folio("S1", "I", -1, 3)
+        Folio("S2", "I", -2, 3)
+        Execute("Insert Into Saledetail (Docno, Roomcode, Roomtypecode, Saleamount) Values ('S1', '101', 'STD', 3550), ('S2', '102', 'STD', 2000)")
+        Execute("Insert Into Receivemoney (Docno, Receivetype, Item, Paytype, Paymoney, Transdays) Values ('S1', '2', 1, '1', 1000, ?), ('S2', '2', 1, '1', 400, ?), ('S1', '3', 1, '1', 500, ?)", Day(-1), Day(-2), Day(0))
+        Open(Of Frm_repreceive)(Function(main) main.mnuRepreceive,
+            Sub(form)
+                form.RadioButton9.PerformClick()
+                Dim row As String() = Print(form, "View_sale")(0)
+                ' NightDes, Roomcount, Saleamount, Paymoneyold, Paymoney, Totalmoney
+                Assert.Equal({"Room Revenue [Room-Sale]", "2.00", "5,550.00", "1,400.00", "500.00", "3,650.00"}, {row(0), row(1)}.Concat(row.Skip(5)))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub DayMoneyTotalsKeepTheSatangOfEachRound()
         NewDatabase()
         Folio("S1", "I", 0, 1)
