@@ -286,11 +286,12 @@ Public Class ReportJobsTests
         Folio("S1", "O", -3, 3)                                             ' leaves today
         Folio("S2", "I", 5, 1)                                              ' comes later
         Folio("S3", "I", 0, 2)
-        Execute("Insert Into Saledetail (Docno, Roomcode) Values ('S1', '101'), ('S2', '102'), ('S3', '103')")
-        Execute("Insert Into Saleguestname (Docno, Roomcode, Item, Guestcode, Guestname) Values ('S1', '101', 1, 'C1', 'John'), ('S2', '102', 1, 'C2', 'Jane'), ('S3', '103', 1, 'C3', 'Ann'), ('S3', '103', 2, 'C4', 'Bob')")
+        Folio("S4", "I", -2, 4)                                             ' stays through today
+        Execute("Insert Into Saledetail (Docno, Roomcode) Values ('S1', '101'), ('S2', '102'), ('S3', '103'), ('S4', '104')")
+        Execute("Insert Into Saleguestname (Docno, Roomcode, Item, Guestcode, Guestname) Values ('S1', '101', 1, 'C1', 'John'), ('S2', '102', 1, 'C2', 'Jane'), ('S3', '103', 1, 'C3', 'Ann'), ('S3', '103', 2, 'C4', 'Bob'), ('S4', '104', 1, 'C5', 'Eve')")
         Open(Of Frm_repguestinhouse)(Function(main) main.mnuRepGuestinhouse,
             Sub(form)
-                Assert.Equal({"S1 John", "S3 Ann", "S3 Bob"}, Print(form, "View_saleguest").Select(Function(r) r(0) & " " & r(8)).OrderBy(Function(s) s))
+                Assert.Equal({"S1 John", "S3 Ann", "S3 Bob", "S4 Eve"}, Print(form, "View_saleguest").Select(Function(r) r(0) & " " & r(8)).OrderBy(Function(s) s))
                 Assert.Equal("Rep_guestinhousebyday.mrt : View_saleguest", Design(form))
             End Sub)
     End Sub
