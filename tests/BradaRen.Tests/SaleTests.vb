@@ -342,4 +342,32 @@ Public Class SaleTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub FolioSearchListsTheRoomsAndGuestsOfTheFoliosItFindsAndAClickOnEmptyGridsDoesNothing()
+        Masters()
+        Dim messages As New List(Of String)
+        Dim answering As Timer = AnswerYes(messages)
+        CheckedIn(messages)
+        Execute("Update Salehead Set Days=?", Day(-1))                 ' made yesterday for a stay from today
+        Dim seek As New Frm_seeksale
+        Try
+            seek.Show()
+            seek.TxtSeek.Text = "00001"                                    ' part of the folio number
+            For Each mode As RadioButton In {seek.RadioButton1, seek.RadioButton6}   ' stay dates, folio number; all statuses
+                mode.Checked = True
+                seek.BtnSeek.PerformClick()
+                Assert.Equal("1|1|1", seek.GridView.RowCount & "|" & seek.GridViewRoom.RowCount & "|" & seek.GridViewGuest.RowCount)
+            Next
+            seek.TxtSeek.Text = "FO9"
+            seek.BtnSeek.PerformClick()
+            For Each view As Object In {seek.GridView, seek.GridViewRoom, seek.GridViewGuest}   ' a click on each grid, as one on its empty space
+                view.GetType().GetMethod("RaiseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(view, Nothing)
+            Next
+            Assert.Empty(messages)
+        Finally
+            answering.Dispose()
+            seek.Dispose()
+        End Try
+    End Sub
+
 End Class
