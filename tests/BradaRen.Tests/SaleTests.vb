@@ -370,4 +370,24 @@ Public Class SaleTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub BillsAndFoliosOfAFolioWithoutRoomsOpenInTheDesigner()
+        Masters()
+        Execute("Insert Into Salehead (Docno, Days, Beginday, Taxtype, Totalall, Totalroomamount, Totalstamount, Salestatus) Values ('FO00001', ?, ?, '1', 0, 0, 0, 'I')", Day(0), Day(0))
+        myFormParameterStrA = "FO00001"                                    ' as the folio's print hands it over
+        Dim bill As New Frm_printbill
+        Try
+            bill.Show()
+            Dim titles As New List(Of String)
+            For Each choose As Action In {Sub() bill.RadioButton3.Checked = True, Sub() bill.RadioButton4.Checked = True,
+                                          Sub() bill.RadioButton6.Checked = True, Sub() bill.ComboFOLIO.SelectedIndex = 1}
+                choose()
+                titles.Add(Design(bill))
+            Next
+            Assert.DoesNotContain(Nothing, titles)
+        Finally
+            bill.Dispose()
+        End Try
+    End Sub
+
 End Class
