@@ -77,6 +77,7 @@ Public Class Frm_seekapgroupcode
     End Sub
 
     Private Sub GridView_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridView.DoubleClick
+        If GridView.GetFocusedRowCellValue("Apgroupcode") Is Nothing Then Exit Sub
         myFormParameterStrA = GridView.GetFocusedRowCellValue("Apgroupcode").ToString
         Me.Close()
     End Sub
