@@ -69,6 +69,7 @@ Public Class Frm_seekarcode
     End Sub
 
     Private Sub GridView_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridView.DoubleClick
+        If GridView.GetFocusedRowCellValue("Arcode") Is Nothing Then Exit Sub
         myFormParameterStrA = GridView.GetFocusedRowCellValue("Arcode").ToString
         Me.Close()
     End Sub
