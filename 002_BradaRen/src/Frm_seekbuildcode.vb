@@ -77,6 +77,7 @@ Public Class Frm_seekbuildcode
     End Sub
 
     Private Sub GridView_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridView.DoubleClick
+        If GridView.GetFocusedRowCellValue("Buildcode") Is Nothing Then Exit Sub
         myFormParameterStrA = GridView.GetFocusedRowCellValue("Buildcode").ToString
         Me.Close()
     End Sub
