@@ -77,6 +77,7 @@ Public Class Frm_seekocccode
     End Sub
 
     Private Sub GridView_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridView.DoubleClick
+        If GridView.GetFocusedRowCellValue("Occcode") Is Nothing Then Exit Sub
         myFormParameterStrA = GridView.GetFocusedRowCellValue("Occcode").ToString
         Me.Close()
     End Sub
