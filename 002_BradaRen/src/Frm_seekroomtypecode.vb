@@ -77,6 +77,7 @@ Public Class Frm_seekroomtypecode
     End Sub
 
     Private Sub GridView_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridView.DoubleClick
+        If GridView.GetFocusedRowCellValue("Roomtypecode") Is Nothing Then Exit Sub
         myFormParameterStrA = GridView.GetFocusedRowCellValue("Roomtypecode").ToString
         Me.Close()
     End Sub
