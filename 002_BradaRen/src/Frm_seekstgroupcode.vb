@@ -77,6 +77,7 @@ Public Class Frm_seekstgroupcode
     End Sub
 
     Private Sub GridView_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridView.DoubleClick
+        If GridView.GetFocusedRowCellValue("Stgroupcode") Is Nothing Then Exit Sub
         myFormParameterStrA = GridView.GetFocusedRowCellValue("Stgroupcode").ToString
         Me.Close()
     End Sub
