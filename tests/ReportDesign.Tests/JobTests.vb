@@ -14,12 +14,14 @@ Public Class JobTests
     Private ReadOnly messages As New List(Of String)
     Private answerTimer As Timer
 
-    ''' <summary>Answers the designer with designWindow, the file dialog with file and message boxes with OK.</summary>
+    ''' <summary>Answers the designer with designWindow, the file dialog with file (cancels it without one) and message boxes with OK.</summary>
     Private Sub Answering(ByVal designWindow As Action(Of Form), Optional ByVal file As String = Nothing)
         answerTimer = Answer(
             Sub(window)
                 If TypeOf window Is StiDesignerForm Then
                     designWindow(window)
+                ElseIf file Is Nothing AndAlso MessageText(window) Is Nothing Then
+                    window.Close()
                 ElseIf Not AnswerFileDialog(window, file) Then
                     messages.Add(MessageText(window))
                     window.Close()
@@ -48,6 +50,7 @@ Public Class JobTests
         Try
             login.RadioButton1.PerformClick()
             login.TxtAccData.Text = file
+            login.BtnOpen.PerformClick()                ' and cancelled: the file typed stays
             login.CheckBoxAuto.Checked = True
             login.BtnSave.PerformClick()
             login.BtnConnect.PerformClick()
@@ -75,6 +78,7 @@ Public Class JobTests
         login.TxtServerName.Text = "localhost"
         login.TxtDBName.Text = "RdCatalog"
         login.TxtUsername.Text = "sa"
+        login.TxtPassword.Text = "pa;ss"
         login.BtnConnect.PerformClick()
 
         Assert.Empty(messages)
@@ -206,6 +210,32 @@ Public Class JobTests
         Assert.Equal(1, rows.Items.Count)
         Assert.Equal(ReadValue(file, "Select Companyname From Company"), rows.Items(0).Text)
         Assert.Equal(ReadValue(file, "Select Companytel From Company"), rows.Items(0).SubItems(1).Text)
+    End Sub
+
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub CancellingAFileDialogKeepsTheFileAndTheFields(ByVal show As Boolean)
+        ConnectedDatabase()
+        Dim template As String = NewTemplate("Company", "Company", "Companyname")
+        Dim saved As String = Path.ChangeExtension(template, ".txt")
+        Dim form As Form = If(show, CType(OpenFromMenu(Of Frm_showreport)(MainWindow().MenuShowreport), Form), OpenFromMenu(Of Frm_editreport)(MainWindow().MenuEditreport))
+        Find(Of TextBox)(form, "TxtReportfile").Text = template
+        Find(Of TextBox)(form, "TxtTbName").Text = "Company"
+        Answering(Nothing, saved)
+        Find(Of Button)(form, "BtnSave").PerformClick()
+        Find(Of Button)(form, "BtnLoad").PerformClick()
+        answerTimer.Dispose()
+        Answering(Nothing)                              ' from here on each file dialog is cancelled
+        Find(Of TextBox)(form, "TxtTbName").Text = "Roomcode"
+        Find(Of Button)(form, "BtnSave").PerformClick()
+        Find(Of Button)(form, "BtnLoad").PerformClick()
+        Find(Of Button)(form, "BtnOpenfile").PerformClick()
+
+        Assert.Equal({"บันทึก Text File  เสร็จสมบรูณ์ ! "}, messages)
+        Assert.Equal({template, "Company"}, IO.File.ReadAllLines(saved).Take(2))
+        Assert.Equal("Roomcode", Find(Of TextBox)(form, "TxtTbName").Text)
+        Assert.Equal(template, Find(Of TextBox)(form, "TxtReportfile").Text)
     End Sub
 
 End Class
