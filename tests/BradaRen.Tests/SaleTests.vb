@@ -390,4 +390,55 @@ Public Class SaleTests
         End Try
     End Sub
 
+    ''' <summary>Types a guest into the last room of the guest page and adds it.</summary>
+    Private Shared Sub AddGuest(ByVal sale As Frm_sale, ByVal name As String)
+        sale.TabControl.SelectedTab = sale.TabPage3
+        Application.DoEvents()
+        sale.ComboRoomcodeGuest.Focus()
+        sale.ComboRoomcodeGuest.SelectedIndex = sale.ComboRoomcodeGuest.Items.Count - 1
+        sale.TxtGuestname.Focus()
+        sale.TxtGuestname.Text = name
+        ClickButton(sale.BtnAddGuestitem)
+    End Sub
+
+    ''' <summary>
+    ''' Adjusting a folio whose room holds a second guest, named with an apostrophe, and a second
+    ''' line of the same stock item: the save goes through and numbers the guests and the stock
+    ''' lines of the room in turn (the stock given back on the next adjustment is read by that number).
+    ''' </summary>
+    <Fact>
+    Public Sub AdjustSavesAGuestNamedWithAnApostropheAndNumbersTheGuestsAndStockLinesOfTheRoom()
+        Masters()
+        Execute("Insert Into Stcodehead (Stcode, Stdes, Cuttype, Costtype, Stdcost, Stcount, Incomecode, Stquan, Totalstquan) Values ('W01', 'Water', 'Y', '1', 5, 'Bottle', 'I1', 10, 10)")
+        Execute("Insert Into Stcodedetail (Stcode, Stitem, Usecount, Stcut, PriceA, PriceB, PriceC, PriceD, PriceE) Values ('W01', 1, 'Bottle', 1, 20, 20, 20, 20, 20)")
+        Dim messages As New List(Of String)
+        Dim answering As Timer = AnswerYes(messages)
+        mySaleMode = "I"
+        myFormParameterStrC = "101"
+        Dim sale As Frm_sale = CheckIn(New Frm_sale, 3)
+        Try
+            AddGuest(sale, "Mary O'Neil")
+            sale.TabControl.SelectedTab = sale.TabPage4
+            sale.TxtStcode.Focus()
+            Application.DoEvents()
+            sale.ComboRoomcodest.Focus()
+            sale.ComboRoomcodest.SelectedIndex = sale.ComboRoomcodest.Items.Count - 1
+            sale.TxtStcode.Focus()
+            sale.TxtStcode.Text = "W01"
+            sale.TxtStquan.Focus()
+            sale.TxtStquan.Value = 2
+            ClickButton(sale.BtnAddSaleitem)
+            messages.Clear()
+            sale.ToolStripEdit.PerformClick()
+
+            Assert.Equal({"ต้องการปรับปรุงข้อมูลนี้หรือไม่ ?"}, messages)
+            Assert.Equal("1:John Smith,2:Mary O'Neil", ReadValue("Select Group_Concat(Item || ':' || Guestname) From (Select * From Saleguestname Where Docno='FO00001' Order By Item, Guestname)"))
+            Assert.Equal("1:3,2:2", ReadValue("Select Group_Concat(Item || ':' || Stquan) From (Select * From Salestlink Where Docno='FO00001' Order By Item, Stquan Desc)"))
+            Assert.Equal("5", ReadValue("Select Stquan || '' From Stcodehead"))
+        Finally
+            answering.Dispose()
+            sale.Dispose()
+        End Try
+    End Sub
+
 End Class
