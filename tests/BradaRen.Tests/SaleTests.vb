@@ -441,4 +441,76 @@ Public Class SaleTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The lookups of the check-in form: a customer and a guest taken from the customer file get the
+    ''' mobile as telephone and the fax as fax only; a credit sale for a customer without credit days
+    ''' keeps the due date; a new price tier for a stock line prices the variant the line shows.
+    ''' </summary>
+    <Fact>
+    Public Sub CheckInLookupsKeepTheFaxApartTakeACreditSaleWithoutCreditDaysAndPriceTheVariantShown()
+        Masters()
+        Execute("Insert Into Arcode (Arcode, Artitle, Arname, Arcallname, Araddr1, Araddr2, Aremail, Arpricetype, Nationcode, Occcode, IDCard, PassportNo, VisaNo, Arbirthday) Values ('AR00001', 'Mr.', 'John Smith', 'John', '1 Main St', 'Town', 'john@example.com', 'A', '', '', '', '', '', '')")
+        Execute("Insert Into Arphone (Arcode, Arphonetype, Arphoneno, Arphoneext) Values ('AR00001', '1', '081-5550000', ''), ('AR00001', '4', '02-5550001', '')")
+        Execute("Insert Into Stcodehead (Stcode, Stdes, Cuttype, Costtype, Stdcost, Stcount, Incomecode, Stquan, Totalstquan) Values ('W01', 'Water', 'Y', '1', 5, 'Bottle', 'I1', 10, 10)")
+        Execute("Insert Into Stcodedetail (Stcode, Stitem, Usecount, Stcut, PriceA, PriceB, PriceC, PriceD, PriceE) Values ('W01', 1, 'Bottle', 1, 20, 18, 20, 20, 20), ('W01', 2, 'Pack', 6, 100, 90, 100, 100, 100)")
+        Dim messages As New List(Of String)
+        Dim answering As Timer = AnswerYes(messages)
+        mySaleMode = "I"
+        myFormParameterStrC = "101"
+        Dim sale As New Frm_sale
+        Try
+            sale.Show()
+            sale.TxtArcode.Text = "AR00001"
+            LeaveBox(sale.TxtArcode)
+            Assert.Equal("081-5550000|02-5550001", sale.TxtArtel.Text & "|" & sale.TxtArfax.Text)
+            sale.TxtGuestcode.Text = "AR00001"
+            LeaveBox(sale.TxtGuestcode)
+            Assert.Equal("081-5550000|02-5550001", sale.TxtGuesttel.Text & "|" & sale.TxtGuestfax.Text)
+            Dim due As Date = sale.TxtDateline.DateTime
+            sale.ComboSaletype.SelectedIndex = 1                   ' 2 = credit
+            Assert.Equal(due, sale.TxtDateline.DateTime)
+            sale.TxtStcode.Text = "W01"
+            LeaveBox(sale.TxtStcode)
+            sale.TxtStitem.Value = 2                               ' the pack
+            LeaveBox(sale.TxtStitem)
+            sale.ComboStpricetype.SelectedIndex = 1                ' tier B
+            Assert.Equal(90D, sale.TxtStprice.Value)
+            Assert.Empty(messages)
+        Finally
+            answering.Dispose()
+            sale.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Removing on the check-in form: of two guests without a code, the one chosen goes; a room whose
+    ''' code holds letters goes with its guests, without an error.
+    ''' </summary>
+    <Fact>
+    Public Sub RemovingAGuestWithoutACodeAndARoomCodedWithLettersTakesTheRowsChosen()
+        Masters()
+        Execute("Insert Into Roomcode (Roomcode, Roomname, Roomtypecode, Roomtypedes, Floordes, Builddes, Roomstatus) Values ('A01', 'Room A01', 'STD', 'Standard', 'F1', 'B1', 'OCC')")
+        Dim messages As New List(Of String)
+        Dim answering As Timer = AnswerYes(messages)
+        mySaleMode = "I"
+        myFormParameterStrC = "A01"
+        Dim sale As New Frm_sale
+        Try
+            sale.Show()
+            AddGuest(sale, "Ann")
+            AddGuest(sale, "Bob")
+            sale.GridViewGuest.FocusedRowHandle = 1
+            ClickButton(sale.BtnRemoveGuest)
+            Assert.Equal("1|Ann", sale.GridViewGuest.RowCount & "|" & sale.GridViewGuest.GetRowCellValue(0, "Guestname"))
+            sale.TabControl.SelectedTab = sale.TabPage1
+            ClickButton(sale.BtnRemoveRoom)
+            Assert.Equal(0, sale.GridViewRoom.RowCount)
+            Assert.Equal(0, sale.GridViewGuest.RowCount)
+            Assert.Empty(messages)
+        Finally
+            answering.Dispose()
+            sale.Dispose()
+        End Try
+    End Sub
+
 End Class
