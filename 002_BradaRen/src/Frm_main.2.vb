@@ -280,11 +280,11 @@ Partial Public Class Frm_main
                 End If
             Next
             If xI = 0 Then
-                myStrConn = "Provider=sqloledb;Data Source=" & myServer & ";Initial Catalog=" & myDatabase & ";"
-                myStrConn = myStrConn & "Persist Security Info=True;User ID=" & myUserName & ";Password=" & myPassword
+                myStrConn = "Provider=sqloledb;Data Source=" & Frm_datalogin.QuoteConnValue(myServer) & ";Initial Catalog=" & Frm_datalogin.QuoteConnValue(myDatabase) & ";"
+                myStrConn = myStrConn & "Persist Security Info=True;User ID=" & Frm_datalogin.QuoteConnValue(myUserName) & ";Password=" & Frm_datalogin.QuoteConnValue(myPassword)
             Else
-                myStrConn = "Provider=sqloledb;Data Source=" & myServer & ",1433;Network Library=DBMSSOCN;"
-                myStrConn = myStrConn & "Initial Catalog=" & myDatabase & ";User ID=" & myUserName & ";Password=" & myPassword & ";"
+                myStrConn = "Provider=sqloledb;Data Source=" & Frm_datalogin.QuoteConnValue(myServer & ",1433") & ";Network Library=DBMSSOCN;"
+                myStrConn = myStrConn & "Initial Catalog=" & Frm_datalogin.QuoteConnValue(myDatabase) & ";User ID=" & Frm_datalogin.QuoteConnValue(myUserName) & ";Password=" & Frm_datalogin.QuoteConnValue(myPassword) & ";"
             End If
         End If
         Try
