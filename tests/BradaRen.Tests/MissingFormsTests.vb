@@ -1,5 +1,5 @@
 ''' <summary>
-''' The forms added for issue 8: each seek dialog picked from its caller, the supplier group and
+''' The seek dialogs, each picked from its caller, the supplier group and
 ''' staff masters saving, finding, editing and deleting a row, and the rights form whose rows
 ''' the other forms' CleckPermission reads.
 ''' </summary>
