@@ -77,7 +77,7 @@ Public Class Frm_reproomstatus
     End Sub
 
     ''' <summary>
-    ''' Builds the chosen report's table with the queries of Frm_roomstatus.3.vb PrintData, then
+    ''' Builds the chosen report's table with the queries of Frm_roomstatus.Print.vb PrintData, then
     ''' previews it or opens it in the designer. Only the preview stops on an empty table.
     ''' </summary>
     Private Sub ShowReport(ByVal mDesign As Boolean)
