@@ -21,7 +21,7 @@ Public Class ReportFormsTests
     <InlineData(True)>
     Public Sub ProgramLogListsTheEventsWrittenOnTheDays(ByVal sqlServer As Boolean)
         NewDatabase(sqlServer)
-        ' Written as Frm_roomtrans.5.vb SaveLog writes it: the day as CheckDate text, the time as Timenow.
+        ' Written as Frm_roomtrans.LogLookups.vb SaveLog writes it: the day as CheckDate text, the time as Timenow.
         myConn.Open()
         Run("Insert Into Programlog(Systemevent,Refdoc,Days,Times,Eventdata,Usercode) Values (?,?,?,?,?,?)", "SA", "S0001", CheckDate(Date.Now), Timenow(), "T", "001")
         myConn.Close()
