@@ -136,7 +136,7 @@ Public Class ReportJobsTests
             End Sub)
     End Sub
 
-    ''' <summary>Rows as Frm_sale.5.vb AddData writes them: a folio, its room line and its money received.</summary>
+    ''' <summary>Rows as Frm_sale.Add.vb AddData writes them: a folio, its room line and its money received.</summary>
     Private Shared Sub Folio(ByVal docno As String, ByVal status As String, ByVal begin As Integer, ByVal nights As Integer)
         Execute("Insert Into Salehead (Docno, Days, Beginday, Endday, Totalnight, Artitle, Arname, Salestatus) Values (?, ?, ?, ?, ?, 'Mr.', 'John', ?)",
                 docno, Day(begin), Day(begin), Day(begin + nights), nights, status)
