@@ -283,14 +283,7 @@ Partial Public Class Frm_stcode
         TxtStpictpath.Text = OpenFileDialog.FileName
         ' A cancelled dialog leaves the path as it was; nothing is loaded when the path is empty.
         If TxtStpictpath.TextLength > 0 Then
-            Try
-                Dim myImage As Image = Image.FromFile(TxtStpictpath.Text)
-                Dim oldImage As Image = Picture.Image
-                Picture.Image = myImage
-                If oldImage IsNot Nothing Then oldImage.Dispose()
-            Catch ex As Exception
-                MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-            End Try
+            ShowImageFile(Picture, TxtStpictpath.Text)
         End If
 
     End Sub

@@ -341,4 +341,21 @@ Module myModule
     End Function
 #End Region
 
+#Region "Pictures"
+    ''' <summary>
+    ''' Shows the image file in the box and disposes the image the box held. A file that is not an
+    ''' image gives a message and leaves the box as it was.
+    ''' </summary>
+    Public Sub ShowImageFile(ByVal xBox As PictureBox, ByVal xFileName As String)
+        Try
+            Dim myImage As Image = Image.FromFile(xFileName)
+            Dim oldImage As Image = xBox.Image
+            xBox.Image = myImage
+            If oldImage IsNot Nothing Then oldImage.Dispose()
+        Catch ex As Exception
+            MessageBox.Show("ไม่สามารถจัดการข้อมูล เนื่องจาก " & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
+    End Sub
+#End Region
+
 End Module
