@@ -465,7 +465,7 @@ Partial Public Class Frm_roomstatus
     Private Sub BtnRoomseek_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRoomseek.Click
         ' This does nothing while the room table is not loaded or holds no rows. A filter that
         ' hides every row can still be changed or cleared.
-        If GridView.RowCount = 0 AndAlso (ds Is Nothing OrElse ds.Tables("Tmpstatus") Is Nothing OrElse ds.Tables("Tmpstatus").Rows.Count = 0) Then Exit Sub
+        If ds Is Nothing OrElse Not ds.Tables.Contains("Tmpstatus") OrElse ds.Tables("Tmpstatus").Rows.Count = 0 Then Exit Sub
         If TxtRoomcode.Text.Length = 0 Then
             ds.Tables("Tmpstatus").DefaultView.RowFilter = ""
         Else
