@@ -56,7 +56,7 @@ Public Class Frm_seekroomrsv
         ' Expects no row with this Docno, so the table starts empty.
         mySQL = mySQL & " From View_sale Where Docno='Blank'"
         Dim myReader As OleDbDataReader
-        Dim myAll, myNouse, myRSV, myIN As Integer
+        Dim myAll, myNouse, myRSV, myIN, myDays As Integer
         Dim myDateTarget As Date
         Try
             Cursor.Current = Cursors.WaitCursor
@@ -133,9 +133,10 @@ Public Class Frm_seekroomrsv
                     myDateTarget = TxtBeginday.DateTime
                     myRSV = 0
                     myIN = 0
+                    myDays = 0
                     ' Loops from the begin day through the end day inclusive, because it stops
                     ' before end + 1. For example, days 1 to 3 run 3 times. If the end day is
-                    ' before the begin day, the loop never runs and RSV and IN stay 0.
+                    ' before the begin day, the loop never runs and RSV, IN and the day count stay 0.
                     While myDateTarget < Microsoft.VisualBasic.DateAdd(DateInterval.Day, 1, TxtEndday.DateTime)
                         ' A reservation counts for a day when the day falls between Beginday and
                         ' Endday but is not Endday itself, so the departure day is not counted.
@@ -154,8 +155,9 @@ Public Class Frm_seekroomrsv
                         myReader.Read()
                         ' Sum returns NULL when no reservation matches, so that case adds 0.
                         If IsDBNull(myReader("AVGRSV")) = False Then
-                            ' RSV and IN are added up across every day in the range, not replaced.
-                            ' For example, 2 rooms reserved on each of 3 days gives AVGRSV = 6.
+                            ' RSV and IN are added up across every day in the range, then divided
+                            ' by the days after the loop. For example, 2 rooms reserved on each of 3
+                            ' days adds up to 6, and AVGRSV = 2.
                             myRSV = CInt(myRSV + myReader("AVGRSV"))
                         Else
                             myRSV = CInt(myRSV + 0)
@@ -181,8 +183,13 @@ Public Class Frm_seekroomrsv
                         End If
                         myReader.Close()
 
+                        myDays = myDays + 1
                         myDateTarget = Microsoft.VisualBasic.DateAdd(DateInterval.Day, 1, myDateTarget)
                     End While
+                    ' Averages per day, rounded by CInt to whole rooms, as the Totalnight (INT) columns
+                    ' hold them. With no day both totals are 0, so dividing by 1 keeps them 0.
+                    myRSV = CInt(myRSV / Math.Max(myDays, 1))
+                    myIN = CInt(myIN / Math.Max(myDays, 1))
                     Dim myRow As DataRow
                     myRow = .NewRow()
                     myRow("Roomtypecode") = myTable(myI)
@@ -191,8 +198,8 @@ Public Class Frm_seekroomrsv
                     myRow("AVGNouse") = myNouse
                     myRow("AVGRSV") = myRSV
                     myRow("AVGIN") = myIN
-                    ' All and Nouse are single counts, while RSV and IN are totals over the range.
-                    ' For a one-day range this is plain remaining rooms, e.g. 10 - 1 - 2 - 3 = 4.
+                    ' All and Nouse are single counts, and RSV and IN are per-day averages, so this
+                    ' is the average of the remaining rooms, e.g. 10 - 1 - 2 - 3 = 4.
                     myRow("AVGRemain") = myAll - myNouse - myRSV - myIN
                     .Rows.Add(myRow)
                 Next
@@ -210,7 +217,7 @@ Public Class Frm_seekroomrsv
 
     ''' <summary>
     ''' Whole-hotel figures per day. Unlike SeekDataAVG, RSV and IN here are set for each day, not
-    ''' added up.
+    ''' averaged.
     ''' </summary>
     Private Sub SeekPlan()
         Dim myCommand As New OleDbCommand
