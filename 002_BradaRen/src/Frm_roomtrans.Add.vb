@@ -47,7 +47,7 @@ Partial Public Class Frm_roomtrans
         Dim Guestcode, Guesttitle, Guestname, Guestaddr1, Guestaddr2, Guesttel, Guestfax, Guestemail As String
         Dim Nationcode, Occcode, IDCard, PassportNo, VisaNo, Carregno, Guestbirthday, Arr, Dep, Bytrans, Guestcomment As String
         Dim Stcode, Stdes, Stcount, Cutlocation, Cuttype, Costtype, Stpricetype, Incomecode, Stusercode As String
-        Dim Stitem, Stcut, Stquan, Cutquan, Stcost, Stprice, Sumstcost, Sumstprice As Integer
+        Dim Stitem As Integer, Stcut, Stquan, Cutquan, Stcost, Stprice, Sumstcost, Sumstprice As Decimal
 
         Try
             Cursor.Current = Cursors.WaitCursor
@@ -437,8 +437,6 @@ Partial Public Class Frm_roomtrans
                     Stquan = GridView3.GetFocusedRowCellValue("Stquan")
                     Cutquan = GridView3.GetFocusedRowCellValue("Cutquan")
                     Stcost = GridView3.GetFocusedRowCellValue("Stcost")
-                    ' Stcost, Stprice and the sums are held as Integer, so the cell values are
-                    ' converted to whole numbers before they are written back.
                     Stprice = GridView3.GetFocusedRowCellValue("Stprice")
                     Sumstcost = GridView3.GetFocusedRowCellValue("Sumstcost")
                     Sumstprice = GridView3.GetFocusedRowCellValue("Sumstprice")
