@@ -209,6 +209,11 @@ Partial Public Class Frm_roommove
                 MessageBox.Show("ไม่สามารถแยกห้องได้ห้องพักมีห้องเดียว โปรดตรวจสอบ ! ", "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
             End If
+            ' A room code with no line on the folio has nothing to move.
+            If GridView1.RowCount = 0 Then
+                MessageBox.Show("ไม่พบข้อมูลโปรดตรวจสอบ ! ", "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Exit Sub
+            End If
 
             ' The transaction starts only after all checks have passed, so the earlier Exit Sub
             ' paths never leave one open. From here on, every command on myConn must have

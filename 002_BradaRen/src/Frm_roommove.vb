@@ -142,27 +142,14 @@ Partial Public Class Frm_roommove
     Dim mStpricetype As String                              '服務商品假日分類
     Dim mIncomecode As String                               '營業收入科目
     Dim mStusercode As String                               '入帳人
-    ''' <summary>
-    ''' Counts and stock are whole numbers. A fractional quantity converted into them is rounded,
-    ''' not truncated, so 2.6 becomes 3.
-    ''' </summary>
     Dim mStitem As Integer                                  '商品數量
-    Dim mStcut As Integer                                   '商品庫存
-    Dim mStquan As Integer                                  'Stquan
-    Dim mCutquan As Integer                                 'Cutquan
-    ''' <summary>
-    ''' Cost and price are Integer, unlike the Decimal totals above. A fractional amount converted
-    ''' into these fields is rounded to a whole number, with halves going to the even neighbour:
-    ''' 12.5 becomes 12 and 13.5 becomes 14.
-    ''' </summary>
-    Dim mStcost As Integer                                  'Stcost
-    Dim mStprice As Integer                                 'Stprice
-    ''' <summary>
-    ''' These sums are Integer too. With the default overflow checking, a total above 2,147,483,647
-    ''' raises OverflowException instead of wrapping to a negative value.
-    ''' </summary>
-    Dim mSumstcost As Integer
-    Dim mSumstprice As Integer
+    Dim mStcut As Decimal                                   '商品庫存
+    Dim mStquan As Decimal                                  'Stquan
+    Dim mCutquan As Decimal                                 'Cutquan
+    Dim mStcost As Decimal                                  'Stcost
+    Dim mStprice As Decimal                                 'Stprice
+    Dim mSumstcost As Decimal
+    Dim mSumstprice As Decimal
 
 #End Region
 
